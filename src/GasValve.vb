@@ -1,0 +1,80 @@
+Public Class GasValve
+    Dim sngQ As Double
+    Dim sngP1 As Double
+    Dim sngDP As Double
+    Dim sngT As Double
+    Dim sngSG As Double
+    Dim sngCpCv As Double
+    Dim sngZ As Double
+    Dim sngCv As Double
+    Dim sngX As Double
+    Dim sngY As Double
+    Dim sngXc As Double
+    Dim sngCpCv2 As Double
+
+    Private Sub GasValve_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The form becomes an MDI child only when Form1 is an MDI container, and then stays off
+        ' the taskbar.
+        If Form1.IsMdiContainer = True Then
+            MdiParent = Form1
+            ShowInTaskbar = False
+        Else
+            ShowInTaskbar = True
+        End If
+        ControlHelper.PopulateUnitCombo(ComboBoxQ, ControlHelper.stU_Gasto, "CaudalGas")
+        ControlHelper.PopulatePressureUnits(ComboBoxP1)
+        ControlHelper.PopulateUnitCombo(ComboBoxDP, ControlHelper.stU_Presion, "PresionDif")
+        ControlHelper.PopulateTemperatureUnits(ComboBoxT)
+    End Sub
+
+    Private Sub TextBoxQ_TextChanged(sender As Object, e As EventArgs) Handles TextBoxQ.TextChanged, ComboBoxQ.SelectedIndexChanged
+        ControlHelper.SyncFactorField(TextBoxQ, ComboBoxQ, sender, ControlHelper.stU_Gasto, sngQ)
+    End Sub
+
+    Private Sub TextBoxP1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxP1.TextChanged, ComboBoxP1.SelectedIndexChanged
+        ControlHelper.SyncPressureField(TextBoxP1, ComboBoxP1, sender, sngP1)
+    End Sub
+
+    Private Sub TextBoxDP_TextChanged(sender As Object, e As EventArgs) Handles TextBoxDP.TextChanged, ComboBoxDP.SelectedIndexChanged
+        ControlHelper.SyncFactorField(TextBoxDP, ComboBoxDP, sender, ControlHelper.stU_Presion, sngDP)
+    End Sub
+
+    ''' <summary>
+    ''' Only text edits run this, so choosing another ComboBoxT unit leaves sngT unchanged until
+    ''' TextBoxT changes.
+    ''' </summary>
+    Private Sub TextBoxT_TextChanged(sender As Object, e As EventArgs) Handles TextBoxT.TextChanged
+        ControlHelper.SyncTemperatureField(TextBoxT, ComboBoxT, sender, sngT)
+    End Sub
+
+    Private Sub TextBoxSG_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSG.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxSG, sngSG)
+    End Sub
+
+    Private Sub ButtonCalc_Click(sender As Object, e As EventArgs) Handles ButtonCalc.Click
+        ' With Doubles, a zero P1 or DP shows NaN or Infinity in TextBoxCv rather than raising an
+        ' exception.
+        sngY = sngDP / sngP1
+        sngCpCv2 = sngCpCv / 1.4
+        ' sngX comes from TextBoxXc, while sngXc holds this computed factor. For example, DP 2, P1
+        ' 10, CpCv 1.4 and X 0.7 give Y 0.2 and sngXc = 1 - 0.2/2.1 ≈ 0.905.
+        sngXc = 1 - sngY / (3 * sngCpCv2 * sngX)
+        sngCv = sngQ / 24 / (417 * sngP1 / 100000 * sngXc) * Math.Sqrt((sngSG * sngT * sngZ) / sngY)
+        TextBoxCv.Text = Math.Round(sngCv, 1)
+    End Sub
+
+    Private Sub TextBoxCpCv_TextChanged(sender As Object, e As EventArgs) Handles TextBoxCpCv.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxCpCv, sngCpCv)
+    End Sub
+
+    Private Sub TextBoxXc_TextChanged(sender As Object, e As EventArgs) Handles TextBoxXc.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxXc, sngX)
+    End Sub
+
+    Private Sub TextBoxZ_TextChanged(sender As Object, e As EventArgs) Handles TextBoxZ.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxZ, sngZ)
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,133 @@
+Public Class HeaderRate
+    Dim _pressure As Double, _temperature As Double, _
+        specifigGravity As Double, constant As Double, kp As Double, _
+        rateVolume As Double, velocitySound As Double, kFactor As Double, _
+        molecularWeight As Double
+
+    Private Sub HeaderRate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        If AppHost.GetForms().GetLineas().IsMdiContainer = True Then
+            MdiParent = AppHost.GetForms().GetLineas()
+            ShowInTaskbar = False
+        Else
+            ShowInTaskbar = True
+        End If
+
+        ControlHelper.PopulatePressureUnits(ComboBoxP)
+        ControlHelper.PopulateTemperatureUnits(ComboBoxT)
+        ControlHelper.PopulateUnitCombo(ComboBoxUnidades, ControlHelper.CaudalGas, "CaudalGas")
+        ControlHelper.PopulateUnitCombo(ComboBoxVs, ControlHelper.Velocidad, "Velocidad")
+        ControlHelper.PopulateUnitCombo(ComboBoxV, ControlHelper.Velocidad, "Velocidad")
+
+    End Sub
+
+
+    Private Sub TextBoxP_TextChanged(sender As Object, e As EventArgs) Handles TextBoxP.TextChanged
+        ControlHelper.ReadPressureInput(TextBoxP, ComboBoxP, _pressure)
+    End Sub
+
+
+    Private Sub ComboBoxP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxP.SelectedIndexChanged
+        ControlHelper.WritePressureOutput(TextBoxP, ComboBoxP, _pressure)
+    End Sub
+
+
+    Private Sub TextBoxT_TextChanged(sender As Object, e As EventArgs) Handles TextBoxT.TextChanged
+        ControlHelper.ReadTemperatureInput(TextBoxT, ComboBoxT, _temperature)
+    End Sub
+
+
+    Private Sub ComboBoxT_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxT.SelectedIndexChanged
+        ControlHelper.WriteTemperatureOutput(TextBoxT, ComboBoxT, _temperature)
+    End Sub
+
+
+    Private Sub TextBoxSG_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSG.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxSG, specifigGravity)
+    End Sub
+
+
+    Private Sub TextBoxK_TextChanged(sender As Object, e As EventArgs) Handles TextBoxk.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxk, kp)
+    End Sub
+
+    Private Sub TextBoxMa_TextChanged(sender As Object, e As EventArgs) Handles TextBoxMa.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxMa, kFactor)
+    End Sub
+
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+
+        If _pressure <= 0 Then
+            ControlHelper.ClearStatus(ErrorMessages.GetSymbolP())
+            Exit Sub
+        End If
+
+        If _temperature <= 0 Then
+            ControlHelper.ClearStatus(ErrorMessages.GetSymbolT())
+            Exit Sub
+        End If
+
+        If specifigGravity <= 0 Then
+            ControlHelper.ClearStatus(ErrorMessages.GetSymbolSg())
+            Exit Sub
+        End If
+
+        If kp <= 1 Then
+            ControlHelper.ClearStatus(ErrorMessages.GetSymbolCpCv())
+            Exit Sub
+        End If
+
+        ' The Mach fraction must lie strictly between 0 and 1.
+        If kFactor <= 0 Or kFactor >= 1 Then
+            ControlHelper.ClearStatus(ErrorMessages.GetSymbolMa())
+            Exit Sub
+        End If
+
+        If constant <= 0 Then
+            ControlHelper.ClearStatus(ErrorMessages.GetSymbolZ())
+            Exit Sub
+        End If
+
+        ' Sonic speed a = √(kRT/M) with R in J/(mol·K) and M = 28.97·SG g/mol; ×1000 turns g into
+        ' kg. T must be absolute: k=1.4, T=288.15 K, SG=1 gives about 340 m/s.
+        velocitySound = Math.Sqrt(kp * 1000 * 8.314472 * _temperature / (28.97 * specifigGravity))
+        ' This is gas density ρ = P·M/(Z·R·T) in kg/m³ with P in Pa; 101325 Pa, 288.15 K, Z=1,
+        ' SG=1 give about 1.225.
+        molecularWeight = _pressure / (8.314472 * _temperature * constant) * 0.02897 * specifigGravity
+
+        ' Each press rebuilds the list instead of appending to it.
+        ListView1.Items.Clear()
+        rateVolume = kFactor * velocitySound
+
+        For i = LBound(ControlHelper.PairTable, 1) To UBound(ControlHelper.PairTable, 1)
+
+            Dim area, caudalAbierto As Double
+
+            ' Each table size is taken as an inside diameter in inches and turned into metres
+            ' before the circle area.
+            area = (Math.PI / 4) * ((ControlHelper.PairTable(i, 0) * 0.0254) ^ 2)
+            caudalAbierto = (area * rateVolume)
+
+            ' Actual m³/s to standard m³/day: ×86400, then corrected to 101325 Pa and 288.15 K and
+            ' divided by Z.
+            caudalAbierto = caudalAbierto * 3600 * 24 * (_pressure / 101325) * (288.15 / _temperature) * (1 / constant)
+
+            ListView1.Items.Add(CStr(ControlHelper.PairTable(i, 0)))
+            ListView1.Items(ListView1.Items.Count - 1).SubItems().Add(CStr(Math.Round((caudalAbierto) / ControlHelper.CaudalGas(ComboBoxUnidades.SelectedIndex).Factor, 1)))
+
+        Next
+
+        ControlHelper.ShowScaledValue(TextBoxVs, ComboBoxVs, ControlHelper.Velocidad, velocitySound)
+        ControlHelper.ShowScaledValue(TextBoxV, ComboBoxV, ControlHelper.Velocidad, rateVolume)
+
+        ' ρv² comes out in Pa and is rounded to whole units.
+        TextBoxPV2.Text = CStr(Math.Round(molecularWeight * (rateVolume ^ 2), 0))
+
+    End Sub
+
+    Private Sub TextBoxZ_TextChanged(sender As Object, e As EventArgs) Handles TextBoxZ.TextChanged, TextBoxPV2.TextChanged
+        ControlHelper.ReadNumericInput(TextBoxZ, constant)
+    End Sub
+
+End Class

@@ -1,0 +1,360 @@
+Imports System.IO
+
+Partial Public Class SepRate
+    Inherits System.Windows.Forms.Form
+
+    Public Sub CargoArchivo(archivo As String)
+
+        ' FileMode.Open throws if the file does not exist and never creates one.
+        Dim fs_LeerArchivo As New FileStream(archivo, FileMode.Open)
+        Dim ob_LeerArchivo As New BinaryReader(fs_LeerArchivo)
+
+        'Parte 1 - Datos de la programación
+        Dim temp_LeerArchivo As String = ob_LeerArchivo.ReadString 'Lee el encabezado y guarda en una var temporal
+
+        ' A file whose first string differs is rejected before any field is read, so the form
+        ' keeps its current values.
+        If temp_LeerArchivo <> "Belvitia SepRate - Tipo 1" Then
+            MsgBox(ErrorStrings.GetOpenCase(), MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError())
+            ob_LeerArchivo.Close()
+            Exit Sub
+        End If
+
+        ' Every value after the header is read by position, one ReadDouble or ReadString per
+        ' field. Adding, removing or reordering any call here shifts every later field, so the
+        ' sequence must match the order the case is written in.
+        UnitConversionHelpers.ShowPlainOrZero(TextBoxSG, ob_LeerArchivo.ReadDouble())
+        UnitConversionHelpers.ShowPlainOrZero(TextBoxZ, ob_LeerArchivo.ReadDouble())
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxMug, ComboBoxMug, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, GasViscosity)
+        UnitConversionHelpers.ShowDensityOrZero(TextBoxRhol, ComboBoxRhol, ob_LeerArchivo.ReadDouble, Rhol)
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxMul, ComboBoxMul, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, Mul)
+        UnitConversionHelpers.ShowDensityOrZero(TextBoxRhoh, ComboBoxRhoh, ob_LeerArchivo.ReadDouble, HeavyLiquidDensity)
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, HeavyViscosity)
+
+        ' The separator type and internals choice are stored as Doubles and rounded by CInt. The
+        ' resulting index must be within the combo's item count, or setting SelectedIndex throws.
+        Me.ComboTipoSep.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, VesselDiameter)
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, Height)
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxHe, ComboBoxHe, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HeavyHeight)
+
+        ComboBoxME.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
+
+        UnitConversionHelpers.ShowPressureOrZero(TextBoxP, ComboBoxP, ob_LeerArchivo.ReadDouble, Pressure)
+
+        UnitConversionHelpers.ShowTemperatureOrZero(TextBoxT, ComboBoxT, ob_LeerArchivo.ReadDouble, Temperature)
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, NormalLiquidLevel)
+        ' The stored value is 60 times what the box shows, so 300 read shows 5.
+        UnitConversionHelpers.ShowPlainOrZero(TextBoxTauL, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, INLL)
+        UnitConversionHelpers.ShowPlainOrZero(TextBoxTauH, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
+
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HighLiquidLevel)
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, LowLiquidLevel)
+
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, InterfaceHighLevel)
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, ILLL)
+
+        'ME1H
+        UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS1.ME1D)
+        ' The box shows the stored k divided by 0.3048, so 0.03048 read shows 0.1. The same
+        ' scaling is applied to each internals dialog's k below.
+        UnitConversionHelpers.ShowPlainOrZero(FormaS1.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+
+        'ME2H
+        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.ME2H)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.ME2W)
+        UnitConversionHelpers.ShowPlainOrZero(FormaS2.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+
+
+        'ME3H
+        UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS3.ME3H)
+        UnitConversionHelpers.ShowPlainOrZero(FormaS3.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+
+        'ME4H
+        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.ME4L)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.ME4W)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.ME4X)
+        UnitConversionHelpers.ShowPlainOrZero(FormaS4.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+
+        'Copio los datos del criterio de Souders
+        UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxDd, ob_LeerArchivo.ReadDouble * 1000000)
+        ' The box shows the stored value times 100, so 0.8 read shows 80.
+        UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxVcoeff, ob_LeerArchivo.ReadDouble * 100)
+
+        ' The six label strings come last and in this order, with Tag before Fecha, which differs
+        ' from their declaration order.
+        Rotulo_Cliente = ob_LeerArchivo.ReadString
+        Rotulo_Ubicacion = ob_LeerArchivo.ReadString
+        Rotulo_Proyecto = ob_LeerArchivo.ReadString
+        Rotulo_Tag = ob_LeerArchivo.ReadString
+        Rotulo_Fecha = ob_LeerArchivo.ReadString
+        Rotulo_Autor = ob_LeerArchivo.ReadString
+
+        ' Closing the BinaryReader also closes the FileStream it wraps.
+        ob_LeerArchivo.Close()
+
+    End Sub
+
+
+    Private Sub ParseH(sender As Object, e As EventArgs)
+        UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.DatTd_Longitud, Height)
+    End Sub
+
+    Private Sub ParseHLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.ReadFactorInput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, HighLiquidLevel)
+    End Sub
+
+    Private Sub ParseLLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.ReadFactorInput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, LowLiquidLevel)
+    End Sub
+
+    Private Sub FormatHLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, HighLiquidLevel)
+    End Sub
+
+    Private Sub FormatLLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, LowLiquidLevel)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the same NormalLiquidLevel field into the second NLL box, so both boxes reflect one
+    ''' value.
+    ''' </summary>
+    Private Sub FormatNLL2(sender As Object, e As EventArgs)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxNLL2, ComboBoxNLL2, UnitConversionHelpers.DatTd_Longitud, NormalLiquidLevel)
+    End Sub
+
+    ''' <summary>
+    ''' Computes surge (HLL down to NLL) and holdup (NLL down to LLL) times in minutes for the light
+    ''' phase. For three-phase types it does the same for the heavy phase between the interface
+    ''' levels.
+    ''' </summary>
+    Private Sub ComputeSurgeHoldup(sender As Object, e As EventArgs)
+        If HighLiquidLevel <= 0 Then
+            UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolHll())
+            Exit Sub
+        End If
+        If LowLiquidLevel <= 0 Then
+            UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolLll())
+            Exit Sub
+        End If
+
+        ' Together with the positivity checks above, this enforces 0 < LLL < NLL < HLL, so both
+        ' level differences are positive. The first failing check exits and leaves the result
+        ' boxes with their previous values.
+        If (HighLiquidLevel <= NormalLiquidLevel) Then
+            UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorHllMenorNll())
+            Exit Sub
+        End If
+        If (NormalLiquidLevel <= LowLiquidLevel) Then
+            UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorNllMenorLll())
+            Exit Sub
+        End If
+        If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
+            If InterfaceHighLevel <= 0 Then
+                UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolIhll())
+                Exit Sub
+            End If
+            If ILLL <= 0 Then
+                UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolIlll())
+                Exit Sub
+            End If
+
+            ' The interface levels follow the same rule, 0 < ILLL < INLL < IHLL. Two-phase types
+            ' skip these checks.
+            If InterfaceHighLevel <= INLL Then
+                UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorIhllMenorInll())
+                Exit Sub
+            End If
+            If INLL <= ILLL Then
+                UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorInllMenorIlll())
+                Exit Sub
+            End If
+        End If
+
+        Dim longitud_mojada, Volumen_min As Double
+
+
+        ' This radius is used by the horizontal segment-area formulas below.
+        Dim ri As Double = VesselDiameter / 2
+
+
+        ' Branches are chosen by the displayed item text, and an item matching none of the four
+        ' leaves every result box unchanged. The two-phase branches write only the light-phase
+        ' boxes, so TextBoxSurgeH and TextBoxHoldupH keep whatever they last showed.
+        If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Then
+            longitud_mojada = VesselDiameter * (HighLiquidLevel - NormalLiquidLevel)
+            Volumen_min = VesselDiameter * (NormalLiquidLevel - LowLiquidLevel)
+            ' Each result is the quantity divided by the flow and by 60, rounded to one decimal: 3
+            ' / 0.01 / 60 = 5.0. A zero flow gives Infinity or NaN rather than an exception, since
+            ' every operand is a Double.
+            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+
+        ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
+            longitud_mojada = VesselDiameter * (HighLiquidLevel - NormalLiquidLevel)
+            Volumen_min = VesselDiameter * (NormalLiquidLevel - LowLiquidLevel)
+            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+
+            Dim longitud_mojadaH As Double = VesselDiameter * (InterfaceHighLevel - INLL)
+            Dim Volumen_minH As Double = VesselDiameter * (INLL - ILLL)
+            TextBoxSurgeH.Text = Math.Round(longitud_mojadaH / HeavyLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupH.Text = Math.Round(Volumen_minH / HeavyLiquidFlow / 60, 1)    'min 
+
+
+        ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F() Then
+
+            ' Circular-segment area for liquid depth h in a cylinder of radius ri is
+            ' ri²·acos((ri−h)/ri) − (ri−h)·√(2·ri·h − h²). With ri = 1, h = 1 gives π/2 ≈ 1.571
+            ' (half the circle) and h = 2 gives π (the full circle). A depth above VesselDiameter
+            ' makes Acos and Sqrt return NaN, which then reaches the result boxes.
+            Dim AreaHLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - HighLiquidLevel) / ri)) -
+                                        ((ri - HighLiquidLevel) * Math.Sqrt((2 * ri * HighLiquidLevel) - Math.Pow(HighLiquidLevel, 2)))
+            Dim AreaNLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - NormalLiquidLevel) / ri)) -
+                                        ((ri - NormalLiquidLevel) * Math.Sqrt((2 * ri * NormalLiquidLevel) - Math.Pow(NormalLiquidLevel, 2)))
+            Dim AreaLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - LowLiquidLevel) / ri)) -
+                                        ((ri - LowLiquidLevel) * Math.Sqrt((2 * ri * LowLiquidLevel) - Math.Pow(LowLiquidLevel, 2)))
+
+            longitud_mojada = HeavyHeight * (AreaHLL - AreaNLL)
+            Volumen_min = HeavyHeight * (AreaNLL - AreaLLL)
+            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+
+
+        ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
+            'calculo para la Fase Ligera
+            Dim AreaHLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - HighLiquidLevel) / ri)) -
+                                        ((ri - HighLiquidLevel) * Math.Sqrt((2 * ri * HighLiquidLevel) - Math.Pow(HighLiquidLevel, 2)))
+            Dim AreaNLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - NormalLiquidLevel) / ri)) -
+                                        ((ri - NormalLiquidLevel) * Math.Sqrt((2 * ri * NormalLiquidLevel) - Math.Pow(NormalLiquidLevel, 2)))
+            Dim AreaLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - LowLiquidLevel) / ri)) -
+                                        ((ri - LowLiquidLevel) * Math.Sqrt((2 * ri * LowLiquidLevel) - Math.Pow(LowLiquidLevel, 2)))
+
+            longitud_mojada = HeavyHeight * (AreaHLL - AreaNLL)
+            Volumen_min = HeavyHeight * (AreaNLL - AreaLLL)
+            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+
+            'calculo para la Fase Pesada
+
+            Dim AreaiHHL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - InterfaceHighLevel) / ri)) -
+                                         ((ri - InterfaceHighLevel) * Math.Sqrt((2 * ri * InterfaceHighLevel) - Math.Pow(InterfaceHighLevel, 2)))
+            Dim AreaiNLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - INLL) / ri)) -
+                                         ((ri - INLL) * Math.Sqrt((2 * ri * INLL) - Math.Pow(INLL, 2)))
+            Dim AreaiLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - ILLL) / ri)) -
+                                      ((ri - ILLL) * Math.Sqrt((2 * ri * ILLL) - Math.Pow(ILLL, 2)))
+
+            Dim longitud_mojadaH As Double = HeavyHeight * (AreaiHHL - AreaiNLL)
+            Dim Volumen_minH As Double = HeavyHeight * (AreaiNLL - AreaiLLL)
+            TextBoxSurgeH.Text = Math.Round(longitud_mojadaH / HeavyLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupH.Text = Math.Round(Volumen_minH / HeavyLiquidFlow / 60, 1)    'min 
+
+
+        End If
+
+    End Sub
+
+    Private Sub ShowAndCloseFirstDialog(sender As Object, e As EventArgs)
+        FormaS0.ShowDialog() 'forma modal
+        FormaS0.Close()
+    End Sub
+
+    Private Sub OpenSecondDialog(sender As Object, e As EventArgs)
+        AlgoritmoL.ShowDialog()
+    End Sub
+
+    Private Sub ConfirmMethodChange(sender As Object, e As EventArgs)
+
+        If ComboBoxMethod.SelectedItem = SepRateStrings.GetModoDiseno() Then
+            If MsgBox(SepRateStrings.GetStringArrancoAsist(), MsgBoxStyle.Question + MsgBoxStyle.YesNo, CommonStrings.GetMsgBoxQuestion()) = vbYes Then
+                FormaAsistente.ShowDialog() 'forma modal
+            Else
+                ' Resetting the selection raises the change event again, but because the rating
+                ' item is not the design item, the prompt is not shown a second time.
+                ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub OpenMethodDialog(sender As Object, e As EventArgs)
+        ' The dialog depends on both vessel orientation and internals. For vertical vessels,
+        ' horizontal internals open FormaS1 and vertical internals open FormaS2. For horizontal
+        ' vessels the pairing switches to FormaS4 and FormaS3. FormaS5 serves the no-internals
+        ' choice in both cases. CargoArchivo fills these same dialogs.
+        If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
+            If ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal() Then
+                FormaS1.ShowDialog() 'forma modal
+            ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntVertical() Then
+                FormaS2.ShowDialog() 'forma modal
+            ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntNinguno() Then
+                FormaS5.ShowDialog() 'forma modal
+            End If
+
+
+        ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
+            If ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal() Then
+                FormaS4.ShowDialog() 'forma modal
+            ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntVertical() Then
+                FormaS3.ShowDialog() 'forma modal
+            ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntNinguno() Then
+                FormaS5.ShowDialog() 'forma modal
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub FormatMuh(sender As Object, e As EventArgs)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, HeavyViscosity)
+    End Sub
+
+    Private Sub ParseMuh(sender As Object, e As EventArgs)
+        UnitConversionHelpers.ReadFactorInput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, HeavyViscosity)
+    End Sub
+
+    Private Sub ComputeZ(sender As Object, e As EventArgs)
+        ' Any non-positive pressure, temperature or specific gravity shows the message and puts 1
+        ' in the box instead of calling the correlation. The check reads the fields, not the text
+        ' boxes.
+        If (Pressure <= 0 Or Temperature <= 0 Or GasSpecificGravity <= 0) Then
+            UnitConversionHelpers.ShowErrorMessage(SepRateStrings.GetErrorAutoCompleteZ())
+            TextBoxZ.Text = 1
+        Else
+            ' Z is shown to two decimals.
+            TextBoxZ.Text = Math.Round(FlowCalculations.CalculateCompressibilityFactor(Pressure, Temperature, GasSpecificGravity), 2)
+        End If
+    End Sub
+
+    Private Sub FormatIHLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, InterfaceHighLevel)
+    End Sub
+
+    Private Sub FormatILLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ILLL)
+    End Sub
+
+    Private Sub ParseILLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.ReadFactorInput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ILLL)
+    End Sub
+
+    ''' <summary>
+    ''' The second INLL box shows the same INLL field as TextBoxINLL.
+    ''' </summary>
+    Private Sub FormatINLL2(sender As Object, e As EventArgs)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxINLL2, ComboBoxINLL2, UnitConversionHelpers.DatTd_Longitud, INLL)
+    End Sub
+
+    Private Sub ParseIHLL(sender As Object, e As EventArgs)
+        UnitConversionHelpers.ReadFactorInput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, InterfaceHighLevel)
+    End Sub
+End Class

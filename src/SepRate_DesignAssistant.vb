@@ -1,0 +1,181 @@
+Public Class SepRate_DesignAssistant
+    ''' <summary>
+    ''' Required flows entered in this dialog. They stay apart from Principal.Qg and Principal.Ql,
+    ''' which hold the rated values after each run of the main calculation.
+    ''' </summary>
+    Dim Qg As Double
+    Dim Ql As Double
+    Dim Qh As Double
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Clearing the list makes item indices start at 0, in step with LV_PositionCount.
+        ListViewMsgs.Items.Clear()
+        Principal.ListViewMsgs.Items.Clear()
+
+        'Inicio de cálculo adaptador
+        Principal.ListViewMsgs.Items.Add(SepRateStrings.GetMsgIniciando(), 0)
+
+        ' Only gas and light liquid must be positive. Qh may stay at zero.
+        If Qg <= 0 Or Ql <= 0 Then   'This line implements restrictions that fluids must be definded
+            ControlHelper.ClearStatus(SepRateDesignAssistantStrings.GetErrorDatos())
+            Principal.ComboBoxMethod.SelectedIndex = 0
+            Me.Close()
+            Return
+        End If
+        Principal.VerificacionDatos(False)
+        If Principal.SR_VariableVacia Then   'Se verifica si hay variables vacías (sin contar las de líquido pesado)
+            ControlHelper.ClearStatus(ErrorMessages.GetMissingData())
+            Principal.ListViewMsgs.Items.Add(SepRateStrings.GetMsgAlto(), 2)
+            Principal.TabControl1.SelectTab(2)
+            Principal.ComboBoxMethod.SelectedIndex = 0
+            Me.Close()
+            Return
+        End If
+
+        ' Index of the row being filled. It starts at 0 and moves only for pairs that pass the L/D
+        ' filter.
+        Dim LV_PositionCount As Integer
+        '
+        ' Hacer cálculos
+        '
+        For i = LBound(ControlHelper.FactorsA) To UBound(ControlHelper.FactorsA)
+            For j = LBound(ControlHelper.FactorsB) To UBound(ControlHelper.FactorsB)
+                ' FactorsA is a diameter in inches and FactorsB a height in feet, so times 12
+                ' gives a unitless L/D. Both bounds are inclusive: 24 in with 8 ft gives 96/24 = 4
+                ' and is kept, and 24 in with 12 ft gives exactly 6 and is also kept.
+                If ControlHelper.FactorsB(j) * 12 / ControlHelper.FactorsA(i) >= 3 And ControlHelper.FactorsB(j) * 12 / ControlHelper.FactorsA(i) <= 6 Then
+                    ' Añadir columnas D, L y L/D a la tabla
+                    ListViewMsgs.Items.Add(CStr(ControlHelper.FactorsA(i)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(ControlHelper.FactorsB(j)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(ControlHelper.FactorsB(j) * 12 / ControlHelper.FactorsA(i), 1)))
+
+                    'Calcular o actualizar datos en la ventana principal
+                    If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
+                        Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
+                        'Actualizar Di
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.Di)
+                        'Actualziar H
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.H)
+                        'Actualizar NLL
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.H * 0.3, Principal.NLL)
+                        'Actualizar INLL
+                        If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then _
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.H * 0.15, Principal.INLL)
+                    Else
+                        'Actualizar Di
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.Di)
+                        'Actualziar H
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.H)
+                        'Actualizar He
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048 - 0.3048, Principal.He)
+                        'Actualizar NLL
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.Di * 0.5, Principal.NLL)
+                        'Actualizar INLL
+                        If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then _
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.Di * 0.25, Principal.INLL)
+                    End If
+                    ' This must run after D, H and the levels are written to the main window and
+                    ' before the percentages, which read its results.
+                    Principal.ButtonGo_Click(sender, e)
+
+                    'Calcular % de carga líquida y Gas
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(Principal.Qg / Qg * 100, 0)))
+                    ' Rated over required flow, as a percent. For example, 150 rated against 100
+                    ' required shows 150. Qg and Ql are above zero here because of the check at
+                    ' the top, so the divisors are not zero.
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round((Principal.Ql + Principal.Qh) / (Ql + Qh) * 100, 0)))
+
+                    ' Columns are D, L, L/D, gas %, liquid %. The row gets "OK" only when both
+                    ' loads are strictly above 100.
+                    If ListViewMsgs.Items(LV_PositionCount).SubItems(3).Text > 100 And ListViewMsgs.Items(LV_PositionCount).SubItems(4).Text > 100 Then _
+                        ListViewMsgs.Items(LV_PositionCount).SubItems.Add("OK")
+
+                    LV_PositionCount = LV_PositionCount + 1
+                End If
+            Next j
+        Next i
+
+        'Calculo de adaptador terminado
+        Principal.ListViewMsgs.Items.Add(SepRateDesignAssistantStrings.GetStringIterOk(), 0)
+    End Sub
+
+    Private Sub TextBoxQg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxQg.TextChanged
+        ControlHelper.ReadFactorInput(TextBoxQg, ComboBoxQg, ControlHelper.strUnidadesQgas, Qg)
+    End Sub
+
+    Private Sub ComboBoxQg_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxQg.SelectedIndexChanged
+        ControlHelper.WriteScaledOutput(TextBoxQg, ComboBoxQg, ControlHelper.strUnidadesQgas, Qg)
+    End Sub
+
+    Private Sub TextBoxQl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxQl.TextChanged
+        ControlHelper.ReadFactorInput(TextBoxQl, ComboBoxQl, ControlHelper.strUnidadesQLiquid, Ql)
+    End Sub
+
+    Private Sub ComboBoxQl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxQl.SelectedIndexChanged
+        ControlHelper.WriteScaledOutput(TextBoxQl, ComboBoxQl, ControlHelper.strUnidadesQLiquid, Ql)
+    End Sub
+
+    Private Sub TextBoxQh_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxQh.TextChanged
+        ControlHelper.ReadFactorInput(TextBoxQh, ComboBoxQh, ControlHelper.strUnidadesQLiquid, Qh)
+    End Sub
+
+    Private Sub ComboBoxQh_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxQh.SelectedIndexChanged
+        ControlHelper.WriteScaledOutput(TextBoxQh, ComboBoxQh, ControlHelper.strUnidadesQLiquid, Qh)
+    End Sub
+
+    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
+        ' AndAlso means the question is asked only when exactly one row is selected, and
+        ' ListViewMsgs_SetVariables depends on that.
+        If ListViewMsgs.SelectedItems.Count = 1 AndAlso ControlHelper.ConfirmYesNo(SepRateDesignAssistantStrings.GetPregPasarDatosSepRate()) = vbYes Then
+            ListViewMsgs_SetVariables()
+            ControlHelper.ShowInfoMessage(SepRateDesignAssistantStrings.GetStringNiveles())
+        End If
+
+        ' With no flows entered the main calculation is skipped. Otherwise it runs again, whether
+        ' or not a size was applied.
+        If Qg = 0 And Ql = 0 Then
+            Me.Hide()
+            Principal.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
+        Else
+            Principal.ButtonGo_Click(sender, e)
+            Me.Hide()
+            Principal.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads D in inches and L in feet back from the selected row's text. Vertical vessels set NLL
+    ''' to 30% and INLL to 15% of H: 10 ft is 3.048 m, giving NLL 0.9144 m. Horizontal vessels set
+    ''' NLL to 50% and INLL to 25% of D.
+    ''' </summary>
+    Private Sub ListViewMsgs_SetVariables()
+        'Actualizar Di
+        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, Principal.Di)
+        'Actualziar H
+        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, Principal.H)
+        Select Case Principal.ComboTipoSep.SelectedItem
+            Case SepRateStrings.GetTipoVert2F()
+                'Actualizar NLL
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NLL)
+            Case SepRateStrings.GetTipoVert3F()
+                'Actualizar NLL
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NLL)
+                'Actualizar INLL
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, Principal.INLL)
+            Case SepRateStrings.GetTipoHor2F()
+                'Actualizar NLL
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NLL)
+            Case SepRateStrings.GetTipoHor3F()
+                'Actualizar NLL
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NLL)
+                'Actualizar INLL
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.25, Principal.INLL)
+        End Select
+    End Sub
+
+    Private Sub PanelHeavy_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PanelHeavy.EnabledChanged
+        ' Clearing the box raises TextBoxQh_TextChanged, so Qh is read again from the empty text.
+        If PanelHeavy.Enabled = False Then TextBoxQh.Text = ""
+    End Sub
+End Class

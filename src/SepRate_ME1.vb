@@ -1,0 +1,50 @@
+Public Class SepRate_ME1
+
+
+    Public Diameter As Double
+    Public Length As Double
+    Public Area As Double
+    Public StoredValue As Double
+    Private Sub Labelk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Labelk.Click
+
+        Form_Material_Browser.ShowDialog()
+
+        ' Only a single selected material is used; closing the browser with no selection leaves
+        ' the roughness unchanged.
+        If Form_Material_Browser.ListView.SelectedItems.Count = 1 Then
+            ' The material list gives roughness in feet, so 0.3048 converts it to metres, e.g.
+            ' 0.00015 ft becomes 0.00004572 m.
+            Call ControlHelper.ShowScaledOrZero(TextBoxk, ComboBoxk, k_Unit_Length, _
+                                                       Form_Material_Browser.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
+        End If
+    End Sub
+
+    Private Sub TextBoxk_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
+        Call ControlHelper.SyncFactorField(TextBoxk, ComboBoxk, sender, k_Unit_Length, Length)
+    End Sub
+
+    Private Sub TextBoxD_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxD.TextChanged
+        Call ControlHelper.ReadFactorInput(TextBoxD, ComboBoxD, D_Unit_Length, Diameter)
+        ' A zero diameter blanks the area instead of showing zero.
+        If Diameter = 0 Then
+            TextBoxA.Text = ""
+        Else
+            ' Circle area from diameter, e.g. 0.1 gives about 0.007854.
+            Area = Math.PI / 4 * (Diameter ^ 2)
+            Call ControlHelper.ShowScaledValue(TextBoxA, ComboBoxA, A_Unit_Area, Area)
+
+        End If
+    End Sub
+
+    Private Sub ComboBoxD_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxD.SelectedIndexChanged
+        Call ControlHelper.WriteScaledOutput(TextBoxD, ComboBoxD, D_Unit_Length, Diameter)
+    End Sub
+
+    Private Sub ComboBoxA_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxA.SelectedIndexChanged
+        Call ControlHelper.WriteScaledOutput(TextBoxA, ComboBoxA, A_Unit_Area, Area)
+    End Sub
+
+    Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,21 @@
+Partial Class _Root
+    Inherits MetroFramework.Forms.MetroForm
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form spécifique à Metro Framework
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso _components IsNot Nothing Then
+            _components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private _components As System.ComponentModel.IContainer
+
+End Class
