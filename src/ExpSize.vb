@@ -142,7 +142,7 @@ ShowResult:
     Private Sub LabelVolPip_Click(sender As Object, e As EventArgs) Handles LabelVolPip.Click
 
         ExpDialogPipe.ShowDialog()
-        ControlHelper.ShowScaledOrZero(Me.TextBoxVolPip, ComboBoxVolPip, ControlHelper.tablaVolumen, ExpDialogPipe.V, volumeDisplacedPipe)
+        ControlHelper.ShowScaledOrZero(Me.TextBoxVolPip, ComboBoxVolPip, ControlHelper.tablaVolumen, ExpDialogPipe.TotalVolume, volumeDisplacedPipe)
         ' Disposing the default instance makes the next click open a fresh dialog.
         ExpDialogPipe.Dispose()
     End Sub

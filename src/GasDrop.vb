@@ -444,7 +444,7 @@ Public Class GasDrop
         DiCal.ShowDialog()
         ' The diameter is taken only when the calculator dialog produced one.
         If DiCal.TextBoxDi.Text <> "" Then
-            ControlHelper.ShowScaledOrZero(TextBoxD, ComboBoxD, ControlHelper.Diametro, DiCal.Di, D)
+            ControlHelper.ShowScaledOrZero(TextBoxD, ComboBoxD, ControlHelper.Diametro, DiCal.InnerDiameter, D)
             DiCal.Dispose()
         End If
     End Sub
@@ -499,7 +499,7 @@ Public Class GasDrop
 
     Private Sub LabelLacc2_Click(sender As System.Object, e As System.EventArgs) Handles LabelLacc2.Click
         LeDCal.ShowDialog()
-        Lacc = LeDCal.LeD
+        Lacc = LeDCal.TotalValue
         ' Setting the text fires TextBoxLacc_TextChanged, which reads the rounded value back into
         ' Lacc.
         TextBoxLacc.Text = Math.Round(Lacc, 2)

@@ -6,8 +6,8 @@ Public Class HeaderRate
 
     Private Sub HeaderRate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        If AppHost.GetForms().GetLineas().IsMdiContainer = True Then
-            MdiParent = AppHost.GetForms().GetLineas()
+        If My.Forms.MainForm.IsMdiContainer = True Then
+            MdiParent = My.Forms.MainForm
             ShowInTaskbar = False
         Else
             ShowInTaskbar = True

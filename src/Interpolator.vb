@@ -17,8 +17,8 @@ Public Class Interpolator
     Private Sub Interpolator_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' When the main form hosts MDI children, this window opens inside it and is kept off the
         ' taskbar.
-        If CType(AppHost.GetForms().GetMainForm(), Form).IsMdiContainer Then
-            Me.MdiParent = CType(AppHost.GetForms().GetMainForm(), Form)
+        If CType(My.Forms.MainForm, Form).IsMdiContainer Then
+            Me.MdiParent = CType(My.Forms.MainForm, Form)
             Me.ShowInTaskbar = False
         Else
             Me.ShowInTaskbar = True

@@ -570,7 +570,7 @@ Public Class LiqDrop
   Private Sub Labelk2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Labelk2.Click
 
     My.Forms.LiqDropKval.ShowDialog()
-    TextBoxkDbl = My.Forms.LiqDropKval.TextBoxkDbl
+    TextBoxkDbl = My.Forms.LiqDropKval.Total
     TextBoxk.Text = Math.Round(TextBoxkDbl, 2)
     My.Forms.LiqDropKval.Dispose()
 
@@ -621,7 +621,7 @@ Public Class LiqDrop
     My.Forms.DiaCalcsForm.ShowDialog()
 
     If Not My.Forms.DiaCalcsForm.TextBoxDi.Text = "" Then
-      UnitConversionHelpers.ShowScaledOrZero(TextBoxD, ComboBoxD, UnitConversionHelpers.DiametroArray, My.Forms.DiaCalcsForm.Di, TextBoxDDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxD, ComboBoxD, UnitConversionHelpers.DiametroArray, My.Forms.DiaCalcsForm.InnerDiameter, TextBoxDDbl)
       My.Forms.DiaCalcsForm.Dispose()
     End If
 

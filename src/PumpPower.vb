@@ -10,8 +10,8 @@ Public Class PumpPower
 
         ' Inside an MDI main form, the window stays out of the taskbar; otherwise it gets its own
         ' entry.
-        If CType(AppHost.GetInstance().GetMainForm(), Form).IsMdiContainer = True Then
-            Me.MdiParent = CType(AppHost.GetInstance().GetMainForm(), Form)
+        If CType(My.Forms.MainForm, Form).IsMdiContainer = True Then
+            Me.MdiParent = CType(My.Forms.MainForm, Form)
             Me.ShowInTaskbar = False
         Else
             Me.ShowInTaskbar = True

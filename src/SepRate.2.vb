@@ -92,17 +92,17 @@ Partial Public Class SepRate
                     ' Rhog, because a negative base raised to ^ 0.5 gives NaN. Rhog = 0 gives
                     ' Infinity. Example: k = 0.1 m/s, Rhol = 800 and Rhog = 7.55 give about 1.02
                     ' m/s.
-                    vBD_1.Vmax = vBD_1.ME1k * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    vBD_1.StoredValue = vBD_1.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
                     ' 24 * 3600 turns a per-second flow into a per-day flow, and AlfaG turns
                     ' actual volume into standard volume. Example: 1.02 m/s over 0.5 m² with AlfaG
                     ' = 9.48 is about 420,000 standard m³/day.
-                    GasFlow = vBD_1.Vmax * vBD_1.ME1A * 24 * 3600 * AlfaG
+                    GasFlow = vBD_1.StoredValue * vBD_1.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    vBD_2.Vmax = vBD_2.ME2k * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = vBD_2.Vmax * vBD_2.ME2A * 24 * 3600 * AlfaG
+                    vBD_2.ScratchValue = vBD_2.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = vBD_2.ScratchValue * vBD_2.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
@@ -126,14 +126,14 @@ Partial Public Class SepRate
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    vBD_3.Vmax = vBD_3.ME3k * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = vBD_3.Vmax * vBD_3.ME3A * 24 * 3600 * AlfaG
+                    vBD_3.Reserve = vBD_3.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = vBD_3.Reserve * vBD_3.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntHorizontal()
 
-                    vBD_4.Vmax = vBD_4.ME4k * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = vBD_4.Vmax * vBD_4.ME4A * 24 * 3600 * AlfaG
+                    vBD_4.SpareValue = vBD_4.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = vBD_4.SpareValue * vBD_4.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
@@ -220,17 +220,17 @@ Partial Public Class SepRate
         Call UnitConversionHelpers.ReadFactorInput(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, VesselDiameter)
 
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_1.TextBoxD, vBD_1.ComboBoxD, UnitConversionHelpers.DiameterUnits, VesselDiameter, vBD_1.ME1D)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_1.TextBoxD, vBD_1.ComboBoxD, UnitConversionHelpers.DiameterUnits, VesselDiameter, vBD_1.Diameter)
             ' This default scales with the vessel diameter, so D = 1.2 gives 0.72.
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_2.TextBoxH, vBD_2.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.6, vBD_2.ME2H)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_2.TextBoxW, vBD_2.ComboBoxW, UnitConversionHelpers.DiameterUnits, VesselDiameter, vBD_2.ME2W)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_2.TextBoxH, vBD_2.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.6, vBD_2.Height)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_2.TextBoxW, vBD_2.ComboBoxW, UnitConversionHelpers.DiameterUnits, VesselDiameter, vBD_2.Width)
         Else
             ' This is the gas height above NLL less a fixed 0.1524 (the literal is 0.1524 up to
             ' floating-point rounding). Example: D = 1.5 and NLL = 0.6 give 0.7476.
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_3.TextBoxH, vBD_3.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter - NormalLiquidLevel - 0.15239999999999998, vBD_3.ME3H)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxX, vBD_4.ComboBoxX, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.25, vBD_4.ME4X)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxW, vBD_4.ComboBoxW, UnitConversionHelpers.DiameterUnits, vBD_4.ME4WA * 0.5, vBD_4.ME4WA)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxL, vBD_4.ComboBoxL, UnitConversionHelpers.DiameterUnits, vBD_4.ME4WA * 0.5, vBD_4.ME4L)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_3.TextBoxH, vBD_3.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter - NormalLiquidLevel - 0.15239999999999998, vBD_3.Height)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxX, vBD_4.ComboBoxX, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.25, vBD_4.Sagitta)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxW, vBD_4.ComboBoxW, UnitConversionHelpers.DiameterUnits, vBD_4.Chord * 0.5, vBD_4.Chord)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxL, vBD_4.ComboBoxL, UnitConversionHelpers.DiameterUnits, vBD_4.Chord * 0.5, vBD_4.Length)
         End If
     End Sub
 
@@ -429,17 +429,17 @@ Partial Public Class SepRate
             binWriter.Write(LowLiquidLevel)
             binWriter.Write(InterfaceHighLevel)
             binWriter.Write(ILLL)
-            binWriter.Write(vBD_1.ME1D)
-            binWriter.Write(vBD_1.ME1k)
-            binWriter.Write(vBD_2.ME2H)
-            binWriter.Write(vBD_2.ME2W)
-            binWriter.Write(vBD_2.ME2k)
-            binWriter.Write(vBD_3.ME3H)
-            binWriter.Write(vBD_3.ME3k)
-            binWriter.Write(vBD_4.ME4L)
-            binWriter.Write(vBD_4.ME4W)
-            binWriter.Write(vBD_4.ME4X)
-            binWriter.Write(vBD_4.ME4k)
+            binWriter.Write(vBD_1.Diameter)
+            binWriter.Write(vBD_1.Length)
+            binWriter.Write(vBD_2.Height)
+            binWriter.Write(vBD_2.Width)
+            binWriter.Write(vBD_2.Depth)
+            binWriter.Write(vBD_3.Height)
+            binWriter.Write(vBD_3.Length)
+            binWriter.Write(vBD_4.Length)
+            binWriter.Write(vBD_4.Width)
+            binWriter.Write(vBD_4.Sagitta)
+            binWriter.Write(vBD_4.Depth)
             binWriter.Write(vBD_5.Dd)
             binWriter.Write(vBD_5.Vtcoeff)
             ' BinaryWriter.Write(String) throws ArgumentNullException on Nothing, so every Rotulo_

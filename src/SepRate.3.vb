@@ -63,25 +63,25 @@ Partial Public Class SepRate
         UnitConversionHelpers.ShowScaledOrZero(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, ILLL)
 
         'ME1H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS1.ME1D)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS1.Diameter)
         ' The box shows the stored k divided by 0.3048, so 0.03048 read shows 0.1. The same
         ' scaling is applied to each internals dialog's k below.
         UnitConversionHelpers.ShowPlainOrZero(FormaS1.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
 
         'ME2H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.ME2H)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.ME2W)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Height)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Width)
         UnitConversionHelpers.ShowPlainOrZero(FormaS2.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
 
 
         'ME3H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS3.ME3H)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS3.Height)
         UnitConversionHelpers.ShowPlainOrZero(FormaS3.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
 
         'ME4H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.ME4L)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.ME4W)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.ME4X)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Length)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Width)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Sagitta)
         UnitConversionHelpers.ShowPlainOrZero(FormaS4.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
 
         'Copio los datos del criterio de Souders

@@ -1,6 +1,6 @@
 Public Class SepRate_DesignAssistant
     ''' <summary>
-    ''' Required flows entered in this dialog. They stay apart from Principal.Qg and Principal.Ql,
+    ''' Required flows entered in this dialog. They stay apart from Principal.GasFlow and Principal.LightLiquidFlow,
     ''' which hold the rated values after each run of the main calculation.
     ''' </summary>
     Dim Qg As Double
@@ -53,37 +53,37 @@ Public Class SepRate_DesignAssistant
                     If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
                         Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.Di)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.H)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.Height)
                         'Actualizar NLL
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.H * 0.3, Principal.NLL)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.Height * 0.3, Principal.NormalLiquidLevel)
                         'Actualizar INLL
                         If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then _
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.H * 0.15, Principal.INLL)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.Height * 0.15, Principal.INLL)
                     Else
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.Di)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.H)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.Height)
                         'Actualizar He
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048 - 0.3048, Principal.He)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048 - 0.3048, Principal.HeavyHeight)
                         'Actualizar NLL
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.Di * 0.5, Principal.NLL)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.VesselDiameter * 0.5, Principal.NormalLiquidLevel)
                         'Actualizar INLL
                         If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then _
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.Di * 0.25, Principal.INLL)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.VesselDiameter * 0.25, Principal.INLL)
                     End If
                     ' This must run after D, H and the levels are written to the main window and
                     ' before the percentages, which read its results.
                     Principal.ButtonGo_Click(sender, e)
 
                     'Calcular % de carga líquida y Gas
-                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(Principal.Qg / Qg * 100, 0)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(Principal.GasFlow / Qg * 100, 0)))
                     ' Rated over required flow, as a percent. For example, 150 rated against 100
                     ' required shows 150. Qg and Ql are above zero here because of the check at
                     ' the top, so the divisors are not zero.
-                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round((Principal.Ql + Principal.Qh) / (Ql + Qh) * 100, 0)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round((Principal.LightLiquidFlow + Principal.HeavyLiquidFlow) / (Ql + Qh) * 100, 0)))
 
                     ' Columns are D, L, L/D, gas %, liquid %. The row gets "OK" only when both
                     ' loads are strictly above 100.
@@ -151,24 +151,24 @@ Public Class SepRate_DesignAssistant
     ''' </summary>
     Private Sub ListViewMsgs_SetVariables()
         'Actualizar Di
-        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, Principal.Di)
+        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, Principal.VesselDiameter)
         'Actualziar H
-        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, Principal.H)
+        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, Principal.Height)
         Select Case Principal.ComboTipoSep.SelectedItem
             Case SepRateStrings.GetTipoVert2F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NLL)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
             Case SepRateStrings.GetTipoVert3F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NLL)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
                 'Actualizar INLL
                 ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, Principal.INLL)
             Case SepRateStrings.GetTipoHor2F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NLL)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
             Case SepRateStrings.GetTipoHor3F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NLL)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
                 'Actualizar INLL
                 ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.25, Principal.INLL)
         End Select

@@ -134,30 +134,30 @@ Public Class SepRate_HYSYS
 
                 ' Gas specific gravity relative to air, whose molar mass is 28.97: a vapour
                 ' molecular weight of 20.28 gives 0.700.
-                AppHost.Forms.ReadDataForm.TextBoxSG.Text = Math.Round(fluid.VapourPhase.MolecularWeightValue / 28.97, 3)
+                My.Forms.SepRate.TextBoxSG.Text = Math.Round(fluid.VapourPhase.MolecularWeightValue / 28.97, 3)
 
-                AppHost.Forms.ReadDataForm.TextBoxZ.Text = Math.Round(fluid.VapourPhase.CompressibilityValue, 3)
+                My.Forms.SepRate.TextBoxZ.Text = Math.Round(fluid.VapourPhase.CompressibilityValue, 3)
 
-                UnitConversionHelpers.ShowScaledValue(AppHost.Forms.ReadDataForm.TextBoxMug, AppHost.Forms.ReadDataForm.ComboBoxMug, UnitConversionHelpers.ViscosityUnits, fluid.VapourPhase.ViscosityValue / 100)
+                UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMug, My.Forms.SepRate.ComboBoxMug, UnitConversionHelpers.ViscosityUnits, fluid.VapourPhase.ViscosityValue / 100)
 
-                UnitConversionHelpers.ShowDensityValue(AppHost.Forms.ReadDataForm.TextBoxRhol, AppHost.Forms.ReadDataForm.ComboBoxRhol, fluid.LightLiquidPhase.MassDensityValue)
+                UnitConversionHelpers.ShowDensityValue(My.Forms.SepRate.TextBoxRhol, My.Forms.SepRate.ComboBoxRhol, fluid.LightLiquidPhase.MassDensityValue)
 
-                UnitConversionHelpers.ShowScaledValue(AppHost.Forms.ReadDataForm.TextBoxMul, AppHost.Forms.ReadDataForm.ComboBoxMul, UnitConversionHelpers.ViscosityUnits, fluid.LightLiquidPhase.ViscosityValue / 100)
+                UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMul, My.Forms.SepRate.ComboBoxMul, UnitConversionHelpers.ViscosityUnits, fluid.LightLiquidPhase.ViscosityValue / 100)
 
 
                 ' Heavy-liquid properties are copied only for the vertical and horizontal
                 ' three-phase separator types.
-                If AppHost.Forms.ReadDataForm.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Or AppHost.Forms.ReadDataForm.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
-                    UnitConversionHelpers.ShowDensityValue(AppHost.Forms.ReadDataForm.TextBoxRhoh, AppHost.Forms.ReadDataForm.ComboBoxRhoh, fluid.HeavyLiquidPhase.MassDensityValue)
+                If My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Or My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
+                    UnitConversionHelpers.ShowDensityValue(My.Forms.SepRate.TextBoxRhoh, My.Forms.SepRate.ComboBoxRhoh, fluid.HeavyLiquidPhase.MassDensityValue)
 
-                    UnitConversionHelpers.ShowScaledValue(AppHost.Forms.ReadDataForm.TextBoxMuh, AppHost.Forms.ReadDataForm.ComboBoxMuh, UnitConversionHelpers.ViscosityUnits, fluid.HeavyLiquidPhase.ViscosityValue / 100)
+                    UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMuh, My.Forms.SepRate.ComboBoxMuh, UnitConversionHelpers.ViscosityUnits, fluid.HeavyLiquidPhase.ViscosityValue / 100)
                 End If
 
                 ' Adding 273.15 turns the stream temperature from Celsius into Kelvin before it is
                 ' shown in the chosen unit.
-                UnitConversionHelpers.ShowTemperatureValue(AppHost.Forms.ReadDataForm.TextBoxT, AppHost.Forms.ReadDataForm.ComboBoxT, Stream.TemperatureValue + 273.15)
+                UnitConversionHelpers.ShowTemperatureValue(My.Forms.SepRate.TextBoxT, My.Forms.SepRate.ComboBoxT, Stream.TemperatureValue + 273.15)
                 ' Multiplying by 1000 turns kPa into Pa.
-                UnitConversionHelpers.ShowPressureValue(AppHost.Forms.ReadDataForm.TextBoxP, AppHost.Forms.ReadDataForm.ComboBoxP, Stream.PressureValue * 1000)
+                UnitConversionHelpers.ShowPressureValue(My.Forms.SepRate.TextBoxP, My.Forms.SepRate.ComboBoxP, Stream.PressureValue * 1000)
 
             End If
 

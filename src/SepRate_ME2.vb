@@ -87,11 +87,11 @@ Public Class SepRate_ME2
 
     Private Sub Labelk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Labelk.Click
         ' ShowDialog blocks, so the selection is read only after the list closes.
-        AppHost.Forms().SelectionDialog().ShowDialog()
-        If (AppHost.Forms().SelectionDialog().ListView.SelectedItems.Count = 1) Then
+        My.Forms.SepRate_MEV.ShowDialog()
+        If (My.Forms.SepRate_MEV.ListView.SelectedItems.Count = 1) Then
             ' Needs exactly one selected row with a numeric second column, or CDbl throws; the
             ' value is scaled by 0.3048 before it is stored.
-            Call UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.m_k, CDbl(AppHost.Forms().SelectionDialog().ListView.SelectedItems(0).SubItems(1).Text) * 0.3048, Depth)
+            Call UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.m_k, CDbl(My.Forms.SepRate_MEV.ListView.SelectedItems(0).SubItems(1).Text) * 0.3048, Depth)
         End If
 
     End Sub

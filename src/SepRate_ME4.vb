@@ -25,7 +25,7 @@ Public Class SepRate_ME4
 
         ' Chord needs both sagitta and vessel diameter; if either is zero, the chord box is left
         ' blank.
-        If (Sagitta = 0) Or (Separateur.Di = 0) Then
+        If (Sagitta = 0) Or (Separateur.VesselDiameter = 0) Then
             TextBoxWA.Text = ""
             Exit Sub
         Else
@@ -33,8 +33,8 @@ Public Class SepRate_ME4
             ' chord is 2R·sin(Phi) = Di·sin(Phi). For example, Di = 2 and Sagitta = 0.5 give Phi =
             ' 60° and Chord ≈ 1.732. A Sagitta above Di pushes the Acos argument below -1, which
             ' gives NaN.
-            Phi = Math.Acos(((Separateur.Di / 2) - Sagitta) / (Separateur.Di / 2))
-            Chord = Math.Sin(Phi) * Separateur.Di
+            Phi = Math.Acos(((Separateur.VesselDiameter / 2) - Sagitta) / (Separateur.VesselDiameter / 2))
+            Chord = Math.Sin(Phi) * Separateur.VesselDiameter
             UnitConversionHelpers.ShowScaledValue(TextBoxWA, ComboBoxWA, UnitConversionHelpers.LengthUnits, Chord)
         End If
     End Sub

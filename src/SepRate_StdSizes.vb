@@ -17,8 +17,8 @@ Public Class SepRate_StdSizes
         ListBoxH.Items.Add(UnitConversionHelpers.FactorsB(I))
       Next I
 
-      If AppHost.GetForms().GetMainForm().ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
-         AppHost.GetForms().GetMainForm().ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
+      If My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
+         My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
         Label2.Text = StdSizesStrings.GetH()
         Label3.Text = StdSizesStrings.GetHd()
       Else
@@ -49,58 +49,58 @@ Public Class SepRate_StdSizes
 
       ' The diameter is converted from inches to metres (0.0254) and the height from feet to
       ' metres (0.3048) before being written.
-      Call UnitConversionHelpers.ShowScaledOrZero(AppHost.GetForms().GetMainForm().TextBoxDi,
-                           AppHost.GetForms().GetMainForm().ComboBoxDi,
+      Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxDi,
+                           My.Forms.SepRate.ComboBoxDi,
                            UnitConversionHelpers.DiameterUnits,
                            ListBoxD.SelectedItem * 0.0254,
-                           AppHost.GetForms().GetMainForm().Di)
+                           My.Forms.SepRate.VesselDiameter)
 
-      Call UnitConversionHelpers.ShowScaledOrZero(AppHost.GetForms().GetMainForm().TextBoxH,
-                           AppHost.GetForms().GetMainForm().ComboBoxH,
+      Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxH,
+                           My.Forms.SepRate.ComboBoxH,
                            UnitConversionHelpers.LengthUnits,
                            ListBoxH.SelectedItem * 0.3048,
-                           AppHost.GetForms().GetMainForm().H)
+                           My.Forms.SepRate.Height)
 
       ' The levels below are taken from the main form's H and Di, so they must stay after the two
       ' calls above that are given those fields.
-      If AppHost.GetForms().GetMainForm().ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
-         AppHost.GetForms().GetMainForm().ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
+      If My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
+         My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
 
         ' For vertical vessels the normal level is 30% of the height and the interface level 15%.
-        Call UnitConversionHelpers.ShowScaledOrZero(AppHost.GetForms().GetMainForm().TextBoxNLL,
-                             AppHost.GetForms().GetMainForm().ComboBoxNLL,
+        Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxNLL,
+                             My.Forms.SepRate.ComboBoxNLL,
                              UnitConversionHelpers.LengthUnits,
-                             AppHost.GetForms().GetMainForm().H * 0.3,
-                             AppHost.GetForms().GetMainForm().NLL)
+                             My.Forms.SepRate.Height * 0.3,
+                             My.Forms.SepRate.NormalLiquidLevel)
 
         ' The interface level is written only when the heavy-phase panel is enabled.
-        If AppHost.GetForms().GetMainForm().PanelHeavyProps.Enabled = True Then
-          Call UnitConversionHelpers.ShowScaledOrZero(AppHost.GetForms().GetMainForm().TextBoxINLL,
-                               AppHost.GetForms().GetMainForm().ComboBoxINLL,
+        If My.Forms.SepRate.PanelHeavyProps.Enabled = True Then
+          Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxINLL,
+                               My.Forms.SepRate.ComboBoxINLL,
                                UnitConversionHelpers.LengthUnits,
-                               AppHost.GetForms().GetMainForm().H * 0.15,
-                               AppHost.GetForms().GetMainForm().INLL)
+                               My.Forms.SepRate.Height * 0.15,
+                               My.Forms.SepRate.INLL)
         End If
       Else
         ' For horizontal vessels He is the length minus half the diameter, and the levels are half
         ' and a quarter of the diameter; Di 1.2 gives NLL 0.6 and INLL 0.3.
-        Call UnitConversionHelpers.ShowScaledOrZero(AppHost.GetForms().GetMainForm().TextBoxHe,
-                             AppHost.GetForms().GetMainForm().ComboBoxHe,
+        Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxHe,
+                             My.Forms.SepRate.ComboBoxHe,
                              UnitConversionHelpers.LengthUnits,
-                             AppHost.GetForms().GetMainForm().H - ((AppHost.GetForms().GetMainForm().Di / 2)),
-                             AppHost.GetForms().GetMainForm().He)
+                             My.Forms.SepRate.Height - ((My.Forms.SepRate.VesselDiameter / 2)),
+                             My.Forms.SepRate.HeavyHeight)
 
-        Call UnitConversionHelpers.ShowScaledOrZero(AppHost.GetForms().GetMainForm().TextBoxNLL,
-                             AppHost.GetForms().GetMainForm().ComboBoxNLL,
+        Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxNLL,
+                             My.Forms.SepRate.ComboBoxNLL,
                              UnitConversionHelpers.LengthUnits,
-                             AppHost.GetForms().GetMainForm().Di * 0.5,
-                             AppHost.GetForms().GetMainForm().NLL)
-        If AppHost.GetForms().GetMainForm().PanelHeavyProps.Enabled = True Then
-          Call UnitConversionHelpers.ShowScaledOrZero(AppHost.GetForms().GetMainForm().TextBoxINLL,
-                               AppHost.GetForms().GetMainForm().ComboBoxINLL,
+                             My.Forms.SepRate.VesselDiameter * 0.5,
+                             My.Forms.SepRate.NormalLiquidLevel)
+        If My.Forms.SepRate.PanelHeavyProps.Enabled = True Then
+          Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxINLL,
+                               My.Forms.SepRate.ComboBoxINLL,
                                UnitConversionHelpers.LengthUnits,
-                               AppHost.GetForms().GetMainForm().Di * 0.25,
-                               AppHost.GetForms().GetMainForm().INLL)
+                               My.Forms.SepRate.VesselDiameter * 0.25,
+                               My.Forms.SepRate.INLL)
         End If
       End If
       Me.Close()

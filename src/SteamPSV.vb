@@ -176,8 +176,8 @@ Public Class SteamPSV
         ' 0.00064516 converts square inches to m², so Orf_Area is in square inches. The first
         ' entry in array order that covers Areq is taken, so the table order decides the pick.
         ' Example: 0.00585 m² needs at least 9.07 square inches.
-        For i = LBound(UnitConversionHelpers.OrificeNs) To UBound(UnitConversionHelpers.OrificeNs)
-            If UnitConversionHelpers.OrificeNs(i).Orf_Area * 0.00064516 >= Areq Then
+        For i = LBound(UnitConversionHelpers.OrificeAreas) To UBound(UnitConversionHelpers.OrificeAreas)
+            If UnitConversionHelpers.OrificeAreas(i).Area * 0.00064516 >= Areq Then
                 GoTo NoErrorOrif
             End If
         Next i
@@ -188,9 +188,9 @@ Public Class SteamPSV
         VaciaTextBox()
         Exit Sub
 NoErrorOrif:
-        Aorif = UnitConversionHelpers.OrificeNs(i).Orf_Area * 0.00064516
+        Aorif = UnitConversionHelpers.OrificeAreas(i).Area * 0.00064516
         UnitConversionHelpers.ShowScaledValue(TextBoxAorif, ComboBoxAorif, UnitConversionHelpers.uv_Areas, Aorif)
-        Me.TextBoxOrif.Text = UnitConversionHelpers.OrificeNs(i).Orf_Desig
+        Me.TextBoxOrif.Text = UnitConversionHelpers.OrificeAreas(i).Letter
         ListViewMsgs.Items.Add(CommonStrings.GetMsgFinished, 0)
     End Sub
     Private Sub P2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxP2.TextChanged

@@ -26,8 +26,8 @@ Public Class SteamTable
     Private Var1 As Double
 
     Private Sub SteamTable_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        If CType(AppHost.Forms.MainForm, Form).IsMdiContainer = True Then
-            Me.MdiParent = CType(AppHost.Forms.MainForm, Form)
+        If CType(My.Forms.MainForm, Form).IsMdiContainer = True Then
+            Me.MdiParent = CType(My.Forms.MainForm, Form)
             Me.ShowInTaskbar = False
         Else
             Me.ShowInTaskbar = True

@@ -28,8 +28,8 @@ Public Class TwoSize
     Private Sub TwoSize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form becomes an MDI child only when the main form is a container; otherwise it needs
         ' its own taskbar entry.
-        If AppHost.GetInstance().GetMainForm().IsMdiContainer Then
-            MdiParent = AppHost.GetInstance().GetMainForm()
+        If My.Forms.MainForm.IsMdiContainer Then
+            MdiParent = My.Forms.MainForm
             ShowInTaskbar = False
         Else
             ShowInTaskbar = True

@@ -773,32 +773,33 @@ Friend Module UnitConversionHelpers
         e.Graphics.DrawString("Belvitia " & Application.ProductVersion & " (Beta)", TitleBoldFont, Brushes.Black, 58, 19)
         ' Captions are read from label texts on other forms rather than passed in, so the header
         ' uses whatever those labels show now.
-        e.Graphics.DrawString(AppHost.smethod_3().method_41().Label3.Text, TitleItalicFont, Brushes.Black, 58, 29)
+        e.Graphics.DrawString(My.Forms.Splash.Label3.Text, TitleItalicFont, Brushes.Black, 58, 29)
         e.Graphics.DrawString(title, TitleFont, Brushes.Black, 58, 39)
         ' The rule ends at page width minus 15 mm, which is the frame's right edge.
         e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), 25, 50, Convert.ToInt16(e.PageBounds.Width / 100 * 25.4 - 15), 50)
-        e.Graphics.DrawString(AppHost.smethod_3().method_11().LabelClient.Text, BodyBoldFont, Brushes.Black, 30, 52)
+        e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelClient.Text, BodyBoldFont, Brushes.Black, 30, 52)
         e.Graphics.DrawString(client, BodyFont, Brushes.Black, 70, 52)
-        e.Graphics.DrawString(AppHost.smethod_3().method_11().LabelLoc.Text, BodyBoldFont, Brushes.Black, 30, 58)
+        e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelLoc.Text, BodyBoldFont, Brushes.Black, 30, 58)
         e.Graphics.DrawString(location, BodyFont, Brushes.Black, 70, 58)
-        e.Graphics.DrawString(AppHost.smethod_3().method_11().LabelProj.Text, BodyBoldFont, Brushes.Black, 30, 64)
+        e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelProj.Text, BodyBoldFont, Brushes.Black, 30, 64)
         e.Graphics.DrawString(project, BodyFont, Brushes.Black, 70, 64)
-        e.Graphics.DrawString(AppHost.smethod_3().method_11().LabelTag.Text, BodyBoldFont, Brushes.Black, 30, 70)
+        e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelTag.Text, BodyBoldFont, Brushes.Black, 30, 70)
         e.Graphics.DrawString(tagText, BodyFont, Brushes.Black, 70, 70)
-        e.Graphics.DrawString(AppHost.smethod_3().method_11().LabelDate.Text, BodyBoldFont, Brushes.Black, 30, 76)
+        e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelDate.Text, BodyBoldFont, Brushes.Black, 30, 76)
         e.Graphics.DrawString(dateText, BodyFont, Brushes.Black, 70, 76)
         ' The author pair shares the date row, with its label at 100 mm and its value at 130 mm.
-        e.Graphics.DrawString(AppHost.smethod_3().method_11().LabelAuthor.Text, BodyBoldFont, Brushes.Black, 100, 76)
+        e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelAuthor.Text, BodyBoldFont, Brushes.Black, 100, 76)
         e.Graphics.DrawString(author, BodyFont, Brushes.Black, 130, 76)
         e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), 25, 84, Convert.ToInt16(e.PageBounds.Width / 100 * 25.4 - 15), 84)
 
     End Sub
 
     ''' <summary>
-    ''' Reserved for clearing the status text.
+    ''' Shows an error message.
     ''' </summary>
-    ''' <param name="text">Defines the status text</param>
+    ''' <param name="text">Defines the message</param>
     Public Sub ClearStatus(text As String)
+        MsgBox(text, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError())
     End Sub
 
     ''' <summary>
@@ -980,7 +981,7 @@ Friend Module UnitConversionHelpers
     ''' <summary>
     ''' Defines units for Length.
     ''' </summary>
-    Public LengthUnits As UnitOption() = New UnitOption(7) {}
+    Public LengthUnits As UnitOption() = New UnitOption(4) {}
 
     ''' <summary>
     ''' Defines units for Mass Flow Rate.
@@ -1045,7 +1046,7 @@ Friend Module UnitConversionHelpers
     ''' <summary>
     ''' Defines the units for Velocity / Sonic Speeds.
     ''' </summary>
-    Public VelocityUnits As UnitOption() = New UnitOption(0) {}
+    Public VelocityUnits As UnitOption() = New UnitOption(2) {}
 
     ''' <summary>
     ''' Defines the units for Adiabatic Compressibility.
@@ -1055,7 +1056,48 @@ Friend Module UnitConversionHelpers
     ''' <summary>
     ''' Defines the units for surface tension.
     ''' </summary>
-    Public SurfaceTensionUnits As UnitOption() = New UnitOption(0) {}
+    Public SurfaceTensionUnits As UnitOption() = New UnitOption(2) {}
+
+    ''' <summary>
+    ''' Units filled by the main window's Load, at the sizes it fills.
+    ''' </summary>
+    Public LiquidFlowUnits As UnitOption() = New UnitOption(8) {}
+    Public GasFlowUnits As UnitOption() = New UnitOption(7) {}
+    Public DiameterUnits As UnitOption() = New UnitOption(1) {}
+    Public DimensionUnits As UnitOption() = New UnitOption(2) {}
+    Public AreaUnits As UnitOption() = New UnitOption(3) {}
+    Public VolumeUnits As UnitOption() = New UnitOption(4) {}
+    Public PowerUnits As UnitOption() = New UnitOption(2) {}
+    Public MassUnits As UnitOption() = New UnitOption(1) {}
+    Public ThicknessUnits As UnitOption() = New UnitOption(2) {}
+
+    ''' <summary>
+    ''' Other names that the forms use for the same tables; each is the same array object.
+    ''' </summary>
+    Public CaudalArray As UnitOption() = LiquidFlowUnits, CaudalLiq As UnitOption() = LiquidFlowUnits, strUnidadesQLiquid As UnitOption() = LiquidFlowUnits, units_VolFlowLiq As UnitOption() = LiquidFlowUnits, FlowRateUnits As UnitOption() = LiquidFlowUnits, QliquidFU As UnitOption() = LiquidFlowUnits
+    Public CaudalGas As UnitOption() = GasFlowUnits, stU_Gasto As UnitOption() = GasFlowUnits, strUnidadesQgas As UnitOption() = GasFlowUnits, units_VolFlowGas As UnitOption() = GasFlowUnits, QgasFU As UnitOption() = GasFlowUnits
+    Public PresionDif As UnitOption() = PressureUnits, PresionDifArray As UnitOption() = PressureUnits, DiffPressureUnits As UnitOption() = PressureUnits, stU_Presion As UnitOption() = PressureUnits, DeltaP As UnitOption() = PressureUnits
+    Public Velocidad As UnitOption() = VelocityUnits, VelocidadArray As UnitOption() = VelocityUnits, k_Unit_Length As UnitOption() = VelocityUnits, m_k As UnitOption() = VelocityUnits, DepthUnits As UnitOption() = VelocityUnits
+    Public Viscosidad As UnitOption() = ViscosityUnits, ViscosidadArray As UnitOption() = ViscosityUnits, DatTd_Viscosidad As UnitOption() = ViscosityUnits
+    Public Diametro As UnitOption() = DiameterUnits, DiametroArray As UnitOption() = DiameterUnits, DiametrosPipa As UnitOption() = DiameterUnits, tablaDiameter As UnitOption() = DiameterUnits, strUnidadesDiametro As UnitOption() = DiameterUnits, DatTd_Longitud_D As UnitOption() = DiameterUnits, D_BELVITIA As UnitOption() = DiameterUnits, D_Unit_Length As UnitOption() = DiameterUnits, m_H As UnitOption() = DiameterUnits
+    Public Longitud As UnitOption() = LengthUnits, LongitudArray As UnitOption() = LengthUnits, Longitudes As UnitOption() = LengthUnits, DatTd_Longitud As UnitOption() = LengthUnits, strUnidadesLongitud As UnitOption() = LengthUnits
+    Public tablaAltura As UnitOption() = DimensionUnits, units_Diameters As UnitOption() = DimensionUnits, H_BELVITIA As UnitOption() = DimensionUnits
+    Public Rugosidad As UnitOption() = ThicknessUnits, LengthArrayFine As UnitOption() = ThicknessUnits, Epsilon As UnitOption() = ThicknessUnits
+    Public tablaVolumen As UnitOption() = VolumeUnits, W_BELVITIA As UnitOption() = MassUnits, uv_CaudalMasico As UnitOption() = MassFlowUnits
+    Public uv_Areas As UnitOption() = AreaUnits, m_A As UnitOption() = AreaUnits, A_Unit_Area As UnitOption() = AreaUnits, A_BELVITIA As UnitOption() = AreaUnits
+
+    ''' <summary>
+    ''' A standard relief valve orifice: its letter and its effective area in in².
+    ''' </summary>
+    Public Structure OrificeArea
+        Public Area As Double
+        Public Letter As String
+    End Structure
+
+    ''' <summary>
+    ''' Standard orifices D to T, smallest first.
+    ''' </summary>
+    Public OrificeAreas As OrificeArea() = New OrificeArea(13) {}
 
 #End Region
 

@@ -50,8 +50,8 @@ Public Class UnitConverter
         ' If the active child window is itself an MDI container, the dialog becomes its MDI child
         ' and stays off the taskbar. Otherwise it floats as a top-level window with its own
         ' taskbar button.
-        If CType(AppHost.MainWindow().ActiveChildForm(), Form).IsMdiContainer Then
-            MdiParent = CType(AppHost.MainWindow().ActiveChildForm(), Form)
+        If CType(My.Forms.MainForm, Form).IsMdiContainer Then
+            MdiParent = CType(My.Forms.MainForm, Form)
             ShowInTaskbar = False
         Else
             ShowInTaskbar = True

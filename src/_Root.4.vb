@@ -89,6 +89,7 @@ Partial Public Class _Root
 #End Region
 #Region "MetroUI"
     Private Sub _Root_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
+        SplashForm.Show()
         ' This runs on Shown so the main window exists before any calculator opens. Each file
         ' argument opens its own calculator, and arguments with other endings are ignored. Two
         ' files of the same type both load into the one default form instance.

@@ -11,14 +11,14 @@ Public Class _Units
         ' The list starts empty and fills in order, so inserting at i keeps each item's position
         ' equal to its array index.
         For i = LBound(QliquidFU) To UBound(QliquidFU)
-            Me.ComboBoxQliq.Items.Insert(i, QliquidFU(i).sName)
+            Me.ComboBoxQliq.Items.Insert(i, QliquidFU(i).UnitName)
         Next i
         ' The stored text is matched exactly against item text; text not in the list leaves the
         ' box with no selection. The last argument is used only when nothing has been saved yet.
         Me.ComboBoxQliq.SelectedItem = GetSetting("Belvitia", "Unidades", "CaudalLiq", "m³/h")
 
         For i = LBound(QgasFU) To UBound(QgasFU)
-            Me.ComboBoxQgas.Items.Insert(i, QgasFU(i).sName)
+            Me.ComboBoxQgas.Items.Insert(i, QgasFU(i).UnitName)
         Next i
         Me.ComboBoxQgas.SelectedItem = GetSetting("Belvitia", "Unidades", "CaudalGas", "MSm³/d")
 
@@ -29,7 +29,7 @@ Public Class _Units
         Me.ComboBoxP.SelectedItem = GetSetting("Belvitia", "Unidades", "Presion", "kgf/cm²(g)")
 
         For i = LBound(DeltaP) To UBound(DeltaP)
-            Me.ComboBoxDP.Items.Insert(i, DeltaP(i).sName)
+            Me.ComboBoxDP.Items.Insert(i, DeltaP(i).UnitName)
         Next i
         Me.ComboBoxDP.SelectedItem = GetSetting("Belvitia", "Unidades", "DeltaPresion", "kgf/cm²")
 
@@ -37,27 +37,27 @@ Public Class _Units
         Me.ComboBoxRho.SelectedItem = GetSetting("Belvitia", "Unidades", "Densidad", "kg/m³")
 
         For i = LBound(D_BELVITIA) To UBound(D_BELVITIA)
-            Me.ComboBoxD.Items.Insert(i, D_BELVITIA(i).sName)
+            Me.ComboBoxD.Items.Insert(i, D_BELVITIA(i).UnitName)
         Next i
         Me.ComboBoxD.SelectedItem = GetSetting("Belvitia", "Unidades", "Diametro", "in")
 
         For i = LBound(H_BELVITIA) To UBound(H_BELVITIA)
-            Me.ComboBoxH.Items.Insert(i, H_BELVITIA(i).sName)
+            Me.ComboBoxH.Items.Insert(i, H_BELVITIA(i).UnitName)
         Next i
         Me.ComboBoxH.SelectedItem = GetSetting("Belvitia", "Unidades", "Altura", "ft")
 
         For i = LBound(W_BELVITIA) To UBound(W_BELVITIA)
-            Me.ComboBoxW.Items.Insert(i, W_BELVITIA(i).sName)
+            Me.ComboBoxW.Items.Insert(i, W_BELVITIA(i).UnitName)
         Next i
         Me.ComboBoxW.SelectedItem = GetSetting("Belvitia", "Unidades", "Peso", "kg")
 
         For i = LBound(A_BELVITIA) To UBound(A_BELVITIA)
-            Me.ComboBoxA.Items.Insert(i, A_BELVITIA(i).sName)
+            Me.ComboBoxA.Items.Insert(i, A_BELVITIA(i).UnitName)
         Next i
         Me.ComboBoxA.SelectedItem = GetSetting("Belvitia", "Unidades", "Area", "m²")
 
         For i = LBound(Epsilon) To UBound(Epsilon)
-            Me.ComboBoxEpsilon.Items.Insert(i, Epsilon(i).sName)
+            Me.ComboBoxEpsilon.Items.Insert(i, Epsilon(i).UnitName)
         Next i
         Me.ComboBoxEpsilon.SelectedItem = GetSetting("Belvitia", "Unidades", "Rugosidad", "mm")
 

@@ -1,0 +1,13 @@
+Public Class MainWindowTests
+    <Fact>
+    Public Sub LoadFillsTheUnitTablesAndTheDemoGroup()
+        Ui.Run(Sub()
+                   Dim main = Forms.MainForm
+                   Assert.Equal("m³/h", UnitConversionHelpers.LiquidFlowUnits(0).UnitName)
+                   Assert.Equal("T", UnitConversionHelpers.OrificeAreas(13).Letter)
+                   Assert.Equal(18, main.ComboBoxP.Items.Count)
+                   Assert.Equal("3600", main.TextBoxQ.Text)
+                   Assert.Equal(0, main.MetroTabControl1.SelectedIndex)
+               End Sub)
+    End Sub
+End Class
