@@ -5,11 +5,12 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs every test's window work on one thread with its own message loop, as the program does,
-''' and answers the message boxes that the code under test shows.
+''' and answers the message boxes, file dialogs and modal forms that the code under test shows.
 ''' </summary>
 Friend Module Ui
     Private _host As Control
     Private ReadOnly _ready As New ManualResetEvent(False)
+    Private ReadOnly _whenShown As New List(Of KeyValuePair(Of String, Action(Of Form)))
 
     ''' <summary>The program's default form instances (its My.Forms).</summary>
     Public ReadOnly Property Forms As Global.Belvitia.My.MyProject.MyForms
@@ -21,8 +22,11 @@ Friend Module Ui
     ''' <summary>Texts of the message boxes shown since the last call of Run.</summary>
     Public Messages As New List(Of String)
 
-    ''' <summary>The answer that the next message boxes get (Yes, OK, ...).</summary>
+    ''' <summary>The answer that the message boxes get (Yes, OK, ...); reset by Run.</summary>
     Public Answer As DialogResult = DialogResult.Yes
+
+    ''' <summary>The path that the next open or save file dialog is given; Nothing cancels it.</summary>
+    Public FileAnswer As String
 
     Private Sub Start()
         If _host IsNot Nothing Then Return
@@ -31,7 +35,7 @@ Friend Module Ui
                                 _host.CreateControl()
                                 Dim h = _host.Handle
                                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 30}
-                                AddHandler timer.Tick, AddressOf CloseMessageBoxes
+                                AddHandler timer.Tick, AddressOf AnswerDialogs
                                 timer.Start()
                                 _ready.Set()
                                 Application.Run()
@@ -42,20 +46,52 @@ Friend Module Ui
         _ready.WaitOne()
     End Sub
 
-    Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
+    Private Function Field(target As Object, type As Type, name As String) As Object
+        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                Dim field = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                Messages.Add(CStr(field.GetValue(f)))
+            If Not f.Visible Then Continue For
+            Dim name = f.GetType().Name
+            Dim pending = _whenShown.FirstOrDefault(Function(p) p.Key = name)
+            If pending.Value IsNot Nothing Then
+                _whenShown.Remove(pending)
+                pending.Value.Invoke(f)
+            ElseIf name = "MessageBoxForm" Then
+                Messages.Add(CStr(Field(f, f.GetType(), "msgbox_text")))
                 f.DialogResult = Answer
+            ElseIf name = "DialogForm" AndAlso TypeOf Field(f, f.GetType(), "owner") Is FileDialog Then
+                Dim dialog = Field(f, f.GetType(), "owner")
+                If FileAnswer Is Nothing Then
+                    f.DialogResult = DialogResult.Cancel
+                Else
+                    CType(Field(dialog, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = FileAnswer
+                    CType(Field(dialog, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+                End If
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' The next visible form whose class is named typeName (a form of the program, or one of the
+    ''' framework's such as PrintDialog's "DialogForm") is handed to act instead of being answered.
+    ''' </summary>
+    Public Sub WhenShown(typeName As String, act As Action(Of Form))
+        _whenShown.Add(New KeyValuePair(Of String, Action(Of Form))(typeName, act))
+    End Sub
+
+    Public Sub WhenShown(Of T As Form)(act As Action(Of T))
+        WhenShown(GetType(T).Name, Sub(f) act(CType(f, T)))
     End Sub
 
     ''' <summary>Runs action on the window thread, with the main window loaded first.</summary>
     Public Sub Run(action As Action)
         Start()
         Messages.Clear()
+        Answer = DialogResult.Yes
+        FileAnswer = Nothing
+        _whenShown.Clear()
         Dim failure As Exception = Nothing
         _host.Invoke(New MethodInvoker(Sub()
                                            Try
