@@ -39,11 +39,7 @@ Public Class GasValve
         ControlHelper.SyncFactorField(TextBoxDP, ComboBoxDP, sender, ControlHelper.stU_Presion, sngDP)
     End Sub
 
-    ''' <summary>
-    ''' Only text edits run this, so choosing another ComboBoxT unit leaves sngT unchanged until
-    ''' TextBoxT changes.
-    ''' </summary>
-    Private Sub TextBoxT_TextChanged(sender As Object, e As EventArgs) Handles TextBoxT.TextChanged
+    Private Sub TextBoxT_TextChanged(sender As Object, e As EventArgs) Handles TextBoxT.TextChanged, ComboBoxT.SelectedIndexChanged
         ControlHelper.SyncTemperatureField(TextBoxT, ComboBoxT, sender, sngT)
     End Sub
 

@@ -47,9 +47,8 @@ Public Class UnitConverter
     End Sub
 
     Private Sub UnitConverter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' If the active child window is itself an MDI container, the dialog becomes its MDI child
-        ' and stays off the taskbar. Otherwise it floats as a top-level window with its own
-        ' taskbar button.
+        ' If the main window is an MDI container, the dialog becomes its MDI child and stays off
+        ' the taskbar. Otherwise it floats as a top-level window with its own taskbar button.
         If CType(My.Forms.MainForm, Form).IsMdiContainer Then
             MdiParent = CType(My.Forms.MainForm, Form)
             ShowInTaskbar = False
