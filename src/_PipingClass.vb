@@ -39,9 +39,9 @@ Public Class _PipingClass
 
         UnitConversionHelpers.PopulatePressureUnits(ComboBoxPat38)
         UnitConversionHelpers.PopulatePressureUnits(ComboBoxPat93)
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxDi, UnitConversionHelpers.LengthUnits, "Diametro")
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxDe, UnitConversionHelpers.LengthUnits, "Diametro")
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxt, UnitConversionHelpers.LengthUnits, "Diametro")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxDi, UnitConversionHelpers.DiameterUnits, "Diametro")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxDe, UnitConversionHelpers.DiameterUnits, "Diametro")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxt, UnitConversionHelpers.DiameterUnits, "Diametro")
 
         'Load schedule database for diameters
 
@@ -543,10 +543,10 @@ Public Class _PipingClass
     Private Sub ListBoxSchedule_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBoxSchedule.SelectedIndexChanged
         ' Both list indexes are used directly as PipeData subscripts. Factor is in inches, and ×
         ' 0.0254 gives metres, e.g. 3.068 in → 0.0779272 m.
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.LengthUnits, PipeData(ListBoxDn.SelectedIndex, ListBoxSchedule.SelectedIndex).Factor * 0.0254, InnerDiameter)
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, PipeData(ListBoxDn.SelectedIndex, ListBoxSchedule.SelectedIndex).Factor * 0.0254, InnerDiameter)
         ' This uses the OuterDiameter left by the last size choice and the InnerDiameter set just
         ' above, e.g. (0.0889 − 0.0779) / 2 = 0.0055. It must stay after the inner diameter line.
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxt, ComboBoxt, UnitConversionHelpers.LengthUnits, (OuterDiameter - InnerDiameter) / 2, Thickness)
+        UnitConversionHelpers.ShowScaledOrZero(TextBoxt, ComboBoxt, UnitConversionHelpers.DiameterUnits, (OuterDiameter - InnerDiameter) / 2, Thickness)
 
         ' The rating pressures and suggested schedule belong to a rating table, not to a schedule
         ' picked by hand.
@@ -593,39 +593,39 @@ Public Class _PipingClass
             ' With no rating selected none of these branches runs, and the inner diameter keeps
             ' its last value.
             If ListBoxRating.SelectedItem = "150#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.LengthUnits, DnSc5(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, DnSc5(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
                 TextBoxSch.Text = DnSc5(ListBoxDn.SelectedIndex, 1)
             ElseIf ListBoxRating.SelectedItem = "300#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.LengthUnits, Ope1483A(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Ope1483A(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
                 TextBoxSch.Text = Ope1483A(ListBoxDn.SelectedIndex, 1)
             ElseIf ListBoxRating.SelectedItem = "600#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.LengthUnits, Ope1483B(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Ope1483B(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
                 TextBoxSch.Text = Ope1483B(ListBoxDn.SelectedIndex, 1)
             ElseIf ListBoxRating.SelectedItem = "900#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.LengthUnits, DnSc40(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, DnSc40(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
                 TextBoxSch.Text = DnSc40(ListBoxDn.SelectedIndex, 1)
             End If
 
             ' PairTable is read by the same size row, so its row order has to follow DString.
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxDe, ComboBoxDe, UnitConversionHelpers.LengthUnits, UnitConversionHelpers.PairTable(ListBoxDn.SelectedIndex, 1), OuterDiameter)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxDe, ComboBoxDe, UnitConversionHelpers.DiameterUnits, UnitConversionHelpers.PairTable(ListBoxDn.SelectedIndex, 1), OuterDiameter)
             ' This has to come after both diameters above are set, since it is computed from them.
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxt, ComboBoxt, UnitConversionHelpers.LengthUnits, (OuterDiameter - InnerDiameter) / 2, Thickness)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxt, ComboBoxt, UnitConversionHelpers.DiameterUnits, (OuterDiameter - InnerDiameter) / 2, Thickness)
         End If
 
     End Sub
 
     Private Sub ComboBoxDe_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxDe.SelectedIndexChanged
         ' The sender is passed along so the helper can tell which combo raised the change.
-        UnitConversionHelpers.SyncFactorField(TextBoxDe, ComboBoxDe, sender, UnitConversionHelpers.LengthUnits, OuterDiameter)
+        UnitConversionHelpers.SyncFactorField(TextBoxDe, ComboBoxDe, sender, UnitConversionHelpers.DiameterUnits, OuterDiameter)
     End Sub
 
     Private Sub ComboBoxDi_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxDi.SelectedIndexChanged
-        UnitConversionHelpers.SyncFactorField(TextBoxDi, ComboBoxDi, sender, UnitConversionHelpers.LengthUnits, InnerDiameter)
+        UnitConversionHelpers.SyncFactorField(TextBoxDi, ComboBoxDi, sender, UnitConversionHelpers.DiameterUnits, InnerDiameter)
 
         ' Load fills ComboBoxDi before ComboBoxDe and ComboBoxt. Any change it raises then would
         ' find them empty, and setting SelectedIndex on an empty combo throws.
         If ComboBoxDe.Items.Count > 0 Then
-            ' All three combos are filled from the same LengthUnits list, so equal indexes mean
+            ' All three combos are filled from the same DiameterUnits list, so equal indexes mean
             ' equal units. This assignment raises the other combo's handler, which converts its
             ' own field.
             ComboBoxDe.SelectedIndex = ComboBoxDi.SelectedIndex
@@ -636,6 +636,6 @@ Public Class _PipingClass
     End Sub
 
     Private Sub ComboBoxt_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxt.SelectedIndexChanged
-        UnitConversionHelpers.SyncFactorField(TextBoxt, ComboBoxt, sender, UnitConversionHelpers.LengthUnits, Thickness)
+        UnitConversionHelpers.SyncFactorField(TextBoxt, ComboBoxt, sender, UnitConversionHelpers.DiameterUnits, Thickness)
     End Sub
 End Class
