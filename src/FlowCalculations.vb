@@ -138,6 +138,7 @@ terminar:
                 p1 /= 1000
                 p2 /= 1000
                 d *= 1000
+                e *= 1000
                 caudal = 0.051188749074759426 * eficiencia * 4 * Log10(3.7 * d / e) * Sqrt((p1 ^ 2 - p2 ^ 2) / (sg * l * t * z)) * d ^ 2.5
             Case "Spitzglass"
                 p1 /= 1000

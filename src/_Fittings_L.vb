@@ -2,15 +2,16 @@ Public Class _Fittings_L
     Public TotalValue As Double
 
     ''' <summary>
-    ''' Hiding keeps this instance alive, so TotalValue and the chosen rows remain for the caller
-    ''' and for the next showing.
+    ''' Closing a modal form keeps this instance alive, so TotalValue and the chosen rows remain for
+    ''' the caller and for the next showing. Hide would end ShowDialog under Mono but leave the other
+    ''' windows disabled.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
     ''' <summary>
-    ''' Hide never disposes the form, so Load runs once per instance and the list is filled only
-    ''' once. Each fixed index must match the order of the Add above it.
+    ''' Closing a modal form does not dispose it, so Load runs once per instance and the list is
+    ''' filled only once. Each fixed index must match the order of the Add above it.
     ''' </summary>
     Private Sub _Fittings_L_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.ListView1.Items.Add(FittingsLStrings.Codo45Std())

@@ -1,11 +1,11 @@
 Public Class _Mat_Piping
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     ''' <summary>
-    ''' Hide never disposes the form, so Load runs once per instance and the rows are added only
-    ''' once.
+    ''' Closing a modal form does not dispose it, so Load runs once per instance and the rows are
+    ''' added only once.
     ''' </summary>
     Private Sub _Mat_Piping_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.ListView1.Items.Add(CodeStrings.GetCodeS())
