@@ -79,6 +79,9 @@ Public Class SteamPSV
     Private Sub OP2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton16.CheckedChanged
         OP = 0.16
     End Sub
+    Private Sub OP3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton21.CheckedChanged
+        OP = 0.21
+    End Sub
     Private Sub VaciaTextBox()
         Me.TextBoxAorif.Text = ""
         Me.TextBoxAreq.Text = ""
@@ -193,7 +196,7 @@ NoErrorOrif:
         Me.TextBoxOrif.Text = UnitConversionHelpers.OrificeAreas(i).Letter
         ListViewMsgs.Items.Add(CommonStrings.GetMsgFinished, 0)
     End Sub
-    Private Sub P2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxP2.TextChanged
+    Private Sub P2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxP2.TextChanged, ComboBoxP2.SelectedIndexChanged
         Call UnitConversionHelpers.SyncPressureField(TextBoxP2, Me.ComboBoxP2, sender, Pzone)
     End Sub
     Private Sub Ksh_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxKsh.TextChanged
@@ -204,7 +207,7 @@ NoErrorOrif:
         ' The orifice area unit follows the required area unit.
         If Me.ComboBoxAorif.Items.Count > 0 Then Me.ComboBoxAorif.SelectedIndex = Me.ComboBoxAreq.SelectedIndex
     End Sub
-    Private Sub Aorif_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxAorif.TextChanged
+    Private Sub Aorif_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxAorif.TextChanged, ComboBoxAorif.SelectedIndexChanged
         Call UnitConversionHelpers.SyncFactorField(Me.TextBoxAorif, Me.ComboBoxAorif, sender, UnitConversionHelpers.uv_Areas, Aorif)
     End Sub
     Private Sub ToolStripButtonNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonNew.Click
