@@ -236,7 +236,7 @@ Public Class LiqDrop
           UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolL)
           LiqDropReset()
           Exit Sub
-        ElseIf ComboBoxDPfDbl = 0 And ComboBoxvDbl = 0 Then
+        ElseIf ComboBoxDPfDbl = 0 And ComboBoxvDbl = 0 Or TextBoxQDbl <= 0 Then
           UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
@@ -405,11 +405,12 @@ Public Class LiqDrop
         Loop
 
         ' This computes the velocity from the found diameter only when no velocity limit was
-        ' entered. Otherwise the Reynolds number below uses the entered limit.
+        ' entered, so an entered limit is kept. The Reynolds number below is taken at the found
+        ' diameter.
         If ComboBoxvDbl = 0 Then
           ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
         End If
-        TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
+        TextBoxReDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2) * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
         UnitConversionHelpers.ShowScaledValue(TextBoxD, ComboBoxD, UnitConversionHelpers.DiametroArray, TextBoxDDbl)
 
         If TextBoxReDbl < 2100 Then
@@ -581,7 +582,7 @@ Public Class LiqDrop
 #Region "Valores predeterminados"
 
   'Valores predeterminados
-  Private Sub LiqDrop_Shown(sender As Object, e As EventArgs)
+  Private Sub LiqDrop_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
     UnitConversionHelpers.ShowDensityOrZero(TextBoxRho, ComboBoxRho, 1000, TextBoxRhoDbl)
     UnitConversionHelpers.ShowScaledOrZero(TextBoxMu, ComboBoxMu, UnitConversionHelpers.ViscosidadArray, 0.001, TextBoxMuDbl)
   End Sub

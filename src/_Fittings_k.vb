@@ -11,9 +11,9 @@ Public Class _Fittings_k
     Public Total As Double
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Hide rather than Close, so the instance, the chosen list and Total are kept for the next
-        ' showing.
-        Me.Hide()
+        ' Setting the result ends the dialog and hides it, so the instance, the chosen list and
+        ' Total are kept for the caller.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub _Fittings_k_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -30,8 +30,9 @@ Public Class _NuToMu
             Loop
             Mu = inclin
         End If
-        ' Hiding keeps the instance, so the caller can still read Mu and Rho.
-        Me.Hide()
+        ' Setting the result ends the dialog and hides it. The instance is kept, so the caller can
+        ' still read Mu and Rho.
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
