@@ -11,9 +11,9 @@ Public Class _Fittings_k
     Public Total As Double
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Setting the result ends the dialog and hides it, so the instance, the chosen list and
-        ' Total are kept for the caller.
-        Me.DialogResult = DialogResult.OK
+        ' Closing a modal form keeps the instance, so the chosen list and Total remain for the
+        ' caller. Hide would end ShowDialog under Mono but leave the other windows disabled.
+        Me.Close()
     End Sub
 
     Private Sub _Fittings_k_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -30,9 +30,9 @@ Public Class _NuToMu
             Loop
             Mu = inclin
         End If
-        ' Setting the result ends the dialog and hides it. The instance is kept, so the caller can
-        ' still read Mu and Rho.
-        Me.DialogResult = DialogResult.OK
+        ' Closing a modal form keeps the instance, so the caller can still read Mu and Rho. Hide
+        ' would end ShowDialog under Mono but leave the other windows disabled.
+        Me.Close()
 
     End Sub
 

@@ -174,6 +174,27 @@ Public Class LiqDropTests
     End Sub
 
     <Fact>
+    Public Sub RoughnessAndPipeClassDialogs()
+        ' Commercial steel 0.0457 mm shows as 0.05 mm; 3" at 300# (schedule 40) is 3.068 in = 77.93 mm.
+        Ui.Run(Sub()
+                   Dim f = Open(1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+                   Ui.WhenShown(Of _Mat_Piping)(Sub(d)
+                                                    d.ListView1.Items(0).Selected = True
+                                                    d.Button1.PerformClick()
+                                                End Sub)
+                   ClickOn(f.LabelEpsilon)
+                   Ui.WhenShown(Of _PipingClass)(Sub(d)
+                                                     d.ListBoxDn.SelectedIndex = 3
+                                                     d.ListBoxRating.SelectedItem = "300#"
+                                                     d.Button1.PerformClick()
+                                                 End Sub)
+                   ClickOn(f.LabelD)
+                   Assert.Equal("0.05 | 77.93 | True", String.Join(" | ", f.TextBoxEpsilon.Text, f.TextBoxD.Text, f.Enabled))
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ErrorsUseTheCodesOwnMessages()
         Ui.Run(Sub()
                    ' Flow: P1 = P2 leaves nothing for friction.
@@ -195,6 +216,11 @@ Public Class LiqDropTests
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".dpl")
         Ui.Run(Sub()
                    Dim f = Open(1, "36", "500", Nothing, "850", "100", "100", "100", "10", "0.05", Nothing)
+                   Ui.WhenShown(Of _TitleBlockManager)(Sub(d)
+                                                           d.TextBoxTag.Text = "LL-7"
+                                                           d.ButtonOK.PerformClick()
+                                                       End Sub)
+                   f.ToolStripButtonTitle.PerformClick()
                    Ui.FileAnswer = path
                    f.ToolStripButtonSave.PerformClick()
                    f.ToolStripButtonNew.PerformClick()
@@ -210,6 +236,13 @@ Public Class LiqDropTests
                    f.ComboBoxP1.SelectedItem = "kPa(a)"
                    Assert.Equal("850 | 100", f.TextBoxRho.Text & " | " & f.TextBoxMu.Text)
                    ' ΔP = 40743.7 Pa, ρ·g·H = 850·9.81665·10 = 83441.5 Pa: P2 = 375814.8 Pa.
+                   Dim tag As String = Nothing
+                   Ui.WhenShown(Of _TitleBlockManager)(Sub(d)
+                                                           tag = d.TextBoxTag.Text
+                                                           d.ButtonOK.PerformClick()
+                                                       End Sub)
+                   f.ToolStripButtonTitle.PerformClick()
+                   Assert.Equal("LL-7", tag)
                    Assert.Equal("375.81", Calculate(f).Split("|"c)(2).Trim())
                End Sub)
         IO.File.Delete(path)
