@@ -30,8 +30,9 @@ Public Class _NuToMu
             Loop
             Mu = inclin
         End If
-        ' Hiding keeps the instance, so the caller can still read Mu and Rho.
-        Me.Hide()
+        ' Closing a modal form keeps the instance, so the caller can still read Mu and Rho. Hide
+        ' would end ShowDialog under Mono but leave the other windows disabled.
+        Me.Close()
 
     End Sub
 
