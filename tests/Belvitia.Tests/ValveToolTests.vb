@@ -8,8 +8,10 @@ Public Class ValveToolTests
 
     ''' <summary>Opens a calculator as the user does: its tab page, then its button.</summary>
     Private Shared Sub Open(button As Button)
-        Forms.MainForm.MetroTabControl1.SelectedTab = CType(button.Parent, TabPage)
+        Dim tabs = Forms.MainForm.MetroTabControl1, shown = tabs.SelectedIndex
+        tabs.SelectedTab = CType(button.Parent, TabPage)
         button.PerformClick()
+        tabs.SelectedIndex = shown
     End Sub
 
     <Fact>
