@@ -762,6 +762,8 @@ Public Class GasDrop
         ' The template folder comes from the registry, with a default of the Templates\GasDrop
         ' folder beside the executable.
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "GasDrop", Application.StartupPath & "\Templates\GasDrop")
+        ' A file name left from an earlier export would open its folder instead of this one.
+        MainForm.OpenFileDialogExcel.FileName = ""
         MainForm.OpenFileDialogExcel.ShowDialog()
 
         If MainForm.OpenFileDialogExcel.FileName <> "" Then

@@ -920,6 +920,8 @@ Public Class LiqDrop
 
     ' The starting folder comes from the registry, or else the Templates folder under the program.
     My.Forms.MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "LiqDrop", Application.StartupPath & "\Templates\LiqDrop")
+    ' A file name left from an earlier export would open its folder instead of this one.
+    My.Forms.MainForm.OpenFileDialogExcel.FileName = ""
     My.Forms.MainForm.OpenFileDialogExcel.ShowDialog()
 
     If My.Forms.MainForm.OpenFileDialogExcel.FileName <> "" Then

@@ -355,6 +355,8 @@ NoErrorOrif:
         ' the executable.
         frmPrincipal.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "SteamPSV", Application.StartupPath & "\Templates\SteamPSV")
 
+        ' A file name left from an earlier export would open its folder instead of this one.
+        frmPrincipal.OpenFileDialogExcel.FileName = ""
         frmPrincipal.OpenFileDialogExcel.ShowDialog()
         ' The dialog result is not checked; an empty FileName means nothing was chosen.
         If frmPrincipal.OpenFileDialogExcel.FileName <> "" Then
