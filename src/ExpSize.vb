@@ -89,10 +89,10 @@ Public Class ExpSize
                 newRadius = ControlHelper.FactorsB(j) * 0.3048 'feet to meters
                 partialSolution()
 
-                ' A pair is taken only if newHeigth/newRadius is strictly below scaledReleventHD
-                ' and the computed volume strictly exceeds totalVolume, so a ratio of zero matches
-                ' nothing.
-                If newHeigth / newRadius < scaledReleventHD And velocity > totalVolume Then
+                ' A pair is taken only if length/diameter (newRadius/newHeigth) is strictly below
+                ' scaledReleventHD and the computed volume strictly exceeds totalVolume, so a ratio
+                ' of zero matches nothing.
+                If newRadius / newHeigth < scaledReleventHD And velocity > totalVolume Then
                     ' The jump leaves both loops with newHeigth and newRadius still holding the
                     ' matching pair.
                     GoTo ShowResult

@@ -11,7 +11,7 @@ Public Class ExpSize_PipingVolume
 
     Private Sub LabelD_Click(sender As Object, e As EventArgs) Handles LabelD.Click
         DiametroInt.ShowDialog()
-        ControlHelper.ShowScaledOrZero(TextBoxD, ComboBoxD, ControlHelper.DiametrosPipa, DiametroInt.TextBoxDi.Text * 0.0254, D)
+        ControlHelper.ShowScaledOrZero(TextBoxD, ComboBoxD, ControlHelper.DiametrosPipa, DiametroInt.InnerDiameter, D)
         DiametroInt.Dispose()
     End Sub
 
