@@ -3,7 +3,7 @@ Imports MetroFramework
 Partial Public Class SepRate
     Inherits System.Windows.Forms.Form
 
-    Public Sub ButtonGo_Click(sender As Object, e As EventArgs)
+    Public Sub ButtonGo_Click(sender As Object, e As EventArgs) Handles ButtonGo.Click
         ListViewMsgs.Items.Clear()
         ListViewMsgs.Items.Add(SepRateStrings.GetMsgIniciando(), 0)
         'Verificando los datos de entrada
@@ -164,9 +164,9 @@ Partial Public Class SepRate
         LightOutletDiameter = FlowCalculations.SolveDiameter(LightLiquidFlow, Rhol, Mul)
         TextBoxNozzleOutL.Text = FlowCalculations.GetNominalDiameter(LightOutletDiameter)
 
-        ' PanelHeavyNozzle is enabled only for the three-phase types, so two-phase runs leave the
-        ' heavy outlet box untouched.
-        If PanelHeavyNozzle.Enabled = True Then
+        ' Two-phase runs leave the heavy outlet box untouched. (The type is read, since the panels
+        ' read as disabled while the design assistant is modal.)
+        If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
             HeavyOutletDiameter = FlowCalculations.SolveDiameter(HeavyLiquidFlow, HeavyLiquidDensity, HeavyViscosity)
             TextBoxNozzleOutH.Text = FlowCalculations.GetNominalDiameter(HeavyOutletDiameter)
         End If
@@ -176,7 +176,7 @@ Partial Public Class SepRate
         ListViewMsgs.Items.Add(SepRateStrings.GetMsgFin(), 0)
     End Sub
 
-    Private Sub DiameterChanged(sender As Object, e As EventArgs)
+    Private Sub DiameterChanged(sender As Object, e As EventArgs) Handles ComboBoxDi.SelectedIndexChanged
         Call UnitConversionHelpers.WriteScaledOutput(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, VesselDiameter)
         ' The length combos follow the diameter combo's unit by index, so their unit lists must
         ' share the same order and have at least as many entries. The Count checks skip combos
@@ -187,11 +187,11 @@ Partial Public Class SepRate
         If ComboBoxNLL2.Items.Count > 0 Then ComboBoxNLL2.SelectedIndex = ComboBoxDi.SelectedIndex
     End Sub
 
-    Private Sub HeightChanged(sender As Object, e As EventArgs)
+    Private Sub HeightChanged(sender As Object, e As EventArgs) Handles ComboBoxH.SelectedIndexChanged
         Call UnitConversionHelpers.WriteScaledOutput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, Height)
     End Sub
 
-    Private Sub LightTauChanged(sender As Object, e As EventArgs)
+    Private Sub LightTauChanged(sender As Object, e As EventArgs) Handles TextBoxTauL.TextChanged
         If IsNumeric(TextBoxTauL.Text) = False Then
             Taul = 0
         Else
@@ -203,11 +203,11 @@ Partial Public Class SepRate
     End Sub
 
 
-    Private Sub GasViscosityChanged(sender As Object, e As EventArgs)
+    Private Sub GasViscosityChanged(sender As Object, e As EventArgs) Handles TextBoxMug.TextChanged
         Call UnitConversionHelpers.ReadFactorInput(TextBoxMug, ComboBoxMug, UnitConversionHelpers.ViscosityUnits, GasViscosity)
     End Sub
 
-    Private Sub NormalLevelChanged(sender As Object, e As EventArgs)
+    Private Sub NormalLevelChanged(sender As Object, e As EventArgs) Handles TextBoxNLL.TextChanged
         Call UnitConversionHelpers.ReadFactorInput(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.LengthUnits, NormalLiquidLevel)
         ' NLL is mirrored into the second level box, and the dependent default dimensions are
         ' recomputed because the horizontal vBD_3 height uses NormalLiquidLevel.
@@ -215,7 +215,7 @@ Partial Public Class SepRate
         Call UpdateDesignDimensions(sender, e)
     End Sub
 
-    Private Sub UpdateDesignDimensions(sender As Object, e As EventArgs)
+    Private Sub UpdateDesignDimensions(sender As Object, e As EventArgs) Handles TextBoxDi.TextChanged, ComboTipoSep.SelectedIndexChanged
         ' VesselDiameter is re-read first because every default below depends on it.
         Call UnitConversionHelpers.ReadFactorInput(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, VesselDiameter)
 
@@ -234,11 +234,11 @@ Partial Public Class SepRate
         End If
     End Sub
 
-    Private Sub RefreshGasViscosity(sender As Object, e As EventArgs)
+    Private Sub RefreshGasViscosity(sender As Object, e As EventArgs) Handles ComboBoxMug.SelectedIndexChanged
         Call UnitConversionHelpers.WriteScaledOutput(TextBoxMug, ComboBoxMug, UnitConversionHelpers.ViscosityUnits, GasViscosity)
     End Sub
 
-    Private Sub ApplySeparatorType(sender As Object, e As EventArgs)
+    Private Sub ApplySeparatorType(sender As Object, e As EventArgs) Handles ComboTipoSep.SelectedIndexChanged
 
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Then
             ' Heavy-liquid panels and GroupBoxLLH are enabled only for the three-phase types.
@@ -300,7 +300,7 @@ Partial Public Class SepRate
 
     End Sub
 
-    Private Sub HeavyTauChanged(sender As Object, e As EventArgs)
+    Private Sub HeavyTauChanged(sender As Object, e As EventArgs) Handles TextBoxTauH.TextChanged
         ' Uses the same minutes-to-seconds rule as LightTauChanged, with 0 for non-numeric text.
         If IsNumeric(TextBoxTauH.Text) = False Then
             HeavyResidenceTime = 0
@@ -310,22 +310,22 @@ Partial Public Class SepRate
 
     End Sub
 
-    Private Sub InterfaceLevelChanged(sender As Object, e As EventArgs)
+    Private Sub InterfaceLevelChanged(sender As Object, e As EventArgs) Handles TextBoxINLL.TextChanged
         Call UnitConversionHelpers.ReadFactorInput(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.LengthUnits, INLL)
         ' INLL is mirrored into the second box only while GroupBoxLLH is enabled, which happens
         ' only for the three-phase types.
         If GroupBoxLLH.Enabled = True Then Call UnitConversionHelpers.ShowScaledValue(TextBoxINLL2, ComboBoxINLL2, UnitConversionHelpers.LengthUnits, INLL)
     End Sub
 
-    Private Sub RefreshInterfaceLevel(sender As Object, e As EventArgs)
+    Private Sub RefreshInterfaceLevel(sender As Object, e As EventArgs) Handles ComboBoxINLL.SelectedIndexChanged
         Call UnitConversionHelpers.WriteScaledOutput(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.LengthUnits, INLL)
     End Sub
 
-    Private Sub RefreshNormalLevel(sender As Object, e As EventArgs)
+    Private Sub RefreshNormalLevel(sender As Object, e As EventArgs) Handles ComboBoxNLL.SelectedIndexChanged
         Call UnitConversionHelpers.WriteScaledOutput(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.LengthUnits, NormalLiquidLevel)
     End Sub
 
-    Private Sub ClearAllInputs(sender As Object, e As EventArgs)
+    Private Sub ClearAllInputs(sender As Object, e As EventArgs) Handles NewToolStripMenuItem.Click
         If MsgBox(CommonStrings.GetStringNew(), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, CommonStrings.GetStringNewTitle()) = MsgBoxResult.Yes Then
 
             ' Only TextBoxes directly inside a GroupBox on a tab, or inside a Panel within such a
@@ -379,16 +379,16 @@ Partial Public Class SepRate
         End If
     End Sub
 
-    Private Sub HeavyHeightChanged(sender As Object, e As EventArgs)
+    Private Sub HeavyHeightChanged(sender As Object, e As EventArgs) Handles TextBoxHe.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, HeavyHeight)
 
     End Sub
 
-    Private Sub RefreshHeavyHeight(sender As Object, e As EventArgs)
+    Private Sub RefreshHeavyHeight(sender As Object, e As EventArgs) Handles ComboBoxHe.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, HeavyHeight)
     End Sub
 
-    Private Sub SaveFile(sender As Object, e As EventArgs)
+    Private Sub SaveFile(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
         ' In VB, Nothing = "" is True, so an unset tag counts as empty. A file name chosen earlier
         ' is kept. Only a blank name gets a default, taken from the tag when there is one.
         If Rotulo_Tag = "" And SaveFileDialog1.FileName = "" Then
@@ -454,7 +454,7 @@ Partial Public Class SepRate
         End If
     End Sub
 
-    Private Sub OpenFile(sender As Object, e As EventArgs)
+    Private Sub OpenFile(sender As Object, e As EventArgs) Handles LoadToolStripMenuItem.Click
         ' Any error raised here, or passed up from CargoArchivo, is skipped and execution
         ' continues, so a failed load shows no message.
         On Error Resume Next

@@ -64,25 +64,24 @@ Partial Public Class SepRate
 
         'ME1H
         UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS1.Diameter)
-        ' The box shows the stored k divided by 0.3048, so 0.03048 read shows 0.1. The same
-        ' scaling is applied to each internals dialog's k below.
-        UnitConversionHelpers.ShowPlainOrZero(FormaS1.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+        ' k is stored in m/s and shown in the unit of each internals dialog's k combo.
+        UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxk, FormaS1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS1.Length)
 
         'ME2H
         UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Height)
         UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Width)
-        UnitConversionHelpers.ShowPlainOrZero(FormaS2.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxk, FormaS2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS2.Depth)
 
 
         'ME3H
         UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS3.Height)
-        UnitConversionHelpers.ShowPlainOrZero(FormaS3.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxk, FormaS3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS3.Length)
 
         'ME4H
         UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Length)
         UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Width)
         UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Sagitta)
-        UnitConversionHelpers.ShowPlainOrZero(FormaS4.TextBoxk, ob_LeerArchivo.ReadDouble / 0.3048)
+        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxk, FormaS4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS4.Depth)
 
         'Copio los datos del criterio de Souders
         UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxDd, ob_LeerArchivo.ReadDouble * 1000000)
@@ -104,23 +103,23 @@ Partial Public Class SepRate
     End Sub
 
 
-    Private Sub ParseH(sender As Object, e As EventArgs)
+    Private Sub ParseH(sender As Object, e As EventArgs) Handles TextBoxH.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.DatTd_Longitud, Height)
     End Sub
 
-    Private Sub ParseHLL(sender As Object, e As EventArgs)
+    Private Sub ParseHLL(sender As Object, e As EventArgs) Handles TextBoxHLL.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, HighLiquidLevel)
     End Sub
 
-    Private Sub ParseLLL(sender As Object, e As EventArgs)
+    Private Sub ParseLLL(sender As Object, e As EventArgs) Handles TextBoxLLL.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, LowLiquidLevel)
     End Sub
 
-    Private Sub FormatHLL(sender As Object, e As EventArgs)
+    Private Sub FormatHLL(sender As Object, e As EventArgs) Handles ComboBoxHLL.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, HighLiquidLevel)
     End Sub
 
-    Private Sub FormatLLL(sender As Object, e As EventArgs)
+    Private Sub FormatLLL(sender As Object, e As EventArgs) Handles ComboBoxLLL.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, LowLiquidLevel)
     End Sub
 
@@ -128,7 +127,7 @@ Partial Public Class SepRate
     ''' Writes the same NormalLiquidLevel field into the second NLL box, so both boxes reflect one
     ''' value.
     ''' </summary>
-    Private Sub FormatNLL2(sender As Object, e As EventArgs)
+    Private Sub FormatNLL2(sender As Object, e As EventArgs) Handles ComboBoxNLL2.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxNLL2, ComboBoxNLL2, UnitConversionHelpers.DatTd_Longitud, NormalLiquidLevel)
     End Sub
 
@@ -137,7 +136,7 @@ Partial Public Class SepRate
     ''' phase. For three-phase types it does the same for the heavy phase between the interface
     ''' levels.
     ''' </summary>
-    Private Sub ComputeSurgeHoldup(sender As Object, e As EventArgs)
+    Private Sub ComputeSurgeHoldup(sender As Object, e As EventArgs) Handles ButtonGoLL.Click
         If HighLiquidLevel <= 0 Then
             UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolHll())
             Exit Sub
@@ -263,16 +262,16 @@ Partial Public Class SepRate
 
     End Sub
 
-    Private Sub ShowAndCloseFirstDialog(sender As Object, e As EventArgs)
+    Private Sub ShowAndCloseFirstDialog(sender As Object, e As EventArgs) Handles ImportFromHYSYSToolStripMenuItem.Click
         FormaS0.ShowDialog() 'forma modal
         FormaS0.Close()
     End Sub
 
-    Private Sub OpenSecondDialog(sender As Object, e As EventArgs)
+    Private Sub OpenSecondDialog(sender As Object, e As EventArgs) Handles SelectStandardSizeToolStripMenuItem.Click
         AlgoritmoL.ShowDialog()
     End Sub
 
-    Private Sub ConfirmMethodChange(sender As Object, e As EventArgs)
+    Private Sub ConfirmMethodChange(sender As Object, e As EventArgs) Handles ComboBoxMethod.SelectedIndexChanged
 
         If ComboBoxMethod.SelectedItem = SepRateStrings.GetModoDiseno() Then
             If MsgBox(SepRateStrings.GetStringArrancoAsist(), MsgBoxStyle.Question + MsgBoxStyle.YesNo, CommonStrings.GetMsgBoxQuestion()) = vbYes Then
@@ -286,7 +285,7 @@ Partial Public Class SepRate
 
     End Sub
 
-    Private Sub OpenMethodDialog(sender As Object, e As EventArgs)
+    Private Sub OpenMethodDialog(sender As Object, e As EventArgs) Handles LabelME.Click
         ' The dialog depends on both vessel orientation and internals. For vertical vessels,
         ' horizontal internals open FormaS1 and vertical internals open FormaS2. For horizontal
         ' vessels the pairing switches to FormaS4 and FormaS3. FormaS5 serves the no-internals
@@ -314,15 +313,15 @@ Partial Public Class SepRate
 
     End Sub
 
-    Private Sub FormatMuh(sender As Object, e As EventArgs)
+    Private Sub FormatMuh(sender As Object, e As EventArgs) Handles ComboBoxMuh.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, HeavyViscosity)
     End Sub
 
-    Private Sub ParseMuh(sender As Object, e As EventArgs)
+    Private Sub ParseMuh(sender As Object, e As EventArgs) Handles TextBoxMuh.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, HeavyViscosity)
     End Sub
 
-    Private Sub ComputeZ(sender As Object, e As EventArgs)
+    Private Sub ComputeZ(sender As Object, e As EventArgs) Handles LabelZ.Click
         ' Any non-positive pressure, temperature or specific gravity shows the message and puts 1
         ' in the box instead of calling the correlation. The check reads the fields, not the text
         ' boxes.
@@ -335,26 +334,26 @@ Partial Public Class SepRate
         End If
     End Sub
 
-    Private Sub FormatIHLL(sender As Object, e As EventArgs)
+    Private Sub FormatIHLL(sender As Object, e As EventArgs) Handles ComboBoxIHLL.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, InterfaceHighLevel)
     End Sub
 
-    Private Sub FormatILLL(sender As Object, e As EventArgs)
+    Private Sub FormatILLL(sender As Object, e As EventArgs) Handles ComboBoxILLL.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ILLL)
     End Sub
 
-    Private Sub ParseILLL(sender As Object, e As EventArgs)
+    Private Sub ParseILLL(sender As Object, e As EventArgs) Handles TextBoxILLL.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ILLL)
     End Sub
 
     ''' <summary>
     ''' The second INLL box shows the same INLL field as TextBoxINLL.
     ''' </summary>
-    Private Sub FormatINLL2(sender As Object, e As EventArgs)
+    Private Sub FormatINLL2(sender As Object, e As EventArgs) Handles ComboBoxINLL2.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxINLL2, ComboBoxINLL2, UnitConversionHelpers.DatTd_Longitud, INLL)
     End Sub
 
-    Private Sub ParseIHLL(sender As Object, e As EventArgs)
+    Private Sub ParseIHLL(sender As Object, e As EventArgs) Handles TextBoxIHLL.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, InterfaceHighLevel)
     End Sub
 End Class

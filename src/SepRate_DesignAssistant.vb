@@ -134,11 +134,11 @@ Public Class SepRate_DesignAssistant
         ' With no flows entered the main calculation is skipped. Otherwise it runs again, whether
         ' or not a size was applied.
         If Qg = 0 And Ql = 0 Then
-            Me.Hide()
+            Me.Close()
             Principal.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
         Else
             Principal.ButtonGo_Click(sender, e)
-            Me.Hide()
+            Me.Close()
             Principal.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
         End If
 

@@ -21,7 +21,7 @@ Public Class SepRate_ME4
     End Sub
 
     Private Sub TextBoxX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxX.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxX, ComboBoxX, UnitConversionHelpers.LengthUnits, Sagitta)
+        UnitConversionHelpers.ReadFactorInput(TextBoxX, ComboBoxX, UnitConversionHelpers.DiameterUnits, Sagitta)
 
         ' Chord needs both sagitta and vessel diameter; if either is zero, the chord box is left
         ' blank.
@@ -35,16 +35,16 @@ Public Class SepRate_ME4
             ' gives NaN.
             Phi = Math.Acos(((Separateur.VesselDiameter / 2) - Sagitta) / (Separateur.VesselDiameter / 2))
             Chord = Math.Sin(Phi) * Separateur.VesselDiameter
-            UnitConversionHelpers.ShowScaledValue(TextBoxWA, ComboBoxWA, UnitConversionHelpers.LengthUnits, Chord)
+            UnitConversionHelpers.ShowScaledValue(TextBoxWA, ComboBoxWA, UnitConversionHelpers.DiameterUnits, Chord)
         End If
     End Sub
 
     Private Sub ComboBoxX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxX.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxX, ComboBoxX, UnitConversionHelpers.LengthUnits, Sagitta)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxX, ComboBoxX, UnitConversionHelpers.DiameterUnits, Sagitta)
     End Sub
 
     Private Sub TextBoxW_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxW.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxW, ComboBoxW, UnitConversionHelpers.LengthUnits, Width)
+        UnitConversionHelpers.ReadFactorInput(TextBoxW, ComboBoxW, UnitConversionHelpers.DiameterUnits, Width)
 
         ' The width and length handlers both recompute area because either one can change last.
         ' Area stays blank until both are nonzero.
@@ -58,7 +58,7 @@ Public Class SepRate_ME4
     End Sub
 
     Private Sub ComboBoxW_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxW.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxW, ComboBoxW, UnitConversionHelpers.LengthUnits, Width)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxW, ComboBoxW, UnitConversionHelpers.DiameterUnits, Width)
     End Sub
 
     Private Sub ComboBoxA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxA.SelectedIndexChanged
@@ -66,7 +66,7 @@ Public Class SepRate_ME4
     End Sub
 
     Private Sub TextBoxL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxL.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxL, ComboBoxL, UnitConversionHelpers.LengthUnits, Length)
+        UnitConversionHelpers.ReadFactorInput(TextBoxL, ComboBoxL, UnitConversionHelpers.DiameterUnits, Length)
 
         If (Width = 0) Or (Length = 0) Then
             TextBoxA.Text = ""
@@ -78,7 +78,7 @@ Public Class SepRate_ME4
     End Sub
 
     Private Sub ComboBoxL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxL.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxL, ComboBoxL, UnitConversionHelpers.LengthUnits, Length)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxL, ComboBoxL, UnitConversionHelpers.DiameterUnits, Length)
     End Sub
 
     Private Sub Labelk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Labelk.Click

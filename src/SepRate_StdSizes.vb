@@ -73,8 +73,9 @@ Public Class SepRate_StdSizes
                              My.Forms.SepRate.Height * 0.3,
                              My.Forms.SepRate.NormalLiquidLevel)
 
-        ' The interface level is written only when the heavy-phase panel is enabled.
-        If My.Forms.SepRate.PanelHeavyProps.Enabled = True Then
+        ' The interface level is written only for the three-phase types. (The heavy-phase panel
+        ' reads as disabled while this dialog is modal.)
+        If My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
           Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxINLL,
                                My.Forms.SepRate.ComboBoxINLL,
                                UnitConversionHelpers.LengthUnits,
@@ -95,7 +96,7 @@ Public Class SepRate_StdSizes
                              UnitConversionHelpers.LengthUnits,
                              My.Forms.SepRate.VesselDiameter * 0.5,
                              My.Forms.SepRate.NormalLiquidLevel)
-        If My.Forms.SepRate.PanelHeavyProps.Enabled = True Then
+        If My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
           Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxINLL,
                                My.Forms.SepRate.ComboBoxINLL,
                                UnitConversionHelpers.LengthUnits,
