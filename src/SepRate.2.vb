@@ -229,7 +229,7 @@ Partial Public Class SepRate
             ' floating-point rounding). Example: D = 1.5 and NLL = 0.6 give 0.7476.
             Call UnitConversionHelpers.ShowScaledOrZero(vBD_3.TextBoxH, vBD_3.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter - NormalLiquidLevel - 0.15239999999999998, vBD_3.Height)
             Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxX, vBD_4.ComboBoxX, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.25, vBD_4.Sagitta)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxW, vBD_4.ComboBoxW, UnitConversionHelpers.DiameterUnits, vBD_4.Chord * 0.5, vBD_4.Chord)
+            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxW, vBD_4.ComboBoxW, UnitConversionHelpers.DiameterUnits, vBD_4.Chord * 0.5, vBD_4.Width)
             Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxL, vBD_4.ComboBoxL, UnitConversionHelpers.DiameterUnits, vBD_4.Chord * 0.5, vBD_4.Length)
         End If
     End Sub

@@ -172,6 +172,14 @@ Public Class SepRateTests
                    ClickLabel(f.LabelME)
                    Assert.Equal(4, rows)
                    Assert.Equal(0.19812, Forms.SepRate_ME3.Length, 6)
+
+                   ' Horizontal vessel, horizontal pad (ME4), D 60 in = 1.524 m: X = D/4 = 0.381 m,
+                   ' chord = 1.524·sin(acos(0.381/0.762)) = 1.3198 m, W = L = chord/2 = 0.6599 m,
+                   ' A = 0.4355 m², however often the diameter and level are retyped.
+                   f.ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal()
+                   f.TextBoxDi.Text = "60"
+                   f.TextBoxNLL.Text = "0.762"
+                   Assert.Equal(0.435, Forms.SepRate_ME4.Area, 3)
                    f.Close()
                End Sub)
     End Sub
