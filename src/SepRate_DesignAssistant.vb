@@ -164,9 +164,13 @@ Public Class SepRate_DesignAssistant
                 'Actualizar INLL
                 ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, Principal.INLL)
             Case SepRateStrings.GetTipoHor2F()
+                'Actualizar He (as in the loop: L less 1 ft)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
                 'Actualizar NLL
                 ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
             Case SepRateStrings.GetTipoHor3F()
+                'Actualizar He (as in the loop: L less 1 ft)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
                 'Actualizar NLL
                 ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
                 'Actualizar INLL
