@@ -13,7 +13,7 @@ Public Class _Iteration
         Call PopulateUnitCombo(ComboBoxP, DiffPressureUnits, "PresionDif")
         Call PopulateUnitCombo(ComboBoxD, DiameterUnits, "Diametro")
         ' The last GetSetting argument is the default, used when the setting has never been saved.
-        Call ShowScaledOrZero(TextBoxQl, ComboBoxQl, LiquidFlowUnits, GetSetting("Belvitia", "Iteracion", "Caudalliq", 0.0001), _valueQl)
+        Call ShowScaledOrZero(TextBoxQl, ComboBoxQl, LiquidFlowUnits, GetSetting("Belvitia", "Iteracion", "CaudalLiq", 0.0001), _valueQl)
         Call ShowScaledOrZero(TextBoxQg, ComboBoxQg, GasFlowUnits, GetSetting("Belvitia", "Iteracion", "CaudalGas", 100), _valueQg)
         Call ShowScaledOrZero(TextBoxP, ComboBoxP, DiffPressureUnits, GetSetting("Belvitia", "Iteracion", "Presion", 1000), _valueP)
         Call ShowScaledOrZero(TextBoxD, ComboBoxD, DiameterUnits, GetSetting("Belvitia", "Iteracion", "Diametro", 0.00254), _valueD)

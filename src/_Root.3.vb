@@ -486,6 +486,7 @@ Partial Public Class _Root
         UnidadesToolStripMenuItem.Click, MetroButtonDefUnits.Click
 
         DefUnits.ShowDialog()
+        DefUnits.Dispose()
 
     End Sub
 
@@ -507,6 +508,7 @@ Partial Public Class _Root
         IterationToleranceToolStripMenuItem.Click, MetroButtonIterTol.Click
 
         ItTolForm.ShowDialog()
+        ItTolForm.Dispose()
 
     End Sub
 
@@ -530,7 +532,7 @@ Partial Public Class _Root
         ' Process.Start throws when the file is missing or has no associated program. The catch
         ' turns that into a message instead of an unhandled error.
         Try
-            Process.Start(Application.StartupPath & "\User's Guide.pdf")
+            OpenWithDefaultProgram(IO.Path.Combine(Application.StartupPath, "User's Guide.pdf"))
 
         Catch
             UnitConversionHelpers.ClearStatus(RootStrings.GetNoPdf())
@@ -708,7 +710,7 @@ Partial Public Class _Root
 
     Private Sub OnDonateClick(sender As Object, e As EventArgs) Handles DonationsToolStripMenuItem.Click
 
-        Process.Start("http://calcsuite.example/donate.html")
+        OpenWithDefaultProgram("http://calcsuite.example/donate.html")
 
     End Sub
 
@@ -729,7 +731,7 @@ Partial Public Class _Root
     Private Sub OnLicenseClick(sender As Object, e As EventArgs) Handles LicenseToolStripMenuItem.Click, MetroButtonLicense.Click
 
         Try
-            Process.Start(Application.StartupPath & "\License.txt")
+            OpenWithDefaultProgram(IO.Path.Combine(Application.StartupPath, "License.txt"))
 
         Catch
             UnitConversionHelpers.ClearStatus(RootStrings.GetNoLicense())
@@ -746,7 +748,7 @@ Partial Public Class _Root
 
     Private Sub OnWebsiteClick(sender As Object, e As EventArgs) Handles VisitWebPageToolStripMenuItem.Click
 
-        Process.Start("http://www.calcsuite.example")
+        OpenWithDefaultProgram("http://www.calcsuite.example")
 
     End Sub
 

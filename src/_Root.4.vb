@@ -63,10 +63,22 @@ Partial Public Class _Root
         SaveSetting("Belvitia", "General", "MetroColor", sender.tag.ToString)
     End Sub
     Private Sub OpenWebsiteLinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelWebsite.LinkClicked
-        Process.Start("http://www.vendor.example")
+        OpenWithDefaultProgram("http://www.vendor.example")
     End Sub
     Private Sub OpenEmailLinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelMail.LinkClicked
-        Process.Start("mailto:contact@vendor.example")
+        OpenWithDefaultProgram("mailto:contact@vendor.example")
+    End Sub
+    ''' <summary>
+    ''' Hands a file, web page or mail link to the desktop's default program. Mono does not do that
+    ''' on Linux, so xdg-open is asked there; a missing file throws, as Process.Start does on Windows.
+    ''' </summary>
+    Private Sub OpenWithDefaultProgram(ByVal target As String)
+        If IO.Path.IsPathRooted(target) AndAlso Not IO.File.Exists(target) Then Throw New IO.FileNotFoundException(target)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & target & """")
+        Else
+            Process.Start(target)
+        End If
     End Sub
     Private Sub ShowAboutMessage(sender As Object, e As EventArgs) Handles LabelSG.Click
         UnitConversionHelpers.ShowInfoMessage("Voilà!")

@@ -31,7 +31,7 @@ Public Class _Units
         For i = LBound(DeltaP) To UBound(DeltaP)
             Me.ComboBoxDP.Items.Insert(i, DeltaP(i).UnitName)
         Next i
-        Me.ComboBoxDP.SelectedItem = GetSetting("Belvitia", "Unidades", "DeltaPresion", "kgf/cm²")
+        Me.ComboBoxDP.SelectedItem = GetSetting("Belvitia", "Unidades", "PresionDif", "kgf/cm²")
 
         UnitConversionHelpers.PopulateDensityUnits(Me.ComboBoxRho)
         Me.ComboBoxRho.SelectedItem = GetSetting("Belvitia", "Unidades", "Densidad", "kg/m³")
@@ -73,7 +73,7 @@ Public Class _Units
         SaveSetting("Belvitia", "Unidades", "CaudalGas", Me.ComboBoxQgas.SelectedItem)
         SaveSetting("Belvitia", "Unidades", "Temperatura", Me.ComboBoxT.SelectedItem)
         SaveSetting("Belvitia", "Unidades", "Presion", Me.ComboBoxP.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "DeltaPresion", Me.ComboBoxDP.SelectedItem)
+        SaveSetting("Belvitia", "Unidades", "PresionDif", Me.ComboBoxDP.SelectedItem)
         SaveSetting("Belvitia", "Unidades", "Densidad", Me.ComboBoxRho.SelectedItem)
         SaveSetting("Belvitia", "Unidades", "Diametro", Me.ComboBoxD.SelectedItem)
         SaveSetting("Belvitia", "Unidades", "Altura", Me.ComboBoxH.SelectedItem)
@@ -110,8 +110,8 @@ Public Class _Units
 
     Private Sub ButtonImperial_Click(sender As Object, e As EventArgs) Handles ButtonImperial.Click
 
-        Me.ComboBoxQliq.SelectedItem = "BBL/d"
-        Me.ComboBoxQgas.SelectedItem = "MMSCFD"
+        Me.ComboBoxQliq.SelectedItem = "bbl/d"
+        Me.ComboBoxQgas.SelectedItem = "MSCFD"
 
         Me.ComboBoxT.SelectedItem = "°F"
         Me.ComboBoxP.SelectedItem = "psi(g)"
