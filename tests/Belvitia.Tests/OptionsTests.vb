@@ -38,7 +38,8 @@ Public Class OptionsTests
         End Try
     End Sub
 
-    Private Shared Sub RaiseEvent_(target As Object, method As String, e As EventArgs)
+    ''' <summary>Raises an event of a control the way a click of the user does.</summary>
+    Private Shared Sub Raise(target As Object, method As String, e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
@@ -113,7 +114,7 @@ Public Class OptionsTests
                    Try
                        main.MetroTabControl1.SelectedTab = main.TabPageOptions
                        main.MetroListViewLang.Items(1).Selected = True
-                       RaiseEvent_(main.MetroListViewLang, "OnClick", EventArgs.Empty)
+                       Raise(main.MetroListViewLang, "OnClick", EventArgs.Empty)
                        Assert.Equal("es", GetSetting("Belvitia", "General", "Idioma", ""))
                        Assert.True(main.LanguageOption1MenuItem.Checked)
                        Assert.False(main.EnglishToolStripMenuItem.Checked)
@@ -195,7 +196,7 @@ Public Class OptionsTests
                        ' Xvfb has no window manager to minimize the window; it is hidden as
                        ' _Root_SizeChanged hides it on a minimize.
                        main.Visible = False
-                       RaiseEvent_(main.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+                       Raise(main.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
                        Assert.True(main.Visible)
                        Assert.Equal(FormWindowState.Normal, main.WindowState)
                        Restart(Sub(root) Assert.True(root.MetroToggleMinSysTray.Checked))
@@ -228,7 +229,7 @@ Public Class OptionsTests
                        Assert.Equal(main.LabelCopy2.Text, about)
                        main.VisitWebPageToolStripMenuItem.PerformClick()
                        main.DonationsToolStripMenuItem.PerformClick()
-                       RaiseEvent_(main.LinkLabelMail, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.LinkLabelMail.Links(0)))
+                       Raise(main.LinkLabelMail, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.LinkLabelMail.Links(0)))
                        For i = 1 To 50
                            If File.Exists(log) AndAlso File.ReadAllLines(log).Length = 3 Then Exit For
                            Thread.Sleep(100)
