@@ -474,7 +474,7 @@ Partial Public Class _Root
         ' Show on a default form instance reuses that instance. A second click brings back the
         ' same window instead of opening a new one. The dialog handlers use ShowDialog, which
         ' blocks this form until they close.
-        TwoPhaseForm.Show()
+        ShowCalculator(TwoPhaseForm)
 
     End Sub
 
@@ -493,14 +493,14 @@ Partial Public Class _Root
     Private Sub OnOpenSecondaryPanelClick(sender As Object, e As EventArgs) Handles _
         ConverseToolStripMenuItem.Click, MetroButtonUnitConv.Click
 
-        UnitconvForm.Show()
+        ShowCalculator(UnitconvForm)
 
     End Sub
 
     Private Sub OnOpenTertiaryPanelClick(sender As Object, e As EventArgs) Handles _
         InterpolToolStripMenuItem.Click, MetroButtonInterpol.Click
 
-        InterpolForm.Show()
+        ShowCalculator(InterpolForm)
 
     End Sub
 
@@ -515,14 +515,14 @@ Partial Public Class _Root
     Private Sub OnOpenPreferencesDialogClick(sender As Object, e As EventArgs) Handles _
         GasDropToolStripMenuItem.Click, MetroButtonGasDrop.Click
 
-        GasdpForm.Show()
+        ShowCalculator(GasdpForm)
 
     End Sub
 
     Private Sub OnOpenReportPanelClick(sender As Object, e As EventArgs) Handles _
         LiqDropToolStripMenuItem.Click, MetroButtonLiqDrop.Click
 
-        LiqdpForm.Show()
+        ShowCalculator(LiqdpForm)
 
     End Sub
 
@@ -543,14 +543,14 @@ Partial Public Class _Root
     Private Sub OnOpenChartPanelClick(sender As Object, e As EventArgs) Handles _
         PumpPowerToolStripMenuItem.Click, MetroButtonPumpPower.Click
 
-        PumpPowerForm.Show()
+        ShowCalculator(PumpPowerForm)
 
     End Sub
 
     Private Sub OnOpenCalculatorPanelClick(sender As Object, e As EventArgs) Handles _
         VesselSizeToolStripMenuItem.Click, MetroButtonVesselSize.Click
 
-        DVForm.Show()
+        ShowCalculator(DVForm)
 
     End Sub
 
@@ -564,7 +564,7 @@ Partial Public Class _Root
     Private Sub OnOpenTablePanelClick(sender As Object, e As EventArgs) Handles _
         CompPowerToolStripMenuItem.Click, MetroButtonCompPower.Click
 
-        PResPowerForm.Show()
+        ShowCalculator(PResPowerForm)
 
     End Sub
 
@@ -635,35 +635,35 @@ Partial Public Class _Root
     Private Sub OnOpenGraphPanelClick(sender As Object, e As EventArgs) Handles _
         PumpNPSHToolStripMenuItem.Click, MetroButtonPumpNPSH.Click
 
-        PumpNPHSForm.Show()
+        ShowCalculator(PumpNPHSForm)
 
     End Sub
 
     Private Sub OnOpenDiagramPanelClick(sender As Object, e As EventArgs) Handles _
         TwoSizeToolStripMenuItem.Click, MetroButtonTwoSize.Click
 
-        TwoSizeForm.Show()
+        ShowCalculator(TwoSizeForm)
 
     End Sub
 
     Private Sub OnOpenLogPanelClick(sender As Object, e As EventArgs) Handles _
         ExpSizeToolStripMenuItem.Click, MetroButtonExpSize.Click
 
-        ExpSizeForm.Show()
+        ShowCalculator(ExpSizeForm)
 
     End Sub
 
     Private Sub OnOpenNotesPanelClick(sender As Object, e As EventArgs) Handles _
         GasPSVToolStripMenuItem.Click, MetroButtonGasPSV.Click
 
-        GasPSVForm.Show()
+        ShowCalculator(GasPSVForm)
 
     End Sub
 
     Private Sub OnOpenSummaryPanelClick(sender As Object, e As EventArgs) Handles _
         LiqPSVToolStripMenuItem.Click, MetroButtonLiqPSV.Click
 
-        LiqPSVForm.Show()
+        ShowCalculator(LiqPSVForm)
 
     End Sub
 
@@ -676,21 +676,21 @@ Partial Public Class _Root
     Private Sub OnOpenReferencePanelClick(sender As Object, e As EventArgs) Handles _
         HeaderRateToolStripMenuItem.Click, MetroButtonHeaderRate.Click
 
-        HeaderRateForm.Show()
+        ShowCalculator(HeaderRateForm)
 
     End Sub
 
     Private Sub OnOpenHistoryPanelClick(sender As Object, e As EventArgs) Handles _
         SteamPropertiesToolStripMenuItem.Click, MetroButtonSteamTable.Click
 
-        SteamTableForm.Show()
+        ShowCalculator(SteamTableForm)
 
     End Sub
 
     Private Sub OnOpenIndexPanelClick(sender As Object, e As EventArgs) Handles _
         SteamPSVToolStripMenuItem.Click, MetroButtonSteamPSV.Click
 
-        SteamPSVForm.Show()
+        ShowCalculator(SteamPSVForm)
 
     End Sub
 
@@ -724,7 +724,7 @@ Partial Public Class _Root
     Private Sub OnOpenAnalysisPanelClick(sender As Object, e As EventArgs) Handles _
         LiqValveToolStripMenuItem.Click, MetroButtonLiqValve.Click
 
-        LiqCtrlValvForm.Show()
+        ShowCalculator(LiqCtrlValvForm)
 
     End Sub
 
@@ -742,7 +742,7 @@ Partial Public Class _Root
     Private Sub OnOpenModelPanelClick(sender As Object, e As EventArgs) Handles _
         GasValveToolStripMenuItem.Click, MetroButtonGasValve.Click
 
-        GasCtrlValvForm.Show()
+        ShowCalculator(GasCtrlValvForm)
 
     End Sub
 

@@ -109,31 +109,43 @@ Partial Public Class _Root
             ' Strings.Right returns the whole argument when it is shorter than 4 characters. The
             ' comparison ignores case.
             If Strings.Right(argument, 4).ToLower = ".cpo" Then
-                IngresoProduccion.Show()
+                ShowCalculator(IngresoProduccion)
                 IngresoProduccion.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".sra" Then
-                EscogeProduccion.Show()
+                ShowCalculator(EscogeProduccion)
                 EscogeProduccion.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".dpg" Then
-                ProduccionPorDuchaG.Show()
+                ShowCalculator(ProduccionPorDuchaG)
                 ProduccionPorDuchaG.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".dpl" Then
-                ProduccionPorDuchaL.Show()
+                ShowCalculator(ProduccionPorDuchaL)
                 ProduccionPorDuchaL.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".nps" Then
-                NumeroPrimo.Show()
+                ShowCalculator(NumeroPrimo)
                 NumeroPrimo.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".psg" Then
-                ProduccionSegunGirada.Show()
+                ShowCalculator(ProduccionSegunGirada)
                 ProduccionSegunGirada.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".psl" Then
-                ProduccionSegunLanzamiento.Show()
+                ShowCalculator(ProduccionSegunLanzamiento)
                 ProduccionSegunLanzamiento.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".pss" Then
-                ProduccionSegunSolapamiento.Show()
+                ShowCalculator(ProduccionSegunSolapamiento)
                 ProduccionSegunSolapamiento.CargoArchivo(argument)
             End If
         Next
+    End Sub
+    ''' <summary>
+    ''' Shows a calculator, as an MDI child when this window is an MDI container. Under Mono a form
+    ''' must be a child, off the taskbar, before it first shows: one that becomes so in its own Load
+    ''' is loaded twice and throws when it is closed.
+    ''' </summary>
+    Private Sub ShowCalculator(ByVal calculator As Form)
+        If IsMdiContainer Then
+            calculator.MdiParent = Me
+            calculator.ShowInTaskbar = False
+        End If
+        calculator.Show()
     End Sub
     Private Sub EmptyHandler(sender As Object, e As EventArgs) Handles MetroToggleMetroUI.CheckedChanged
     End Sub

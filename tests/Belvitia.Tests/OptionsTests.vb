@@ -160,7 +160,7 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
-    Public Sub IndependentWindowsOffMakesAnMdiWindowWithAMenu()
+    Public Sub IndependentWindowsOffMakesAnMdiWindowWithAMenuAndChildCalculators()
         Dim restore = Keep("General", "MetroUI")
         Ui.Run(Sub()
                    Dim main = Forms.MainForm
@@ -176,6 +176,11 @@ Public Class OptionsTests
                                    Assert.True(root.IsMdiContainer)
                                    Assert.False(root.ShowIndependentWindowsToolStripMenuItem.Checked)
                                End Sub)
+                       ' A calculator opens inside this window and is loaded once: its unit list holds each unit once.
+                       main.LiqValveToolStripMenuItem.PerformClick()
+                       Assert.Same(main, Forms.LiqValve.MdiParent)
+                       Assert.Equal(9, Forms.LiqValve.ComboBoxQ.Items.Count)
+                       Forms.LiqValve.Close()
                    Finally
                        If main.ShowIndependentWindowsToolStripMenuItem.Checked <> independent Then main.ShowIndependentWindowsToolStripMenuItem.PerformClick()
                        restore()
