@@ -12,7 +12,7 @@ Public Class SepRate_HYSYS
             Hysys.Visible = True
         Catch ex As Exception
             MsgBox(SepRateHysysStrings.GetStringNoHayHysys(), MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError())
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End Try
 
@@ -20,8 +20,8 @@ Public Class SepRate_HYSYS
         Me.ListBoxSheets.Items.Clear()
         Me.ListBoxStreams.Items.Clear()
 
-        ' Which picture stays on top shows the state: green means the simulator started with no
-        ' case, yellow means cases are open.
+        ' Which picture stays on top shows the state: yellow means the simulator started with no
+        ' case, green means cases are open.
         If Hysys.SimulationCases.Count = 0 Then
             Me.Label1.Text = SepRateHysysStrings.GetStringHysysOk()
             PictureBoxRed.SendToBack()
@@ -138,11 +138,11 @@ Public Class SepRate_HYSYS
 
                 My.Forms.SepRate.TextBoxZ.Text = Math.Round(fluid.VapourPhase.CompressibilityValue, 3)
 
-                UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMug, My.Forms.SepRate.ComboBoxMug, UnitConversionHelpers.ViscosityUnits, fluid.VapourPhase.ViscosityValue / 100)
+                UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMug, My.Forms.SepRate.ComboBoxMug, UnitConversionHelpers.ViscosityUnits, fluid.VapourPhase.ViscosityValue / 1000)
 
                 UnitConversionHelpers.ShowDensityValue(My.Forms.SepRate.TextBoxRhol, My.Forms.SepRate.ComboBoxRhol, fluid.LightLiquidPhase.MassDensityValue)
 
-                UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMul, My.Forms.SepRate.ComboBoxMul, UnitConversionHelpers.ViscosityUnits, fluid.LightLiquidPhase.ViscosityValue / 100)
+                UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMul, My.Forms.SepRate.ComboBoxMul, UnitConversionHelpers.ViscosityUnits, fluid.LightLiquidPhase.ViscosityValue / 1000)
 
 
                 ' Heavy-liquid properties are copied only for the vertical and horizontal
@@ -150,7 +150,7 @@ Public Class SepRate_HYSYS
                 If My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Or My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
                     UnitConversionHelpers.ShowDensityValue(My.Forms.SepRate.TextBoxRhoh, My.Forms.SepRate.ComboBoxRhoh, fluid.HeavyLiquidPhase.MassDensityValue)
 
-                    UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMuh, My.Forms.SepRate.ComboBoxMuh, UnitConversionHelpers.ViscosityUnits, fluid.HeavyLiquidPhase.ViscosityValue / 100)
+                    UnitConversionHelpers.ShowScaledValue(My.Forms.SepRate.TextBoxMuh, My.Forms.SepRate.ComboBoxMuh, UnitConversionHelpers.ViscosityUnits, fluid.HeavyLiquidPhase.ViscosityValue / 1000)
                 End If
 
                 ' Adding 273.15 turns the stream temperature from Celsius into Kelvin before it is
