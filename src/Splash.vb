@@ -4,8 +4,8 @@ Public Class Splash
     End Sub
 
     Private Sub Label5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Label5.Click
-        ' Process.Start with a URL opens it in the default browser.
-        Process.Start("http://software.example/donate.html")
+        ' The main window hands the address to the default browser.
+        My.Forms.MainForm.OpenWithDefaultProgram("http://software.example/donate.html")
     End Sub
 
 End Class

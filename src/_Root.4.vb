@@ -72,7 +72,7 @@ Partial Public Class _Root
     ''' Hands a file, web page or mail link to the desktop's default program. Mono does not do that
     ''' on Linux, so xdg-open is asked there; a missing file throws, as Process.Start does on Windows.
     ''' </summary>
-    Private Sub OpenWithDefaultProgram(ByVal target As String)
+    Friend Sub OpenWithDefaultProgram(ByVal target As String)
         If IO.Path.IsPathRooted(target) AndAlso Not IO.File.Exists(target) Then Throw New IO.FileNotFoundException(target)
         If Environment.OSVersion.Platform = PlatformID.Unix Then
             Process.Start("xdg-open", """" & target & """")
