@@ -1,15 +1,6 @@
 Imports System.IO
 
 Public Class EquipmentTests
-    ''' <summary>
-    ''' Opens a calculator as the user does: its tab page, then its button. The main window goes
-    ''' back to its first page, as the other test classes expect to find it.
-    ''' </summary>
-    Private Shared Sub Open(button As Button)
-        Forms.MainForm.MetroTabControl1.SelectedTab = CType(button.Parent, TabPage)
-        button.PerformClick()
-        Forms.MainForm.MetroTabControl1.SelectTab(0)
-    End Sub
 
     ''' <summary>Types a case into the compressor form: flow in MSm³/d (thousands), pressures in bar(a), temperatures in °C.</summary>
     Private Shared Sub TypeCompressorCase(f As CompPower, ps As String, pd As String)
@@ -34,7 +25,7 @@ Public Class EquipmentTests
     <Fact>
     Public Sub CompressorOneStageThenTwoStagesByThe150CRule()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonCompPower)
+                   Ui.Press(Forms.MainForm.MetroButtonCompPower)
                    Dim f = Forms.CompPower
                    ' 1000 MSm³/d = 1e6 Sm³/d = 11.5741 Sm³/s × 101325/(8.314472 × 288.15) = 489.496 mol/s.
                    ' x = (k - 1)/k = 0.230769. One stage 1 → 2 bar(a): r = 2, r^x = 1.173460,
@@ -81,7 +72,7 @@ Public Class EquipmentTests
     <Fact>
     Public Sub CompressorDischargeBelowSuctionIsRefused()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonCompPower)
+                   Ui.Press(Forms.MainForm.MetroButtonCompPower)
                    Dim f = Forms.CompPower
                    TypeCompressorCase(f, "5", "3")
                    f.ButtonCalc.PerformClick()
@@ -96,7 +87,7 @@ Public Class EquipmentTests
         Dim file = Path.Combine(Path.GetTempPath(), "equipment-test.cpo")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonCompPower)
+                   Ui.Press(Forms.MainForm.MetroButtonCompPower)
                    TypeCompressorCase(Forms.CompPower, "1", "6")
                    Ui.FileAnswer = file
                    Forms.CompPower.ToolStripButtonSave.PerformClick()
@@ -140,7 +131,7 @@ Public Class EquipmentTests
     <Fact>
     Public Sub VesselCarbonSteelWithEllipsoidalHeads()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonVesselSize)
+                   Ui.Press(Forms.MainForm.MetroButtonVesselSize)
                    Dim f = Forms.VesselSize
                    Assert.Equal({VesselSizeStrings.StringAdvertenciaASME}, Ui.Messages.ToArray())
                    TypeVessel(f, "150", "psi(g)", "60", "in", "0.85", "SA-516 Gr.70", VesselSizeStrings.Head_E)
@@ -160,7 +151,7 @@ Public Class EquipmentTests
     <Fact>
     Public Sub VesselStainlessWithHemisphericalHeads()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonVesselSize)
+                   Ui.Press(Forms.MainForm.MetroButtonVesselSize)
                    Dim f = Forms.VesselSize
                    TypeVessel(f, "10", "bar(g)", "1500", "mm", "1", "SA-240 Gr.316", VesselSizeStrings.Head_H)
                    Assert.Equal(VesselSizeStrings.Mat_SS, f.TextBoxType.Text)
@@ -176,7 +167,7 @@ Public Class EquipmentTests
     <Fact>
     Public Sub VesselWithoutJointEfficiencyIsRefused()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonVesselSize)
+                   Ui.Press(Forms.MainForm.MetroButtonVesselSize)
                    Dim f = Forms.VesselSize
                    TypeVessel(f, "150", "psi(g)", "60", "in", "", "SA-516 Gr.70", VesselSizeStrings.Head_E)
                    f.ButtonCalc.PerformClick()

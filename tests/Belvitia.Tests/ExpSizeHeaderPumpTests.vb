@@ -1,26 +1,11 @@
-Imports System.Reflection
 
 ''' <summary>Expansion vessel, two-phase line, flare header and pump power, each opened from the main window.</summary>
 Public Class ExpSizeHeaderPumpTests
 
-    ''' <summary>Raises Click on a label, as a mouse click does.</summary>
-    Private Shared Sub ClickLabel(label As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(label, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Clicks a calculator's button on its tab page of the main window, as a user does.</summary>
-    Private Shared Sub Open(button As Control)
-        Dim tabs = Forms.MainForm.MetroTabControl1
-        Dim shown = tabs.SelectedIndex
-        tabs.SelectedTab = CType(button.Parent, TabPage)
-        CType(button, IButtonControl).PerformClick()
-        tabs.SelectedIndex = shown
-    End Sub
-
     <Fact>
     Public Sub ExpansionVesselTakesPipeVolumeFromItsDialogAndFindsTheStandardSize()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonExpSize)
+                   Ui.Press(Forms.MainForm.MetroButtonExpSize)
                    Dim f = Forms.ExpSize
                    ' Segment 1 from the pipe class dialog shown in mm: 10" sch 40, Di 10.02 in = 0.254508 m,
                    ' 100 m: π/4·0.254508²·100 = 5.0874 m³. Segment 2 typed: 6 in, 50 m: π/4·0.1524²·50 =
@@ -39,7 +24,7 @@ Public Class ExpSizeHeaderPumpTests
                                                                  p.ListBoxSchedule.SelectedIndex = 4
                                                                  p.Button1.PerformClick()
                                                              End Sub)
-                               ClickLabel(d.LabelD)
+                               Ui.Click(d.LabelD)
                                diameterShown = d.TextBoxD.Text
                                d.TextBoxL.Text = "100"
                                d.ButtonAdd.PerformClick()
@@ -48,7 +33,7 @@ Public Class ExpSizeHeaderPumpTests
                                d.ButtonAdd.PerformClick()
                                d.ButtonOK.PerformClick()
                            End Sub)))
-                   ClickLabel(f.LabelVolPip)
+                   Ui.Click(f.LabelVolPip)
                    Assert.Equal({"10.02", "6"}, {diameterShown, f.TextBoxVolTotal.Text})
                    f.ComboBoxD.SelectedIndex = 0
                    f.ComboBoxH.SelectedIndex = 0
@@ -78,7 +63,7 @@ Public Class ExpSizeHeaderPumpTests
     <Fact>
     Public Sub TwoPhaseLineWithZTypedThenComputed()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonTwoSize)
+                   Ui.Press(Forms.MainForm.MetroButtonTwoSize)
                    Dim f = Forms.TwoSize
                    For Each c In {f.ComboBoxQg, f.ComboBoxQl, f.ComboBoxRho, f.ComboBoxP, f.ComboBoxT, f.ComboBoxRhoM, f.ComboBoxVe}
                        c.SelectedIndex = 0
@@ -116,7 +101,7 @@ Public Class ExpSizeHeaderPumpTests
     <Fact>
     Public Sub FlareHeaderListsTheMaximumFlowPerSizeAtTheMachNumber()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonHeaderRate)
+                   Ui.Press(Forms.MainForm.MetroButtonHeaderRate)
                    Dim f = Forms.HeaderRate
                    For Each c In {f.ComboBoxP, f.ComboBoxT, f.ComboBoxVs, f.ComboBoxV}
                        c.SelectedIndex = 0
@@ -147,7 +132,7 @@ Public Class ExpSizeHeaderPumpTests
     <Fact>
     Public Sub PumpPowerFromPressureRiseAndFromSuctionAndDischargeInEachPowerUnit()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonPumpPower)
+                   Ui.Press(Forms.MainForm.MetroButtonPumpPower)
                    Dim f = Forms.PumpPower
                    For Each c In {f.ComboBoxQ, f.ComboBoxDP, f.ComboBoxP1, f.ComboBoxP2, f.ComboBoxP}
                        c.SelectedIndex = 0

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' Gas line pressure drop (GasDrop) and the pipe dialogs it opens, run from the main window.
@@ -9,20 +8,8 @@ Imports System.Reflection
 ''' </summary>
 Public Class GasDropTests
 
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>A tab button clicks only on the shown tab page, as for a user; the page is restored.</summary>
-    Private Shared Sub Press(b As Button)
-        Dim tabs = Forms.MainForm.MetroTabControl1, shown = tabs.SelectedIndex
-        tabs.SelectedTab = CType(b.Parent, TabPage)
-        b.PerformClick()
-        tabs.SelectedIndex = shown
-    End Sub
-
     Private Shared Function Open(mode As Integer, equation As String) As GasDrop
-        Press(Forms.MainForm.MetroButtonGasDrop)
+        Ui.Press(Forms.MainForm.MetroButtonGasDrop)
         Dim g = Forms.GasDrop
         g.ComboBoxMet.SelectedIndex = mode
         g.ComboBoxEq.SelectedItem = equation
@@ -143,7 +130,7 @@ Public Class GasDropTests
                                                     f.ListView1.Items(6).Selected = True
                                                     f.Button1.PerformClick()
                                                 End Sub)
-                   Click(g.LabelEpsilon)
+                   Ui.Click(g.LabelEpsilon)
                    Assert.Equal("0.15", g.TextBoxEpsilon.Text)
                    ' 6" at 600#: 5.761 in inside.
                    Ui.WhenShown(Of _PipingClass)(Sub(f)
@@ -151,19 +138,19 @@ Public Class GasDropTests
                                                      f.ListBoxRating.SelectedItem = "600#"
                                                      f.Button1.PerformClick()
                                                  End Sub)
-                   Click(g.LabelD)
+                   Ui.Click(g.LabelD)
                    Assert.Equal("5.76", g.TextBoxD.Text)
                    ' Two standard 90° elbows (20 each) and a swing check (135), one elbow removed: 155.
                    Ui.WhenShown(Of _Fittings_L)(Sub(f)
                                                     For Each row In {1, 1, 15}
                                                         f.ListView1.Items(row).Selected = True
-                                                        Click(f.ListView1)
+                                                        Ui.Click(f.ListView1)
                                                     Next
                                                     f.ListView2.Items(0).Selected = True
-                                                    Click(f.ListView2)
+                                                    Ui.Click(f.ListView2)
                                                     f.Button1.PerformClick()
                                                 End Sub)
-                   Click(g.LabelLacc2)
+                   Ui.Click(g.LabelLacc2)
                    Assert.Equal("155", g.TextBoxLacc.Text)
                    ' Each dialog, once closed, leaves the calculator usable again.
                    Assert.True(g.Enabled)
@@ -233,7 +220,7 @@ Public Class GasDropTests
                 w.Write("Belvitia LiqDrop - Tipo 1")
             End Using
             Ui.Run(Sub()
-                       Press(Forms.MainForm.MetroButtonGasDrop)
+                       Ui.Press(Forms.MainForm.MetroButtonGasDrop)
                        Forms.GasDrop.CargoArchivo(path)
                        Assert.Equal({ErrorStrings.GetOpenCase()}, Ui.Messages.ToArray())
                        Forms.GasDrop.Close()
@@ -258,7 +245,7 @@ Public Class GasDropTests
                                                      seen = rating.Concat({f.TextBoxDi.Text, f.TextBoxt.Text, f.TextBoxPat38.Text}).ToArray()
                                                      f.Button1.PerformClick()
                                                  End Sub)
-                   Press(Forms.MainForm.MetroButtonTypicalPiping)
+                   Ui.Press(Forms.MainForm.MetroButtonTypicalPiping)
                End Sub)
         Assert.Equal({"3.07", "in", "3.5", "0.22", "40", "52.03", "2.9", "0.3", "N/A"}, seen)
     End Sub

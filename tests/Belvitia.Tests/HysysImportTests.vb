@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' Import from HYSYS into the separator calculator (issue 4), through the HYSYS stand-in serving
@@ -10,14 +9,9 @@ Public Class HysysImportTests
 
     Private Shared Function Open() As SepRate
         Forms.SepRate = Nothing
-        Forms.MainForm.MetroTabControl1.SelectTab(1)
-        Forms.MainForm.MetroButtonSepRate.PerformClick()
+        Ui.Press(Forms.MainForm.MetroButtonSepRate)
         Return Forms.SepRate
     End Function
-
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     Private Shared Function Items(list As ListBox) As String()
         Return list.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
@@ -35,11 +29,11 @@ Public Class HysysImportTests
         Environment.SetEnvironmentVariable("HYSYS_CASES", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HYSYS-SampleCase.txt"))
         Try
             Ui.WhenShown(Of SepRate_HYSYS)(Sub(d) d.BeginInvoke(Sub()
-                                                                    Click(d.Label1)
+                                                                    Ui.Click(d.Label1)
                                                                     d.ListBoxCases.SelectedItem = "Gas plant"
-                                                                    Click(d.ListBoxCases)
+                                                                    Ui.Click(d.ListBoxCases)
                                                                     d.ListBoxSheets.SelectedItem = "Main"
-                                                                    Click(d.ListBoxSheets)
+                                                                    Ui.Click(d.ListBoxSheets)
                                                                     lists = {Items(d.ListBoxCases), Items(d.ListBoxSheets), Items(d.ListBoxStreams)}
                                                                     d.ListBoxStreams.SelectedItem = stream
                                                                     d.ButtonOK.PerformClick()

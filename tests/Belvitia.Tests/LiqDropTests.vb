@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Liquid line pressure drop (LiqDrop), opened from the main window's button, and its dialogs.
@@ -8,22 +7,9 @@ Imports System.Reflection
 ''' </summary>
 Public Class LiqDropTests
 
-    ''' <summary>Raises Click on a control that has no PerformClick (labels, list views).</summary>
-    Private Shared Sub ClickOn(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Clicks the main window's liquid line button on its tab page, then puts the tab back.</summary>
-    Private Shared Sub ShowLiqDrop()
-        Dim tabs = Forms.MainForm.MetroTabControl1, was = tabs.SelectedIndex
-        tabs.SelectedTab = Forms.MainForm.TabPagePiping
-        Forms.MainForm.MetroButtonLiqDrop.PerformClick()
-        tabs.SelectedIndex = was
-    End Sub
-
     ''' <summary>Opens LiqDrop, sets the units and the method, and types the given (non-Nothing) inputs.</summary>
     Private Shared Function Open(method As Integer, q As String, p1 As String, p2 As String, rho As String, mu As String, d As String, l As String, h As String, eps As String, k As String) As LiqDrop
-        ShowLiqDrop()
+        Ui.Press(Forms.MainForm.MetroButtonLiqDrop)
         Dim f = Forms.LiqDrop
         f.ComboBoxQ.SelectedItem = "m³/h"
         f.ComboBoxP1.SelectedItem = "kPa(a)"
@@ -55,7 +41,7 @@ Public Class LiqDropTests
     <Fact>
     Public Sub OpensWithDefaultDensityAndViscosity()
         Ui.Run(Sub()
-                   ShowLiqDrop()
+                   Ui.Press(Forms.MainForm.MetroButtonLiqDrop)
                    Assert.Equal("1000 | 1", Forms.LiqDrop.TextBoxRho.Text & " | " & Forms.LiqDrop.TextBoxMu.Text)
                    Forms.LiqDrop.Close()
                End Sub)
@@ -117,7 +103,7 @@ Public Class LiqDropTests
                                                        d.ListView1.Items(2).Selected = True
                                                        d.Button1.PerformClick()
                                                    End Sub)
-                   ClickOn(f.Labelv)
+                   Ui.Click(f.Labelv)
                    Assert.Equal("100 | 44.13 | 3.5", String.Join(" | ", f.TextBoxL.Text, f.TextBoxDPf.Text, f.TextBoxv.Text))
                    Assert.Equal("36 |  |  | 99.06 | 3.5 | 44.13 | 1285 - Laminar | 0.0498", Calculate(f))
                End Sub)
@@ -133,7 +119,7 @@ Public Class LiqDropTests
                                                 d.TextBoxcSt.Text = "10"
                                                 d.Button1.PerformClick()
                                             End Sub)
-                   ClickOn(f.LabelMu)
+                   Ui.Click(f.LabelMu)
                    Assert.Equal("8.5", f.TextBoxMu.Text)
                    f.TextBoxRho.Text = "1000"
                    Ui.WhenShown(Of _NuToMu)(Sub(d)
@@ -141,7 +127,7 @@ Public Class LiqDropTests
                                                 d.TextBoxSSU.Text = "97.82"
                                                 d.Button1.PerformClick()
                                             End Sub)
-                   ClickOn(f.LabelMu)
+                   Ui.Click(f.LabelMu)
                    Assert.Equal("20 True", f.TextBoxMu.Text & " " & f.Enabled)
                    Forms.ViscosityForm.Dispose()
                    f.Close()
@@ -158,15 +144,15 @@ Public Class LiqDropTests
                                                     names = d.ListView1.Items.Count & " " & d.ListView1.Items(0).Text
                                                     For Each row In {0, 1}
                                                         d.ListView1.Items(row).Selected = True
-                                                        ClickOn(d.ListView1)
+                                                        Ui.Click(d.ListView1)
                                                     Next
                                                     d.ListView2.Items(0).Selected = True
-                                                    ClickOn(d.ListView2)
+                                                    Ui.Click(d.ListView2)
                                                     d.ListView1.Items(6).Selected = True
-                                                    ClickOn(d.ListView1)
+                                                    Ui.Click(d.ListView1)
                                                     d.Button1.PerformClick()
                                                 End Sub)
-                   ClickOn(f.Labelk2)
+                   Ui.Click(f.Labelk2)
                    Assert.Equal("29 Globe valve", names)
                    Assert.Equal("0.6 True", f.TextBoxk.Text & " " & f.Enabled)
                    f.Close()
@@ -182,13 +168,13 @@ Public Class LiqDropTests
                                                     d.ListView1.Items(0).Selected = True
                                                     d.Button1.PerformClick()
                                                 End Sub)
-                   ClickOn(f.LabelEpsilon)
+                   Ui.Click(f.LabelEpsilon)
                    Ui.WhenShown(Of _PipingClass)(Sub(d)
                                                      d.ListBoxDn.SelectedIndex = 3
                                                      d.ListBoxRating.SelectedItem = "300#"
                                                      d.Button1.PerformClick()
                                                  End Sub)
-                   ClickOn(f.LabelD)
+                   Ui.Click(f.LabelD)
                    Assert.Equal("0.05 | 77.93 | True", String.Join(" | ", f.TextBoxEpsilon.Text, f.TextBoxD.Text, f.Enabled))
                    f.Close()
                End Sub)

@@ -11,16 +11,9 @@ Imports System.Reflection
 ''' </summary>
 Public Class PrintExportTests
 
-    Private Shared Sub Press(b As Button)
-        Dim tabs = Forms.MainForm.MetroTabControl1, shown = tabs.SelectedIndex
-        tabs.SelectedTab = CType(b.Parent, TabPage)
-        b.PerformClick()
-        tabs.SelectedIndex = shown
-    End Sub
-
     ''' <summary>Weymouth, P1 7 bar(a), P2 6 bar(a), Z 0.9, common line of GasDropTests: Q = 70.37 MSm³/d.</summary>
     Private Shared Function GasLine() As GasDrop
-        Press(Forms.MainForm.MetroButtonGasDrop)
+        Ui.Press(Forms.MainForm.MetroButtonGasDrop)
         Dim g = Forms.GasDrop
         g.ComboBoxMet.SelectedIndex = 2
         g.ComboBoxEq.SelectedItem = "Weymouth"
@@ -37,7 +30,7 @@ Public Class PrintExportTests
 
     ''' <summary>Laminar case of LiqDropTests: P2 = 500000 − 40743.7 − 10·1000·9.81665 = 361089.8 Pa.</summary>
     Private Shared Function LiquidLine() As LiqDrop
-        Press(Forms.MainForm.MetroButtonLiqDrop)
+        Ui.Press(Forms.MainForm.MetroButtonLiqDrop)
         Dim f = Forms.LiqDrop
         f.ComboBoxMet.SelectedIndex = 1
         Dim combos = {f.ComboBoxQ, f.ComboBoxP1, f.ComboBoxRho, f.ComboBoxMu, f.ComboBoxD, f.ComboBoxL, f.ComboBoxH, f.ComboBoxEpsilon}
@@ -55,7 +48,7 @@ Public Class PrintExportTests
 
     ''' <summary>SteamTests' saturated case: A = 190.4·11500/(1201.325·0.975) = 1869.4 mm² = 2.9 in², orifice M.</summary>
     Private Shared Function SteamValve() As SteamPSV
-        Press(Forms.MainForm.MetroButtonSteamPSV)
+        Ui.Press(Forms.MainForm.MetroButtonSteamPSV)
         Dim f = Forms.SteamPSV
         f.ComboBoxQ.SelectedItem = "kg/h"
         f.ComboBoxP1.SelectedItem = "bar(g)"
@@ -203,12 +196,12 @@ Public Class PrintExportTests
                                                               t.TextBoxGD.Text = folder
                                                               t.Button8.PerformClick()
                                                           End Sub)
-                              Press(Forms.MainForm.MetroButtonTemplLoc)
+                              Ui.Press(Forms.MainForm.MetroButtonTemplLoc)
                               Ui.WhenShown(Of _Templates)(Sub(t)
                                                               shown = t.TextBoxGD.Text
                                                               t.Button8.PerformClick()
                                                           End Sub)
-                              Press(Forms.MainForm.MetroButtonTemplLoc)
+                              Ui.Press(Forms.MainForm.MetroButtonTemplLoc)
                               Assert.Equal(folder, shown)
                               Dim g = GasLine()
                               Dim rows = Export(g.ToolStripButtonXLS, folder, "Mine.csv")

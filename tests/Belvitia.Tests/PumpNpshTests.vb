@@ -10,10 +10,7 @@ Imports System.IO
 Public Class PumpNpshTests
 
     Private Shared Function Open() As PumpNPSH
-        Dim tabs = Forms.MainForm.MetroTabControl1
-        tabs.SelectedTab = CType(Forms.MainForm.MetroButtonPumpNPSH.Parent, TabPage)
-        Forms.MainForm.MetroButtonPumpNPSH.PerformClick()
-        tabs.SelectedIndex = 0
+        Ui.Press(Forms.MainForm.MetroButtonPumpNPSH)
         Dim f = Forms.PumpNPSH
         f.ComboBoxP.SelectedItem = "bar(a)"
         f.ComboBoxPv.SelectedItem = "bar(a)"

@@ -6,16 +6,10 @@ Imports System.IO
 Public Class ReliefValveTests
 
     ' A button is clicked only on the shown tab page; the welcome page is selected again after.
-    Private Sub ClickOnMainWindow(button As Button)
-        Dim tabs = Forms.MainForm.MetroTabControl1
-        tabs.SelectedTab = CType(button.Parent, TabPage)
-        button.PerformClick()
-        tabs.SelectedIndex = 0
-    End Sub
 
     ' Gas case: W 15000 kg/h, MW 44, 100 °C, Z 0.95, k 1.3, set 1000 kPa(g), 10 % overpressure.
     Private Function OpenGas(tipo As String, backPressure As String) As GasPSV
-        ClickOnMainWindow(Forms.MainForm.MetroButtonGasPSV)
+        Ui.Press(Forms.MainForm.MetroButtonGasPSV)
         Dim f = Forms.GasPSV
         f.ComboBoxTipo.SelectedItem = tipo
         f.ComboBoxW.SelectedItem = "kg/h"
@@ -33,7 +27,7 @@ Public Class ReliefValveTests
 
     ' Liquid case: set 1000 kPa(g), back pressure 0 kPa(g), 10 % overpressure, conventional valve.
     Private Function OpenLiquid(flow As String, sg As String, viscosity As String) As LiqPSV
-        ClickOnMainWindow(Forms.MainForm.MetroButtonLiqPSV)
+        Ui.Press(Forms.MainForm.MetroButtonLiqPSV)
         Dim f = Forms.LiqPSV
         f.ComboBoxQ.SelectedItem = "l/min"
         f.TextBoxQ.Text = flow

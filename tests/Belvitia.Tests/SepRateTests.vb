@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' Separator sizing (issue 3). Common case: gas SG 0.65, Z 0.9, P 50 bar(a) = 5e6 Pa,
@@ -11,8 +10,7 @@ Public Class SepRateTests
 
     Private Shared Function Open() As SepRate
         Forms.SepRate = Nothing
-        Forms.MainForm.MetroTabControl1.SelectTab(1)
-        Forms.MainForm.MetroButtonSepRate.PerformClick()
+        Ui.Press(Forms.MainForm.MetroButtonSepRate)
         Return Forms.SepRate
     End Function
 
@@ -37,10 +35,6 @@ Public Class SepRateTests
         f.TextBoxH.Text = "3"
         f.TextBoxNLL.Text = "0.9"
         Forms.SepRate_ME1.TextBoxk.Text = "0.1"
-    End Sub
-
-    Private Shared Sub ClickLabel(label As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(label, {EventArgs.Empty})
     End Sub
 
     ''' <summary>
@@ -145,7 +139,7 @@ Public Class SepRateTests
                    f.ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal()
                    Dim rows As Integer
                    Ui.WhenShown(Of SepRate_ME1)(Sub(d) Later(d, Sub()
-                                                                     ClickLabel(d.Labelk)
+                                                                     Ui.Click(d.Labelk)
                                                                      d.ButtonOK.PerformClick()
                                                                  End Sub))
                    Ui.WhenShown(Of SepRate_MEH)(Sub(d)
@@ -153,7 +147,7 @@ Public Class SepRateTests
                                                     d.ListView.Items(0).Selected = True
                                                     d.ButtonOK.PerformClick()
                                                 End Sub)
-                   ClickLabel(f.LabelME)
+                   Ui.Click(f.LabelME)
                    Assert.Equal(10, rows)
                    Assert.Equal(0.10668, Forms.SepRate_ME1.Length, 6)
 
@@ -161,7 +155,7 @@ Public Class SepRateTests
                    f.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F()
                    f.ComboBoxME.SelectedItem = SepRateStrings.GetIntVertical()
                    Ui.WhenShown(Of SepRate_ME3)(Sub(d) Later(d, Sub()
-                                                                     ClickLabel(d.Labelk)
+                                                                     Ui.Click(d.Labelk)
                                                                      d.ButtonGo.PerformClick()
                                                                  End Sub))
                    Ui.WhenShown(Of SepRate_MEV)(Sub(d)
@@ -169,7 +163,7 @@ Public Class SepRateTests
                                                     d.ListView.Items(2).Selected = True
                                                     d.ButtonOK.PerformClick()
                                                 End Sub)
-                   ClickLabel(f.LabelME)
+                   Ui.Click(f.LabelME)
                    Assert.Equal(4, rows)
                    Assert.Equal(0.19812, Forms.SepRate_ME3.Length, 6)
 

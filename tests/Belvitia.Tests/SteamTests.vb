@@ -6,17 +6,10 @@ Imports System.IO
 ''' (P [kPa(a)] Kd Kb Kc Kn Ksh), P = set + overpressure + 101.325 kPa, Kd 0.975; 1 in² = 645.16 mm².
 ''' </summary>
 Public Class SteamTests
-    ''' <summary>Clicks a main window button on its own tab page, as a user does; the page is restored.</summary>
-    Private Sub Press(b As Control)
-        Dim tabs = Forms.MainForm.MetroTabControl1, shown = tabs.SelectedIndex
-        tabs.SelectedTab = CType(b.Parent, TabPage)
-        CType(b, Button).PerformClick()
-        tabs.SelectedIndex = shown
-    End Sub
 
     ''' <summary>Opens SteamPSV from the main window and types a case: flow in kg/h, pressures in bar(g).</summary>
     Private Function OpenPsv(flow As String, setPressure As String, backPressure As String, ksh As String) As SteamPSV
-        Press(Forms.MainForm.MetroButtonSteamPSV)
+        Ui.Press(Forms.MainForm.MetroButtonSteamPSV)
         Dim f = Forms.SteamPSV
         f.ComboBoxQ.SelectedItem = "kg/h"
         f.ComboBoxP1.SelectedItem = "bar(g)"
@@ -184,7 +177,7 @@ Public Class SteamTests
     <Fact>
     Public Sub SteamTableGivesSaturationTemperatureFromPressure()
         Ui.Run(Sub()
-                   Press(Forms.MainForm.MetroButtonSteamTable)
+                   Ui.Press(Forms.MainForm.MetroButtonSteamTable)
                    Dim f = Forms.SteamTable
                    Try
                        ' Published (IAPWS-IF97): 1 MPa saturates at 179.88 °C.
@@ -202,7 +195,7 @@ Public Class SteamTests
     <Fact>
     Public Sub SteamTableGivesSaturationPressureFromTemperature()
         Ui.Run(Sub()
-                   Press(Forms.MainForm.MetroButtonSteamTable)
+                   Ui.Press(Forms.MainForm.MetroButtonSteamTable)
                    Dim f = Forms.SteamTable
                    Try
                        ' Published: water boils at 100 °C (212 °F) under 101.418 kPa.
@@ -222,7 +215,7 @@ Public Class SteamTests
     <Fact>
     Public Sub SteamTableRefusesAPressureAboveTheCriticalPoint()
         Ui.Run(Sub()
-                   Press(Forms.MainForm.MetroButtonSteamTable)
+                   Ui.Press(Forms.MainForm.MetroButtonSteamTable)
                    Dim f = Forms.SteamTable
                    Try
                        f.ComboBoxP.SelectedItem = "bar(a)"

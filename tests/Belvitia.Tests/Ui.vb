@@ -11,6 +11,7 @@ Friend Module Ui
     Private _host As Control
     Private ReadOnly _ready As New ManualResetEvent(False)
     Private ReadOnly _whenShown As New List(Of KeyValuePair(Of String, Action(Of Form)))
+    Private ReadOnly _answering As New HashSet(Of Form)
 
     ''' <summary>The program's default form instances (its My.Forms).</summary>
     Public ReadOnly Property Forms As Global.Belvitia.My.MyProject.MyForms
@@ -30,6 +31,8 @@ Friend Module Ui
 
     Private Sub Start()
         If _host IsNot Nothing Then Return
+        ' Mono's file dialogs open in the desktop folder and refuse every path while it is missing.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Dim t As New Thread(Sub()
                                 _host = New Control()
                                 _host.CreateControl()
@@ -52,12 +55,12 @@ Friend Module Ui
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible Then Continue For
+            If Not f.Visible OrElse _answering.Contains(f) Then Continue For
             Dim name = f.GetType().Name
             Dim pending = _whenShown.FirstOrDefault(Function(p) p.Key = name)
             If pending.Value IsNot Nothing Then
                 _whenShown.Remove(pending)
-                pending.Value.Invoke(f)
+                Later(f, Sub() pending.Value.Invoke(f))
             ElseIf name = "MessageBoxForm" Then
                 Messages.Add(CStr(Field(f, f.GetType(), "msgbox_text")))
                 f.DialogResult = Answer
@@ -66,11 +69,26 @@ Friend Module Ui
                 If FileAnswer Is Nothing Then
                     f.DialogResult = DialogResult.Cancel
                 Else
-                    CType(Field(dialog, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = FileAnswer
-                    CType(Field(dialog, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+                    Dim path = FileAnswer
+                    Later(f, Sub()
+                                 CType(Field(dialog, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = path
+                                 CType(Field(dialog, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+                             End Sub)
                 End If
             End If
         Next
+    End Sub
+
+    ''' <summary>Runs act on form f after this tick, so that the boxes act opens are answered too.</summary>
+    Private Sub Later(f As Form, act As Action)
+        _answering.Add(f)
+        _host.BeginInvoke(New MethodInvoker(Sub()
+                                                Try
+                                                    act()
+                                                Finally
+                                                    _answering.Remove(f)
+                                                End Try
+                                            End Sub))
     End Sub
 
     ''' <summary>
@@ -83,6 +101,22 @@ Friend Module Ui
 
     Public Sub WhenShown(Of T As Form)(act As Action(Of T))
         WhenShown(GetType(T).Name, Sub(f) act(CType(f, T)))
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a button of the main window's tab pages as the user does: its page is shown first (a
+    ''' button on a page that is not shown takes no click), then the page shown before.
+    ''' </summary>
+    Public Sub Press(button As Button)
+        Dim tabs = Forms.MainForm.MetroTabControl1, shown = tabs.SelectedIndex
+        tabs.SelectedTab = CType(button.Parent, TabPage)
+        button.PerformClick()
+        tabs.SelectedIndex = shown
+    End Sub
+
+    ''' <summary>Clicks a label, picture or list the way the user does: raises its Click event.</summary>
+    Public Sub Click(target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Runs action on the window thread, with the main window loaded first.</summary>

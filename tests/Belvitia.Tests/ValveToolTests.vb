@@ -1,23 +1,10 @@
-Imports System.Reflection
 
 Public Class ValveToolTests
-    ''' <summary>Clicks a picture box (the swap arrows), which has no PerformClick.</summary>
-    Private Shared Sub ClickPicture(box As PictureBox)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Opens a calculator as the user does: its tab page, then its button.</summary>
-    Private Shared Sub Open(button As Button)
-        Dim tabs = Forms.MainForm.MetroTabControl1, shown = tabs.SelectedIndex
-        tabs.SelectedTab = CType(button.Parent, TabPage)
-        button.PerformClick()
-        tabs.SelectedIndex = shown
-    End Sub
 
     <Fact>
     Public Sub GasValveCvAndTemperatureUnitChange()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonGasValve)
+                   Ui.Press(Forms.MainForm.MetroButtonGasValve)
                    Dim f = Forms.GasValve
                    f.ComboBoxQ.SelectedItem = "MSm³/h"
                    f.TextBoxQ.Text = "1"
@@ -46,7 +33,7 @@ Public Class ValveToolTests
     <Fact>
     Public Sub LiqValveCvAndItsMissingFlowMessage()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonLiqValve)
+                   Ui.Press(Forms.MainForm.MetroButtonLiqValve)
                    Dim f = Forms.LiqValve
                    f.ButtonCalc.PerformClick()
                    Assert.Equal({ErrorStrings.GetSymbolQ()}, Ui.Messages.ToArray())
@@ -68,7 +55,7 @@ Public Class ValveToolTests
     <Fact>
     Public Sub InterpolatorBothWaysSwappedByTheArrows()
         Ui.Run(Sub()
-                   Open(Forms.MainForm.MetroButtonInterpol)
+                   Ui.Press(Forms.MainForm.MetroButtonInterpol)
                    Dim f = Forms.Interpolator
                    ' Points (10, 100) and (20, 300): slope 200/10 = 20, intercept 100 - 10 × 20 = -100.
                    f.TextBoxX1.Text = "10"
@@ -78,14 +65,14 @@ Public Class ValveToolTests
                    f.TextBoxX.Text = "12.5"
                    ' y = 20 × 12.5 - 100 = 150
                    Assert.Equal("150", f.TextBoxY.Text)
-                   ClickPicture(f.PictureBoxRight)
+                   Ui.Click(f.PictureBoxRight)
                    Assert.True(f.TextBoxX.ReadOnly)
                    Assert.False(f.TextBoxY.ReadOnly)
                    Assert.False(f.PictureBoxRight.Visible)
                    f.TextBoxY.Text = "250"
                    ' x = (250 + 100)/20 = 17.5
                    Assert.Equal("17.5", f.TextBoxX.Text)
-                   ClickPicture(f.PictureBoxIzq)
+                   Ui.Click(f.PictureBoxIzq)
                    Assert.False(f.TextBoxX.ReadOnly)
                    Assert.True(f.TextBoxY.ReadOnly)
                    Assert.True(f.PictureBoxRight.Visible)
@@ -99,7 +86,7 @@ Public Class ValveToolTests
         Dim saved = keys.ToDictionary(Function(k) k, Function(k) GetSetting("Belvitia", "Converse", k, ""))
         Try
             Ui.Run(Sub()
-                       Open(Forms.MainForm.MetroButtonUnitConv)
+                       Ui.Press(Forms.MainForm.MetroButtonUnitConv)
                        Dim f = Forms.UnitConverter
                        Dim row = Sub(unit1 As ComboBox, box As TextBox, text As String, unit2 As ComboBox, units As String())
                                      unit1.SelectedItem = units(0)
@@ -126,14 +113,14 @@ Public Class ValveToolTests
                        Assert.Equal("10", f.TextBoxRho2.Text)
 
                        ' The arrows swap the units and keep the quantity (pressure and gas flow rows).
-                       ClickPicture(f.PictureBoxP)
+                       Ui.Click(f.PictureBoxP)
                        Assert.Equal({"psi(a)", "29.2", "bar(g)", "1"}, {f.ComboBoxP1.Text, f.TextBoxP1.Text, f.ComboBoxP2.Text, f.TextBoxP2.Text})
-                       ClickPicture(f.PictureBoxG)
+                       Ui.Click(f.PictureBoxG)
                        Assert.Equal({"MSCFD", "847.55", "MSm³/h", "1"}, {f.ComboBoxG1.Text, f.TextBoxG1.Text, f.ComboBoxG2.Text, f.TextBoxG2.Text})
 
                        ' Closing saves the units; the next window opens with them.
                        f.Close()
-                       Open(Forms.MainForm.MetroButtonUnitConv)
+                       Ui.Press(Forms.MainForm.MetroButtonUnitConv)
                        f = Forms.UnitConverter
                        Assert.Equal({"psi(a)", "bar(g)", "°C", "°F", "MSCFD", "MSm³/h", "m³/h", "l/s", "in", "ft", "kg/m³", "°API"},
                                     {f.ComboBoxP1.Text, f.ComboBoxP2.Text, f.ComboBoxT1.Text, f.ComboBoxT2.Text, f.ComboBoxG1.Text, f.ComboBoxG2.Text,
