@@ -416,6 +416,8 @@ Public Class CompPower
         ' beside the executable.
         frmPrincipal.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "CompPower", Application.StartupPath & "\Templates\CompPower")
 
+        frmPrincipal.OpenFileDialogExcel.FileName = ""
+
         frmPrincipal.OpenFileDialogExcel.ShowDialog()
         ' The dialog result is not checked; an empty FileName means nothing was chosen.
         If frmPrincipal.OpenFileDialogExcel.FileName <> "" Then

@@ -405,6 +405,7 @@ Public Class GasPSV
             Exit Sub
         End Try
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "GasPSV", Application.StartupPath & "\Templates\GasPSV")
+        MainForm.OpenFileDialogExcel.FileName = ""
         MainForm.OpenFileDialogExcel.ShowDialog()
         If MainForm.OpenFileDialogExcel.FileName <> "" Then
             UnitConversionHelpers.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)

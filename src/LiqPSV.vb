@@ -343,6 +343,7 @@ Public Class LiqPSV
             Exit Sub
         End Try
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "LiqPSV", Application.StartupPath & "\Templates\LiqPSV")
+        MainForm.OpenFileDialogExcel.FileName = ""
         MainForm.OpenFileDialogExcel.ShowDialog()
         If MainForm.OpenFileDialogExcel.FileName <> "" Then
             UnitConversionHelpers.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)

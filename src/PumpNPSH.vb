@@ -353,6 +353,7 @@ Public Class PumpNPSH
             Exit Sub
         End Try
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "PumpNPSH", Application.StartupPath & "\Templates\PumpNPSH")
+        MainForm.OpenFileDialogExcel.FileName = ""
         MainForm.OpenFileDialogExcel.ShowDialog()
         If MainForm.OpenFileDialogExcel.FileName <> "" Then
             UnitConversionHelpers.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
