@@ -10,29 +10,25 @@ Public Class ExpSizeHeaderPumpTests
                    ' Segment 1 from the pipe class dialog shown in mm: 10" sch 40, Di 10.02 in = 0.254508 m,
                    ' 100 m: π/4·0.254508²·100 = 5.0874 m³. Segment 2 typed: 6 in, 50 m: π/4·0.1524²·50 =
                    ' 0.9121 m³. Total 5.9994 m³, shown and used as 6 m³.
-                   ' The pipe class dialog opens from within this one, so the work is posted to the dialog's
-                   ' own message loop where the helper can answer the nested dialog.
                    Dim diameterShown As String = Nothing
-                   Ui.WhenShown(Of ExpSize_PipingVolume)(
-                       Sub(d) d.BeginInvoke(New MethodInvoker(
-                           Sub()
-                               d.ComboBoxD.SelectedIndex = 0
-                               d.ComboBoxL.SelectedIndex = 0
-                               Ui.WhenShown(Of _PipingClass)(Sub(p)
-                                                                 p.ComboBoxDi.SelectedIndex = 1
-                                                                 p.ListBoxDn.SelectedIndex = 7
-                                                                 p.ListBoxSchedule.SelectedIndex = 4
-                                                                 p.Button1.PerformClick()
-                                                             End Sub)
-                               Ui.Click(d.LabelD)
-                               diameterShown = d.TextBoxD.Text
-                               d.TextBoxL.Text = "100"
-                               d.ButtonAdd.PerformClick()
-                               d.TextBoxD.Text = "6"
-                               d.TextBoxL.Text = "50"
-                               d.ButtonAdd.PerformClick()
-                               d.ButtonOK.PerformClick()
-                           End Sub)))
+                   Ui.WhenShown(Of ExpSize_PipingVolume)(Sub(d)
+                                                             d.ComboBoxD.SelectedIndex = 0
+                                                             d.ComboBoxL.SelectedIndex = 0
+                                                             Ui.WhenShown(Of _PipingClass)(Sub(p)
+                                                                                               p.ComboBoxDi.SelectedIndex = 1
+                                                                                               p.ListBoxDn.SelectedIndex = 7
+                                                                                               p.ListBoxSchedule.SelectedIndex = 4
+                                                                                               p.Button1.PerformClick()
+                                                                                           End Sub)
+                                                             Ui.Click(d.LabelD)
+                                                             diameterShown = d.TextBoxD.Text
+                                                             d.TextBoxL.Text = "100"
+                                                             d.ButtonAdd.PerformClick()
+                                                             d.TextBoxD.Text = "6"
+                                                             d.TextBoxL.Text = "50"
+                                                             d.ButtonAdd.PerformClick()
+                                                             d.ButtonOK.PerformClick()
+                                                         End Sub)
                    Ui.Click(f.LabelVolPip)
                    Assert.Equal({"10.02", "6"}, {diameterShown, f.TextBoxVolTotal.Text})
                    f.ComboBoxD.SelectedIndex = 0

@@ -7,38 +7,30 @@ Imports System.IO
 ''' </summary>
 Public Class HysysImportTests
 
-    Private Shared Function Open() As SepRate
-        Forms.SepRate = Nothing
-        Ui.Press(Forms.MainForm.MetroButtonSepRate)
-        Return Forms.SepRate
-    End Function
-
     Private Shared Function Items(list As ListBox) As String()
         Return list.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
     End Function
 
     ''' <summary>
     ''' File > Import from HYSYS: connects, picks the case and the flowsheet, then OK on stream.
-    ''' Returns the lists of cases, flowsheets and streams. The dialog's steps run after the
-    ''' WhenShown handler returns, so that its message boxes are answered; a dialog left open
-    ''' by an error is closed.
+    ''' Returns the lists of cases, flowsheets and streams; a dialog left open by an error is closed.
     ''' </summary>
     Private Shared Function Import(f As SepRate, stream As String) As String()()
         Dim lists As String()() = Nothing
         Dim previous = Environment.GetEnvironmentVariable("HYSYS_CASES")
         Environment.SetEnvironmentVariable("HYSYS_CASES", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HYSYS-SampleCase.txt"))
         Try
-            Ui.WhenShown(Of SepRate_HYSYS)(Sub(d) d.BeginInvoke(Sub()
-                                                                    Ui.Click(d.Label1)
-                                                                    d.ListBoxCases.SelectedItem = "Gas plant"
-                                                                    Ui.Click(d.ListBoxCases)
-                                                                    d.ListBoxSheets.SelectedItem = "Main"
-                                                                    Ui.Click(d.ListBoxSheets)
-                                                                    lists = {Items(d.ListBoxCases), Items(d.ListBoxSheets), Items(d.ListBoxStreams)}
-                                                                    d.ListBoxStreams.SelectedItem = stream
-                                                                    d.ButtonOK.PerformClick()
-                                                                    If d.Visible Then d.Close()
-                                                                End Sub))
+            Ui.WhenShown(Of SepRate_HYSYS)(Sub(d)
+                                               Ui.Click(d.Label1)
+                                               d.ListBoxCases.SelectedItem = "Gas plant"
+                                               Ui.Click(d.ListBoxCases)
+                                               d.ListBoxSheets.SelectedItem = "Main"
+                                               Ui.Click(d.ListBoxSheets)
+                                               lists = {Items(d.ListBoxCases), Items(d.ListBoxSheets), Items(d.ListBoxStreams)}
+                                               d.ListBoxStreams.SelectedItem = stream
+                                               d.ButtonOK.PerformClick()
+                                               If d.Visible Then d.Close()
+                                           End Sub)
             f.ImportFromHYSYSToolStripMenuItem.PerformClick()
         Finally
             Environment.SetEnvironmentVariable("HYSYS_CASES", previous)
@@ -49,7 +41,7 @@ Public Class HysysImportTests
     <Fact>
     Public Sub TwoPhaseStreamFillsTheFluidAndTheRatingUsesIt()
         Ui.Run(Sub()
-                   Dim f = Open()
+                   Dim f = SepRateTests.Open()
                    f.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F()
                    f.ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal()
                    f.ComboBoxP.SelectedItem = "bar(a)"
@@ -80,7 +72,7 @@ Public Class HysysImportTests
     <Fact>
     Public Sub SinglePhaseStreamIsRefusedAndNothingIsWritten()
         Ui.Run(Sub()
-                   Dim f = Open()
+                   Dim f = SepRateTests.Open()
                    Import(f, "Separator gas")
                    Assert.Equal({SepRateHysysStrings.GetErrorNoBifasica()}, Ui.Messages)
                    Assert.Equal({"", ""}, {f.TextBoxSG.Text, f.TextBoxP.Text})

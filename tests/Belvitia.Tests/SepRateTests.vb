@@ -8,7 +8,8 @@ Imports System.IO
 ''' </summary>
 Public Class SepRateTests
 
-    Private Shared Function Open() As SepRate
+    ''' <summary>Opens a new separator calculator from the main window.</summary>
+    Friend Shared Function Open() As SepRate
         Forms.SepRate = Nothing
         Ui.Press(Forms.MainForm.MetroButtonSepRate)
         Return Forms.SepRate
@@ -35,14 +36,6 @@ Public Class SepRateTests
         f.TextBoxH.Text = "3"
         f.TextBoxNLL.Text = "0.9"
         Forms.SepRate_ME1.TextBoxk.Text = "0.1"
-    End Sub
-
-    ''' <summary>
-    ''' Runs act after the WhenShown handler returns, so that the message boxes and dialogs it
-    ''' opens are answered too (the answering timer does not tick while a handler runs).
-    ''' </summary>
-    Private Shared Sub Later(d As Form, act As Action)
-        d.BeginInvoke(act)
     End Sub
 
     Private Shared Function Messages(f As SepRate) As List(Of String)
@@ -138,10 +131,10 @@ Public Class SepRateTests
                    f.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F()
                    f.ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal()
                    Dim rows As Integer
-                   Ui.WhenShown(Of SepRate_ME1)(Sub(d) Later(d, Sub()
-                                                                     Ui.Click(d.Labelk)
-                                                                     d.ButtonOK.PerformClick()
-                                                                 End Sub))
+                   Ui.WhenShown(Of SepRate_ME1)(Sub(d)
+                                                    Ui.Click(d.Labelk)
+                                                    d.ButtonOK.PerformClick()
+                                                End Sub)
                    Ui.WhenShown(Of SepRate_MEH)(Sub(d)
                                                     rows = d.ListView.Items.Count
                                                     d.ListView.Items(0).Selected = True
@@ -154,10 +147,10 @@ Public Class SepRateTests
                    ' Horizontal vessel, vertical vanes → ME3 → vane list; row 2 K 0.65 ft/s = 0.19812 m/s.
                    f.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F()
                    f.ComboBoxME.SelectedItem = SepRateStrings.GetIntVertical()
-                   Ui.WhenShown(Of SepRate_ME3)(Sub(d) Later(d, Sub()
-                                                                     Ui.Click(d.Labelk)
-                                                                     d.ButtonGo.PerformClick()
-                                                                 End Sub))
+                   Ui.WhenShown(Of SepRate_ME3)(Sub(d)
+                                                    Ui.Click(d.Labelk)
+                                                    d.ButtonGo.PerformClick()
+                                                End Sub)
                    Ui.WhenShown(Of SepRate_MEV)(Sub(d)
                                                     rows = d.ListView.Items.Count
                                                     d.ListView.Items(2).Selected = True
@@ -197,7 +190,7 @@ Public Class SepRateTests
                                                                 count = d.ListViewMsgs.Items.Count
                                                                 cells = d.ListViewMsgs.Items(6).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()
                                                                 d.ListViewMsgs.Items(6).Selected = True
-                                                                Later(d, AddressOf d.ButtonOK.PerformClick)
+                                                                d.ButtonOK.PerformClick()
                                                             End Sub)
                    f.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoDiseno()
                    Assert.Equal(33, count)
