@@ -190,8 +190,8 @@ Partial Public Class SepRate
         ' leaves every result box unchanged. The two-phase branches write only the light-phase
         ' boxes, so TextBoxSurgeH and TextBoxHoldupH keep whatever they last showed.
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Then
-            longitud_mojada = VesselDiameter * (HighLiquidLevel - NormalLiquidLevel)
-            Volumen_min = VesselDiameter * (NormalLiquidLevel - LowLiquidLevel)
+            longitud_mojada = Math.PI / 4 * VesselDiameter ^ 2 * (HighLiquidLevel - NormalLiquidLevel)
+            Volumen_min = Math.PI / 4 * VesselDiameter ^ 2 * (NormalLiquidLevel - LowLiquidLevel)
             ' Each result is the quantity divided by the flow and by 60, rounded to one decimal: 3
             ' / 0.01 / 60 = 5.0. A zero flow gives Infinity or NaN rather than an exception, since
             ' every operand is a Double.
@@ -199,13 +199,13 @@ Partial Public Class SepRate
             TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
 
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
-            longitud_mojada = VesselDiameter * (HighLiquidLevel - NormalLiquidLevel)
-            Volumen_min = VesselDiameter * (NormalLiquidLevel - LowLiquidLevel)
+            longitud_mojada = Math.PI / 4 * VesselDiameter ^ 2 * (HighLiquidLevel - NormalLiquidLevel)
+            Volumen_min = Math.PI / 4 * VesselDiameter ^ 2 * (NormalLiquidLevel - LowLiquidLevel)
             TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
             TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
 
-            Dim longitud_mojadaH As Double = VesselDiameter * (InterfaceHighLevel - INLL)
-            Dim Volumen_minH As Double = VesselDiameter * (INLL - ILLL)
+            Dim longitud_mojadaH As Double = Math.PI / 4 * VesselDiameter ^ 2 * (InterfaceHighLevel - INLL)
+            Dim Volumen_minH As Double = Math.PI / 4 * VesselDiameter ^ 2 * (INLL - ILLL)
             TextBoxSurgeH.Text = Math.Round(longitud_mojadaH / HeavyLiquidFlow / 60, 1)  'min 
             TextBoxHoldupH.Text = Math.Round(Volumen_minH / HeavyLiquidFlow / 60, 1)    'min 
 

@@ -181,4 +181,145 @@ Partial Public Class SepRate
         list.Items.Add(SepRateStrings.GetErrorRe(), 2)
         Return Vt
     End Function
+
+    Private Sub ConfigurePrintLabel(sender As Object, e As EventArgs) Handles ConfigurePrintLabelToolStripMenuItem.Click
+        ProyDet.TextBoxCliente.Text = Rotulo_Cliente
+        ProyDet.TextBoxUbicacion.Text = Rotulo_Ubicacion
+        ProyDet.TextBoxProyecto.Text = Rotulo_Proyecto
+        ProyDet.TextBoxTag.Text = Rotulo_Tag
+        ProyDet.TextBoxFecha.Text = Rotulo_Fecha
+        ProyDet.TextBoxAutor.Text = Rotulo_Autor
+        ProyDet.ShowDialog()
+        Rotulo_Cliente = ProyDet.TextBoxCliente.Text
+        Rotulo_Ubicacion = ProyDet.TextBoxUbicacion.Text
+        Rotulo_Proyecto = ProyDet.TextBoxProyecto.Text
+        Rotulo_Tag = ProyDet.TextBoxTag.Text
+        Rotulo_Fecha = ProyDet.TextBoxFecha.Text
+        Rotulo_Autor = ProyDet.TextBoxAutor.Text
+        ProyDet.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The report that Print and Export to Excel share, a row each: placeholder, caption, value
+    ''' and unit. A row without a value is a heading.
+    ''' </summary>
+    Private Function ReportRows() As String(,)
+        ' The settling velocity is computed only for the vessel without internals.
+        Dim Vt As String = If(ComboBoxME.SelectedItem = SepRateStrings.GetIntNinguno(), Math.Round(TerminalVelocity, 2), "")
+        Return {
+            {"POCDP", PrintStrings._PCODPar, Nothing, Nothing},
+            {"TY", PrintStrings.SR_Tipo, ComboTipoSep.Text, ""},
+            {"ME", LabelME.Text, ComboBoxME.Text, ""},
+            {"MET", PrintStrings._MetCal, ComboBoxMethod.Text, ""},
+            {"SG", LabelSG.Text, TextBoxSG.Text, ""},
+            {"Z", LabelZ.Text, TextBoxZ.Text, ""},
+            {"MUG", LabelMug.Text, TextBoxMug.Text, ComboBoxMug.Text},
+            {"RHOL", LabelRhol.Text, TextBoxRhol.Text, ComboBoxRhol.Text},
+            {"MUL", LabelMul.Text, TextBoxMul.Text, ComboBoxMul.Text},
+            {"RHOH", LabelRhoh.Text, TextBoxRhoh.Text, ComboBoxRhoh.Text},
+            {"MUH", LabelMuh.Text, TextBoxMuh.Text, ComboBoxMuh.Text},
+            {"D", LabelDi.Text, TextBoxDi.Text, ComboBoxDi.Text},
+            {"H", LabelH.Text, TextBoxH.Text, ComboBoxH.Text},
+            {"HE", LabelHe.Text, TextBoxHe.Text, ComboBoxHe.Text},
+            {"P", LabelP.Text, TextBoxP.Text, ComboBoxP.Text},
+            {"T", LabelT.Text, TextBoxT.Text, ComboBoxT.Text},
+            {"NLL", LabelNLL.Text, TextBoxNLL.Text, ComboBoxNLL.Text},
+            {"TAUL", LabelTauL.Text, TextBoxTauL.Text, ""},
+            {"INLL", LabelINLL.Text, TextBoxINLL.Text, ComboBoxINLL.Text},
+            {"TAUH", LabelTauH.Text, TextBoxTauH.Text, ""},
+            {"RES", PrintStrings._Res, Nothing, Nothing},
+            {"QG", LabelQg.Text, TextBoxQg.Text, ComboBoxQg.Text},
+            {"QL", LabelQl.Text, TextBoxQl.Text, ComboBoxQl.Text},
+            {"QH", LabelQh.Text, TextBoxQh.Text, ComboBoxQh.Text},
+            {"NOZ", GroupNozz.Text, Nothing, Nothing},
+            {"NIN", LabelNozzleIn.Text, TextBoxNozzleIn.Text, ""},
+            {"NOL", LabelNozzleOutL.Text, TextBoxNozzleOutL.Text, ""},
+            {"NOH", LabelNozzleOutH.Text, TextBoxNozzleOutH.Text, ""},
+            {"LEV", GroupBoxLLL.Text, Nothing, Nothing},
+            {"HLL", LabelHLL.Text, TextBoxHLL.Text, ComboBoxHLL.Text},
+            {"LLL", LabelLLL.Text, TextBoxLLL.Text, ComboBoxLLL.Text},
+            {"SURL", LabelSurgeL.Text, TextBoxSurgeL.Text, ""},
+            {"HOLL", LabelHoldupL.Text, TextBoxHoldupL.Text, ""},
+            {"ILEV", GroupBoxLLH.Text, Nothing, Nothing},
+            {"IHLL", LabelIHLL.Text, TextBoxIHLL.Text, ComboBoxIHLL.Text},
+            {"ILLL", LabelILLL.Text, TextBoxILLL.Text, ComboBoxILLL.Text},
+            {"SURH", LabelSurgeH.Text, TextBoxSurgeH.Text, ""},
+            {"HOLH", LabelHoldupH.Text, TextBoxHoldupH.Text, ""},
+            {"VT", SepRateStrings.GetStringVt(), Vt, If(Vt = "", "", "m/s")}}
+    End Function
+
+    Private Sub PrintReport(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
+        MainForm.PrintDialog1.Document = PrintDocument1
+        If MainForm.PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        UnitConversionHelpers.PrintReportPage(e, PrintStrings.SR_Titulo, Rotulo_Cliente, Rotulo_Ubicacion, Rotulo_Proyecto, Rotulo_Tag, Rotulo_Fecha, Rotulo_Autor)
+        ' Data on the left and results on the right: a caption and, 50 mm further, its value, 6 mm
+        ' apart. The long settling velocity caption takes a row of its own below both columns.
+        Dim Rows As String(,) = ReportRows()
+        Dim x, y As Single
+        For i As Integer = 0 To Rows.GetUpperBound(0)
+            Select Case Rows(i, 0)
+                Case "POCDP", "RES"
+                    x = If(Rows(i, 0) = "RES", 120, 30)
+                    y = 88
+                Case "VT"
+                    x = 30
+                    y = 220
+            End Select
+            If Rows(i, 2) Is Nothing Then
+                ' A heading starts a section, 4 mm below the last row.
+                If y > 88 Then y += 4
+                e.Graphics.DrawString(Rows(i, 1), UnitConversionHelpers.BodyUnderlinedFont, Brushes.Black, x, y)
+                y += 8
+            Else
+                e.Graphics.DrawString(Rows(i, 1), UnitConversionHelpers.BodyFont, Brushes.Black, x, y)
+                e.Graphics.DrawString(Rows(i, 2) & " " & Rows(i, 3), UnitConversionHelpers.BodyItalicFont, Brushes.Black, If(Rows(i, 0) = "VT", 110, x + 50), y)
+                y += 6
+            End If
+        Next
+    End Sub
+
+    Private Sub ExportToExcel(sender As Object, e As EventArgs) Handles ExportToExcelToolStripMenuItem.Click
+        Try
+            ' Excel is driven late-bound; CreateObject fails when it is not installed.
+            UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
+        Catch
+            UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing())
+            Exit Sub
+        End Try
+        MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "SepRate", Application.StartupPath & "\Templates\SepRate")
+        MainForm.OpenFileDialogExcel.FileName = ""
+        MainForm.OpenFileDialogExcel.ShowDialog()
+        If MainForm.OpenFileDialogExcel.FileName <> "" Then
+            UnitConversionHelpers.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
+            UnitConversionHelpers.SelectedTag.DisplayAlerts = False
+            ' Each worksheet gets the text now on the form: {X-T} caption, {X} value, {X-U} unit;
+            ' a heading's {X} gets its text.
+            Dim Rows As String(,) = ReportRows()
+            For Each SkpObjWksht As Object In UnitConversionHelpers.SelectedTag.ActiveWorkbook.Worksheets
+                With SkpObjWksht.Cells
+                    .Replace("{AUTHOR}", Rotulo_Autor)
+                    .Replace("{CLIENT}", Rotulo_Cliente)
+                    .Replace("{PROJ}", Rotulo_Proyecto)
+                    .Replace("{DATE}", Rotulo_Fecha)
+                    .Replace("{LOC}", Rotulo_Ubicacion)
+                    .Replace("{TAG}", Rotulo_Tag)
+                    For i As Integer = 0 To Rows.GetUpperBound(0)
+                        If Rows(i, 2) Is Nothing Then
+                            .Replace("{" & Rows(i, 0) & "}", Rows(i, 1))
+                        Else
+                            .Replace("{" & Rows(i, 0) & "-T}", Rows(i, 1))
+                            .Replace("{" & Rows(i, 0) & "}", Rows(i, 2))
+                            .Replace("{" & Rows(i, 0) & "-U}", Rows(i, 3))
+                        End If
+                    Next
+                End With
+            Next
+            UnitConversionHelpers.SelectedTag.DisplayAlerts = True
+            UnitConversionHelpers.SelectedTag.Visible = True
+            UnitConversionHelpers.SelectedTag = Nothing
+        End If
+    End Sub
 End Class

@@ -3,7 +3,7 @@ Imports System.IO
 Public Class EquipmentTests
 
     ''' <summary>Types a case into the compressor form: flow in MSm³/d (thousands), pressures in bar(a), temperatures in °C.</summary>
-    Private Shared Sub TypeCompressorCase(f As CompPower, ps As String, pd As String)
+    Friend Shared Sub TypeCompressorCase(f As CompPower, ps As String, pd As String)
         f.ComboBoxQg.SelectedItem = "MSm³/d"
         f.TextBoxQg.Text = "1000"
         f.TextBoxSG.Text = "0.65"

@@ -62,6 +62,25 @@ Public Class PrintExportTests
         Return f
     End Function
 
+    ''' <summary>Types tag into the title block dialog that the form's title button opens.</summary>
+    Private Shared Sub SetTag(title As ToolStripItem, tag As String)
+        Ui.WhenShown(Of _TitleBlockManager)(Sub(t)
+                                                t.TextBoxTag.Text = tag
+                                                t.ButtonOK.PerformClick()
+                                            End Sub)
+        title.PerformClick()
+    End Sub
+
+    ''' <summary>SepRateTests' vertical rating case (Qg 1244.82 MSm³/d, Ql 7.09 m³/h, inlet 6), tagged V-101.</summary>
+    Private Shared Function Separator() As SepRate
+        Dim f = SepRateTests.Open()
+        SepRateTests.FillVertical(f)
+        f.ButtonGo.PerformClick()
+        Assert.Equal("1244.82", f.TextBoxQg.Text)
+        SetTag(f.ConfigurePrintLabelToolStripMenuItem, "V-101")
+        Return f
+    End Function
+
     ''' <summary>Raises the document's PrintPage, as Print does, on a white letter page of 850 × 1100 px.</summary>
     Private Shared Function Page(document As PrintDocument) As Bitmap
         Dim sheet As New Bitmap(850, 1100)
@@ -100,7 +119,7 @@ Public Class PrintExportTests
     ''' Clicks XLS, checks that the template dialog opens in folder, picks name there and returns
     ''' the rows ("a|b|c") of the one workbook that the stand-in writes.
     ''' </summary>
-    Private Shared Function Export(xls As ToolStripButton, folder As String, name As String) As List(Of String)
+    Private Shared Function Export(xls As ToolStripItem, folder As String, name As String) As List(Of String)
         Dim shown As String = Nothing
         Ui.WhenShown("DialogForm", Sub(d)
                                        Dim dialog = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
@@ -178,9 +197,20 @@ Public Class PrintExportTests
                End Sub)
     End Sub
 
-    ''' <summary>
-    ''' The gas line folder is set in the Templates dialog (opened from the Options page): the dialog
-    ''' shows it again when reopened, and XLS opens it, since the template is picked by its bare name.
+    <Fact>
+    Public Sub SeparatorPageShowsTitleBlockAndResults()
+        Ui.Run(Sub()
+                   Dim f = Separator()
+                   Dim sheet = Page(f.PrintDocument1)
+                   Assert.True(Shows(sheet, PrintStrings.SR_Titulo, UnitConversionHelpers.TitleFont, 58, 39))
+                   Assert.True(Shows(sheet, "V-101", UnitConversionHelpers.BodyFont, 70, 70))
+                   ' The results make the second column, Qg its first row.
+                   Assert.True(Shows(sheet, f.LabelQg.Text, UnitConversionHelpers.BodyFont, 120, 96))
+                   Assert.True(Shows(sheet, "1244.82 MSm³/d", UnitConversionHelpers.BodyItalicFont, 170, 96))
+                   f.Close()
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' The gas line folder is set in the Templates dialog (opened from the Options page); the dialog
     ''' shows it again when reopened, and XLS opens it.
@@ -236,6 +266,67 @@ Public Class PrintExportTests
                               Assert.Contains(String.Join("|", f.LabelOrif.Text, "M", ""), rows)
                               Assert.Contains(String.Join("|", f.LabelOP.Text, "10", "%"), rows)
                               f.Close()
+                          End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SeparatorExportFillsTheShippedTemplate()
+        RunKeepingFolders(Sub()
+                              SaveSetting("Belvitia", "Ubicaciones", "SepRate", Shipped("SepRate"))
+                              Dim f = Separator()
+                              Dim rows = Export(f.ExportToExcelToolStripMenuItem, Shipped("SepRate"), "SepRate.csv")
+                              Assert.Contains("Tag|V-101|", rows)
+                              Assert.Contains(String.Join("|", f.LabelQg.Text, "1244.82", "MSm³/d"), rows)
+                              Assert.Contains(String.Join("|", f.LabelQl.Text, "7.09", "m³/h"), rows)
+                              Assert.Contains(String.Join("|", f.LabelNozzleIn.Text, "6", ""), rows)
+                              f.Close()
+                          End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The cases of EquipmentTests, PumpNpshTests and ReliefValveTests, each tagged, export through
+    ''' the templates shipped for them.
+    ''' </summary>
+    <Fact>
+    Public Sub CompressorPumpAndReliefValveExportsFillTheirShippedTemplates()
+        RunKeepingFolders(Sub()
+                              For Each name In {"CompPower", "PumpNPSH", "GasPSV", "LiqPSV"}
+                                  SaveSetting("Belvitia", "Ubicaciones", name, Shipped(name))
+                              Next
+                              Ui.Press(Forms.MainForm.MetroButtonCompPower)
+                              Dim c = Forms.CompPower
+                              EquipmentTests.TypeCompressorCase(c, "1", "2")
+                              c.ButtonCalc.PerformClick()
+                              SetTag(c.ToolStripButtonTitle, "K-101")
+                              Dim rows = Export(c.ToolStripButtonXLS, Shipped("CompPower"), "CompPower.csv")
+                              Assert.Contains("Tag|K-101|", rows)
+                              Assert.Contains(String.Join("|", c.LabelPower.Text, "1277.31", "kW"), rows)
+                              c.Close()
+
+                              Dim p = PumpNpshTests.Triplex("3")
+                              SetTag(p.ToolStripButtonTitle, "P-101")
+                              rows = Export(p.ToolStripButtonXLS, Shipped("PumpNPSH"), "PumpNPSH.csv")
+                              Assert.Contains("Tag|P-101|", rows)
+                              Assert.Contains(String.Join("|", p.LabelNPSH.Text, "18.37", p.ComboBoxNPSH.Text), rows)
+                              p.Close()
+
+                              Dim g = ReliefValveTests.OpenGas(CommonStrings.GetPsvConventional, "0")
+                              g.ButtonCalc.PerformClick()
+                              SetTag(g.ToolStripButtonTitle, "PSV-101")
+                              rows = Export(g.ToolStripButtonXLS, Shipped("GasPSV"), "GasPSV.csv")
+                              Assert.Contains("Tag|PSV-101|", rows)
+                              Assert.Contains(String.Join("|", g.LabelAreq.Text, "2.14", g.ComboBoxAreq.Text), rows)
+                              Assert.Contains(String.Join("|", g.LabelOrif.Text, "L", ""), rows)
+                              g.Close()
+
+                              Dim l = ReliefValveTests.OpenLiquid("800", "1", "1")
+                              l.ButtonCalc.PerformClick()
+                              SetTag(l.ToolStripButtonTitle, "PSV-102")
+                              rows = Export(l.ToolStripButtonXLS, Shipped("LiqPSV"), "LiqPSV.csv")
+                              Assert.Contains("Tag|PSV-102|", rows)
+                              Assert.Contains(String.Join("|", l.LabelAreq.Text, "0.68", l.ComboBoxAreq.Text), rows)
+                              Assert.Contains(String.Join("|", l.LabelOrif.Text, "H", ""), rows)
+                              l.Close()
                           End Sub)
     End Sub
 

@@ -29,7 +29,7 @@ Public Class PumpNpshTests
     End Function
 
     ''' <summary>Triplex, single acting (C 0.066), most hydrocarbons (K 2.0), 300 rpm.</summary>
-    Private Shared Function Triplex(pressure As String) As PumpNPSH
+    Friend Shared Function Triplex(pressure As String) As PumpNPSH
         Dim f = Open()
         f.ComboBoxTipo.SelectedIndex = 4
         f.ComboBoxLiq.SelectedIndex = 3

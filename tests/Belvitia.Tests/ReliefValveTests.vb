@@ -8,7 +8,7 @@ Public Class ReliefValveTests
     ' A button is clicked only on the shown tab page; the welcome page is selected again after.
 
     ' Gas case: W 15000 kg/h, MW 44, 100 °C, Z 0.95, k 1.3, set 1000 kPa(g), 10 % overpressure.
-    Private Function OpenGas(tipo As String, backPressure As String) As GasPSV
+    Friend Shared Function OpenGas(tipo As String, backPressure As String) As GasPSV
         Ui.Press(Forms.MainForm.MetroButtonGasPSV)
         Dim f = Forms.GasPSV
         f.ComboBoxTipo.SelectedItem = tipo
@@ -26,7 +26,7 @@ Public Class ReliefValveTests
     End Function
 
     ' Liquid case: set 1000 kPa(g), back pressure 0 kPa(g), 10 % overpressure, conventional valve.
-    Private Function OpenLiquid(flow As String, sg As String, viscosity As String) As LiqPSV
+    Friend Shared Function OpenLiquid(flow As String, sg As String, viscosity As String) As LiqPSV
         Ui.Press(Forms.MainForm.MetroButtonLiqPSV)
         Dim f = Forms.LiqPSV
         f.ComboBoxQ.SelectedItem = "l/min"

@@ -30,7 +30,7 @@ Public Class SepRateTests
     End Sub
 
     ' Vertical vessel, D 36 in = 0.9144 m, H 3 m, NLL 0.9 m, horizontal pad with k 0.1 m/s.
-    Private Shared Sub FillVertical(f As SepRate)
+    Friend Shared Sub FillVertical(f As SepRate)
         Fill(f, SepRateStrings.GetTipoVert2F(), SepRateStrings.GetIntHorizontal())
         f.TextBoxDi.Text = "36"
         f.TextBoxH.Text = "3"
@@ -253,6 +253,71 @@ Public Class SepRateTests
                    Assert.Equal({"2.5", "3.4"}, {f.TextBoxSurgeL.Text, f.TextBoxHoldupL.Text})
                    f.Close()
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VerticalLevelsGiveTimesFromTheCrossSectionVolume()
+        Ui.Run(Sub()
+                   Dim f = Open()
+                   ' Vertical three-phase, D 120 in = 3.048 m: A = π/4·3.048² = 7.29658 m². NLL 1.8 m,
+                   ' INLL 0.9 m, retention 4 min light, 5 min heavy: Ql = A·0.9/240 = 0.0273622 m³/s
+                   ' = 98.5 m³/h, Qh = A·0.9/300 = 78.8 m³/h. Light: surge A·(2.4 − 1.8)/Ql/60 = 2.67,
+                   ' hold-up A·(1.8 − 1.5)/Ql/60 = 1.33 min; heavy: surge A·(1.2 − 0.9)/Qh/60 = 1.67,
+                   ' hold-up A·(0.9 − 0.45)/Qh/60 = 2.5 min.
+                   Fill(f, SepRateStrings.GetTipoVert3F(), SepRateStrings.GetIntHorizontal())
+                   Forms.SepRate_ME1.TextBoxk.Text = "0.1"
+                   f.TextBoxDi.Text = "120"
+                   f.TextBoxH.Text = "6"
+                   f.TextBoxNLL.Text = "1.8"
+                   f.TextBoxTauL.Text = "4"
+                   f.TextBoxINLL.Text = "0.9"
+                   f.TextBoxRhoh.Text = "1000"
+                   f.TextBoxMuh.Text = "0.5"
+                   f.TextBoxTauH.Text = "5"
+                   f.ButtonGo.PerformClick()
+                   Assert.Equal({"98.5", "78.8"}, {f.TextBoxQl.Text, f.TextBoxQh.Text})
+                   Dim levels = {f.TextBoxHLL, f.TextBoxLLL, f.TextBoxIHLL, f.TextBoxILLL}
+                   Dim values = {"2.4", "1.5", "1.2", "0.45"}
+                   For i = 0 To levels.Length - 1
+                       levels(i).Text = values(i)
+                   Next
+                   f.TabControl1.SelectTab(1)
+                   f.ButtonGoLL.PerformClick()
+                   Assert.Equal({"2.7", "1.3", "1.7", "2.5"}, {f.TextBoxSurgeL.Text, f.TextBoxHoldupL.Text, f.TextBoxSurgeH.Text, f.TextBoxHoldupH.Text})
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintLabelIsSavedWithTheCaseAndLoadedBack()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "seprate-label.sra")
+        Try
+            Ui.Run(Sub()
+                       Dim f = Open()
+                       FillVertical(f)
+                       Ui.WhenShown(Of _TitleBlockManager)(Sub(t)
+                                                               t.TextBoxCliente.Text = "ACME"
+                                                               t.TextBoxTag.Text = "V-101"
+                                                               t.ButtonOK.PerformClick()
+                                                           End Sub)
+                       f.ConfigurePrintLabelToolStripMenuItem.PerformClick()
+                       Ui.FileAnswer = path
+                       f.SaveToolStripMenuItem.PerformClick()
+                       f.Close()
+                       f = Open()
+                       f.LoadToolStripMenuItem.PerformClick()
+                       Dim shown As String() = Nothing
+                       Ui.WhenShown(Of _TitleBlockManager)(Sub(t)
+                                                               shown = {t.TextBoxCliente.Text, t.TextBoxTag.Text}
+                                                               t.ButtonOK.PerformClick()
+                                                           End Sub)
+                       f.ConfigurePrintLabelToolStripMenuItem.PerformClick()
+                       Assert.Equal({"ACME", "V-101"}, shown)
+                       f.Close()
+                   End Sub)
+        Finally
+            File.Delete(path)
+        End Try
     End Sub
 
     <Fact>
