@@ -307,59 +307,68 @@ Public Class CompPower
             SaveFileDialog1.FileName = tag & ".cpo"
         End If
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Dim AccessF As New FileStream(SaveFileDialog1.FileName, FileMode.Create)
-        Dim MyWriter As New BinaryWriter(AccessF)
-        ' The header and field order here must match CargoArchivo read for read.
-        MyWriter.Write("Belvitia CompPower - Tipo 1")
-        MyWriter.Write(Qg)
-        MyWriter.Write(SG)
-        MyWriter.Write(Ps)
-        MyWriter.Write(Ts)
-        MyWriter.Write(Pd)
-        MyWriter.Write(k)
-        MyWriter.Write(Eff)
-        MyWriter.Write(Tis)
-        MyWriter.Write(DPis)
-        MyWriter.Write(cli)
-        MyWriter.Write(loc1)
-        MyWriter.Write(proy)
-        MyWriter.Write(tag)
-        MyWriter.Write(date1)
-        MyWriter.Write(auth)
-        MyWriter.Close()
+        Try
+            Using MyWriter As New BinaryWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create))
+                ' The header and field order here must match CargoArchivo read for read.
+                MyWriter.Write("Belvitia CompPower - Tipo 1")
+                MyWriter.Write(Qg)
+                MyWriter.Write(SG)
+                MyWriter.Write(Ps)
+                MyWriter.Write(Ts)
+                MyWriter.Write(Pd)
+                MyWriter.Write(k)
+                MyWriter.Write(Eff)
+                MyWriter.Write(Tis)
+                MyWriter.Write(DPis)
+                MyWriter.Write(cli)
+                MyWriter.Write(loc1)
+                MyWriter.Write(proy)
+                MyWriter.Write(tag)
+                MyWriter.Write(date1)
+                MyWriter.Write(auth)
+            End Using
+        Catch ex As Exception
+            UnitConversionHelpers.ClearStatus(ex.Message)
+        End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLoad.Click
-        On Error Resume Next
         If MsgBox(CommonStrings.GetStringLoad, MsgBoxStyle.YesNo + MsgBoxStyle.Question, OpenFileDialog1.Title) = MsgBoxResult.No Then Exit Sub
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Call CargoArchivo(OpenFileDialog1.FileName)
+        Try
+            Call CargoArchivo(OpenFileDialog1.FileName)
+        Catch ex As Exception
+            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+        End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
-        Dim AccessF As New FileStream(archivo, FileMode.Open)
+        Dim AccessF As New FileStream(archivo, FileMode.Open, FileAccess.Read)
         Dim MyReader As New BinaryReader(AccessF)
-        ' A file without this exact header is rejected before any field changes.
-        If MyReader.ReadString <> "Belvitia CompPower - Tipo 1" Then
-            MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+        Try
+            ' A file without this exact header is rejected before any field changes.
+            If MyReader.ReadString <> "Belvitia CompPower - Tipo 1" Then
+                MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+                MyReader.Close()
+                Exit Sub
+            End If
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, MyReader.ReadDouble, Qg)
+            Me.TextBoxSG.Text = MyReader.ReadDouble()
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxPs, ComboBoxPs, MyReader.ReadDouble, Ps)
+            UnitConversionHelpers.ShowTemperatureOrZero(TextBoxTs, ComboBoxTs, MyReader.ReadDouble, Ts)
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxPd, ComboBoxPd, MyReader.ReadDouble, Pd)
+            Me.TextBoxCpCv.Text = MyReader.ReadDouble()
+            ' Saved as a fraction, shown as a percentage.
+            Me.TextBoxEff.Text = MyReader.ReadDouble() * 100
+            UnitConversionHelpers.ShowTemperatureOrZero(TextBoxTis, ComboBoxTis, MyReader.ReadDouble, Tis)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxDPis, ComboBoxDPis, UnitConversionHelpers.DiffPressureUnits, MyReader.ReadDouble, DPis)
+            cli = MyReader.ReadString()
+            loc1 = MyReader.ReadString()
+            proy = MyReader.ReadString()
+            tag = MyReader.ReadString()
+            date1 = MyReader.ReadString()
+            auth = MyReader.ReadString()
+        Finally
             MyReader.Close()
-            Exit Sub
-        End If
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, MyReader.ReadDouble, Qg)
-        Me.TextBoxSG.Text = MyReader.ReadDouble()
-        UnitConversionHelpers.ShowPressureOrZero(TextBoxPs, ComboBoxPs, MyReader.ReadDouble, Ps)
-        UnitConversionHelpers.ShowTemperatureOrZero(TextBoxTs, ComboBoxTs, MyReader.ReadDouble, Ts)
-        UnitConversionHelpers.ShowPressureOrZero(TextBoxPd, ComboBoxPd, MyReader.ReadDouble, Pd)
-        Me.TextBoxCpCv.Text = MyReader.ReadDouble()
-        ' Saved as a fraction, shown as a percentage.
-        Me.TextBoxEff.Text = MyReader.ReadDouble() * 100
-        UnitConversionHelpers.ShowTemperatureOrZero(TextBoxTis, ComboBoxTis, MyReader.ReadDouble, Tis)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxDPis, ComboBoxDPis, UnitConversionHelpers.DiffPressureUnits, MyReader.ReadDouble, DPis)
-        cli = MyReader.ReadString()
-        loc1 = MyReader.ReadString()
-        proy = MyReader.ReadString()
-        tag = MyReader.ReadString()
-        date1 = MyReader.ReadString()
-        auth = MyReader.ReadString()
-        MyReader.Close()
+        End Try
     End Sub
     Private Sub ToolStripButtonPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonPrint.Click
         frmPrincipal.PrintDialog1.Document = Me.PrintDocument1
@@ -473,6 +482,10 @@ Public Class CompPower
             UnitConversionHelpers.SelectedTag.DisplayAlerts = True
             UnitConversionHelpers.SelectedTag.Visible = True
             ' Only the reference is dropped; Excel stays open and visible for the user.
+            UnitConversionHelpers.SelectedTag = Nothing
+        Else
+            ' Nothing was chosen: the hidden Excel is closed.
+            UnitConversionHelpers.SelectedTag.Quit()
             UnitConversionHelpers.SelectedTag = Nothing
         End If
     End Sub

@@ -592,17 +592,18 @@ Public Class GasDrop
 
     Private Sub LoadToolStripButton_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButtonLoad.Click
 
-        ' Errors raised inside CargoArchivo land here and are skipped without a message. A read
-        ' failure partway leaves the earlier fields loaded and the later ones unchanged.
-        On Error Resume Next
-
         If MsgBox(MessageTexts.GetStringLoad(), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, OpenFileDialog1.Title) = MsgBoxResult.No Then
             Exit Sub
         End If
         If OpenFileDialog1.ShowDialog = DialogResult.Cancel Then
             Exit Sub
         Else
-            CargoArchivo(OpenFileDialog1.FileName)
+            ' A case that can't be read shows the open-case error; the fields read before stay loaded.
+            Try
+                CargoArchivo(OpenFileDialog1.FileName)
+            Catch ex As Exception
+                ControlHelper.ClearStatus(ErrorMessages.GetOpenCase())
+            End Try
         End If
 
     End Sub
@@ -612,55 +613,56 @@ Public Class GasDrop
         Dim fs As IO.FileStream
         Dim Binary As IO.BinaryReader
 
-        fs = New IO.FileStream(Archivo, IO.FileMode.Open)
+        fs = New IO.FileStream(Archivo, IO.FileMode.Open, IO.FileAccess.Read)
         Binary = New IO.BinaryReader(fs)
+        Try
+            Dim FileID As String = Binary.ReadString
 
-        Dim FileID As String = Binary.ReadString
+            ' This must match the string written by ToolStripButtonSave_Click. BinaryReader.ReadString
+            ' expects the length prefix that BinaryWriter writes.
+            If FileID <> "Belvitia GasDrop - Tipo 1" Then
+                MsgBox(ErrorMessages.GetOpenCase(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
+                ' Closing the reader also closes fs.
+                Binary.Close()
+                Exit Sub
+            End If
 
-        ' This must match the string written by ToolStripButtonSave_Click. BinaryReader.ReadString
-        ' expects the length prefix that BinaryWriter writes.
-        If FileID <> "Belvitia GasDrop - Tipo 1" Then
-            MsgBox(ErrorMessages.GetOpenCase(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
-            ' Closing the reader also closes fs.
+            ' Fields are read in exactly the order ToolStripButtonSave_Click writes them, all as
+            ' doubles except the strings at both ends. Adding, removing or reordering a field on one
+            ' side breaks every file on the other.
+            ControlHelper.ShowScaledOrZero(TextBoxQ, ComboBoxQ, ControlHelper.CaudalGas, Binary.ReadDouble, Q)
+            ControlHelper.ShowPressureOrZero(TextBoxP1, ComboBoxP1, Binary.ReadDouble, P1)
+            ControlHelper.ShowPressureOrZero(TextBoxP2, ComboBoxP2, Binary.ReadDouble, P2)
+            ControlHelper.ShowTemperatureOrZero(TextBoxT, ComboBoxT, Binary.ReadDouble, Tf)
+            ControlHelper.ShowPlainOrZero(TextBoxZ, Binary.ReadDouble)
+            ' The box was saved as CDbl(True) = -1, and CBool turns any nonzero double into True.
+            CheckBoxAutoZ.Checked = CBool(Binary.ReadDouble)
+            ControlHelper.ShowPlainOrZero(TextBoxSG, Binary.ReadDouble)
+            ControlHelper.ShowScaledOrZero(TextBoxMu, ComboBoxMu, ControlHelper.Viscosidad, Binary.ReadDouble, μ)
+            ControlHelper.ShowPlainOrZero(TextBoxCpCv, Binary.ReadDouble())
+            ControlHelper.ShowScaledOrZero(TextBoxD, ComboBoxD, ControlHelper.Diametro, Binary.ReadDouble, D)
+            ControlHelper.ShowScaledOrZero(TextBoxL, ComboBoxL, ControlHelper.Longitud, Binary.ReadDouble, L)
+            ControlHelper.ShowScaledOrZero(TextBoxEpsilon, ComboBoxEpsilon, ControlHelper.Rugosidad, Binary.ReadDouble, ε)
+            ControlHelper.ShowPlainOrZero(TextBoxLacc, Binary.ReadDouble)
+            ' Changing the mode fires ComboBoxMet_SelectedIndexChanged, which blanks the field of the
+            ' unknown just loaded above, so the unknown of the saved mode is never restored. The event
+            ' does not fire if the index is already the same.
+            ComboBoxMet.SelectedIndex = Binary.ReadDouble
+            ' Changing the equation fires ComboBoxEq_SelectedIndexChanged, which writes a default
+            ' efficiency. The efficiency is read on the next line so the saved value wins; keep this
+            ' order.
+            ComboBoxEq.SelectedIndex = Binary.ReadDouble
+            ControlHelper.ShowPlainOrZero(TextBoxEff, Binary.ReadDouble)
+
+            cliente = Binary.ReadString
+            ubicacion = Binary.ReadString
+            proyecto = Binary.ReadString
+            etiqueta = Binary.ReadString
+            fecha = Binary.ReadString
+            autor = Binary.ReadString
+        Finally
             Binary.Close()
-            Exit Sub
-        End If
-
-        ' Fields are read in exactly the order ToolStripButtonSave_Click writes them, all as
-        ' doubles except the strings at both ends. Adding, removing or reordering a field on one
-        ' side breaks every file on the other.
-        ControlHelper.ShowScaledOrZero(TextBoxQ, ComboBoxQ, ControlHelper.CaudalGas, Binary.ReadDouble, Q)
-        ControlHelper.ShowPressureOrZero(TextBoxP1, ComboBoxP1, Binary.ReadDouble, P1)
-        ControlHelper.ShowPressureOrZero(TextBoxP2, ComboBoxP2, Binary.ReadDouble, P2)
-        ControlHelper.ShowTemperatureOrZero(TextBoxT, ComboBoxT, Binary.ReadDouble, Tf)
-        ControlHelper.ShowPlainOrZero(TextBoxZ, Binary.ReadDouble)
-        ' The box was saved as CDbl(True) = -1, and CBool turns any nonzero double into True.
-        CheckBoxAutoZ.Checked = CBool(Binary.ReadDouble)
-        ControlHelper.ShowPlainOrZero(TextBoxSG, Binary.ReadDouble)
-        ControlHelper.ShowScaledOrZero(TextBoxMu, ComboBoxMu, ControlHelper.Viscosidad, Binary.ReadDouble, μ)
-        ControlHelper.ShowPlainOrZero(TextBoxCpCv, Binary.ReadDouble())
-        ControlHelper.ShowScaledOrZero(TextBoxD, ComboBoxD, ControlHelper.Diametro, Binary.ReadDouble, D)
-        ControlHelper.ShowScaledOrZero(TextBoxL, ComboBoxL, ControlHelper.Longitud, Binary.ReadDouble, L)
-        ControlHelper.ShowScaledOrZero(TextBoxEpsilon, ComboBoxEpsilon, ControlHelper.Rugosidad, Binary.ReadDouble, ε)
-        ControlHelper.ShowPlainOrZero(TextBoxLacc, Binary.ReadDouble)
-        ' Changing the mode fires ComboBoxMet_SelectedIndexChanged, which blanks the field of the
-        ' unknown just loaded above, so the unknown of the saved mode is never restored. The event
-        ' does not fire if the index is already the same.
-        ComboBoxMet.SelectedIndex = Binary.ReadDouble
-        ' Changing the equation fires ComboBoxEq_SelectedIndexChanged, which writes a default
-        ' efficiency. The efficiency is read on the next line so the saved value wins; keep this
-        ' order.
-        ComboBoxEq.SelectedIndex = Binary.ReadDouble
-        ControlHelper.ShowPlainOrZero(TextBoxEff, Binary.ReadDouble)
-
-        cliente = Binary.ReadString
-        ubicacion = Binary.ReadString
-        proyecto = Binary.ReadString
-        etiqueta = Binary.ReadString
-        fecha = Binary.ReadString
-        autor = Binary.ReadString
-
-        Binary.Close()
+        End Try
 
     End Sub
 
@@ -682,39 +684,38 @@ Public Class GasDrop
             Exit Sub
         End If
 
-        Dim fs As IO.FileStream
-        Dim Binary As IO.BinaryWriter
         ' FileMode.Create replaces an existing file.
-        fs = New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create)
-        Binary = New IO.BinaryWriter(fs)
+        Try
+            Using Binary As New IO.BinaryWriter(New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create))
+                Binary.Write("Belvitia GasDrop - Tipo 1")
 
-        Binary.Write("Belvitia GasDrop - Tipo 1")
-
-        Binary.Write(Q)
-        Binary.Write(P1)
-        Binary.Write(P2)
-        Binary.Write(Tf)
-        ' Z is stored as shown on screen, rounded to 3 decimals.
-        Binary.Write(Math.Round(Z, 3))
-        Binary.Write(CDbl(CheckBoxAutoZ.Checked))
-        Binary.Write(SG)
-        Binary.Write(μ)
-        Binary.Write(k)
-        Binary.Write(D)
-        Binary.Write(L)
-        Binary.Write(ε)
-        Binary.Write(Lacc)
-        Binary.Write(CDbl(ComboBoxMet.SelectedIndex))
-        Binary.Write(CDbl(ComboBoxEq.SelectedIndex))
-        Binary.Write(Ereal)
-        Binary.Write(cliente)
-        Binary.Write(ubicacion)
-        Binary.Write(proyecto)
-        Binary.Write(etiqueta)
-        Binary.Write(fecha)
-        Binary.Write(autor)
-
-        Binary.Close()
+                Binary.Write(Q)
+                Binary.Write(P1)
+                Binary.Write(P2)
+                Binary.Write(Tf)
+                ' Z is stored as shown on screen, rounded to 3 decimals.
+                Binary.Write(Math.Round(Z, 3))
+                Binary.Write(CDbl(CheckBoxAutoZ.Checked))
+                Binary.Write(SG)
+                Binary.Write(μ)
+                Binary.Write(k)
+                Binary.Write(D)
+                Binary.Write(L)
+                Binary.Write(ε)
+                Binary.Write(Lacc)
+                Binary.Write(CDbl(ComboBoxMet.SelectedIndex))
+                Binary.Write(CDbl(ComboBoxEq.SelectedIndex))
+                Binary.Write(Ereal)
+                Binary.Write(cliente)
+                Binary.Write(ubicacion)
+                Binary.Write(proyecto)
+                Binary.Write(etiqueta)
+                Binary.Write(fecha)
+                Binary.Write(autor)
+            End Using
+        Catch ex As Exception
+            ControlHelper.ClearStatus(ex.Message)
+        End Try
 
     End Sub
 
@@ -840,6 +841,10 @@ Public Class GasDrop
             ControlHelper.SelectedTag.Visible = True
             ControlHelper.SelectedTag = Nothing
 
+        Else
+            ' Nothing was chosen: the hidden Excel is closed.
+            ControlHelper.SelectedTag.Quit()
+            ControlHelper.SelectedTag = Nothing
         End If
 
     End Sub

@@ -299,64 +299,73 @@ Public Class GasPSV
             SaveFileDialog1.FileName = tag & ".psg"
         End If
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Dim AccessF As New FileStream(SaveFileDialog1.FileName, FileMode.Create)
-        Dim MyWriter As New BinaryWriter(AccessF)
-        ' The header and field order must match CargoArchivo read for read.
-        MyWriter.Write("Belvitia GasPSV - Tipo 1")
-        MyWriter.Write(W)
-        MyWriter.Write(MW)
-        MyWriter.Write(T)
-        MyWriter.Write(Z)
-        MyWriter.Write(k)
-        MyWriter.Write(P1)
-        MyWriter.Write(CDbl(Me.RadioButton10.Checked))
-        MyWriter.Write(CDbl(Me.RadioButton16.Checked))
-        MyWriter.Write(CDbl(Me.RadioButton21.Checked))
-        MyWriter.Write(Pzone)
-        MyWriter.Write(CDbl(Me.ComboBoxTipo.SelectedIndex))
-        MyWriter.Write(CDbl(Me.CheckBoxRD.Checked))
-        MyWriter.Write(cli)
-        MyWriter.Write(loc1)
-        MyWriter.Write(proy)
-        MyWriter.Write(tag)
-        MyWriter.Write(date1)
-        MyWriter.Write(auth)
-        MyWriter.Close()
+        Try
+            Using MyWriter As New BinaryWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create))
+                ' The header and field order must match CargoArchivo read for read.
+                MyWriter.Write("Belvitia GasPSV - Tipo 1")
+                MyWriter.Write(W)
+                MyWriter.Write(MW)
+                MyWriter.Write(T)
+                MyWriter.Write(Z)
+                MyWriter.Write(k)
+                MyWriter.Write(P1)
+                MyWriter.Write(CDbl(Me.RadioButton10.Checked))
+                MyWriter.Write(CDbl(Me.RadioButton16.Checked))
+                MyWriter.Write(CDbl(Me.RadioButton21.Checked))
+                MyWriter.Write(Pzone)
+                MyWriter.Write(CDbl(Me.ComboBoxTipo.SelectedIndex))
+                MyWriter.Write(CDbl(Me.CheckBoxRD.Checked))
+                MyWriter.Write(cli)
+                MyWriter.Write(loc1)
+                MyWriter.Write(proy)
+                MyWriter.Write(tag)
+                MyWriter.Write(date1)
+                MyWriter.Write(auth)
+            End Using
+        Catch ex As Exception
+            UnitConversionHelpers.ClearStatus(ex.Message)
+        End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLoad.Click
-        On Error Resume Next
         If MsgBox(CommonStrings.GetStringLoad, MsgBoxStyle.YesNo + MsgBoxStyle.Question, OpenFileDialog1.Title) = MsgBoxResult.No Then Exit Sub
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Call CargoArchivo(OpenFileDialog1.FileName)
+        Try
+            Call CargoArchivo(OpenFileDialog1.FileName)
+        Catch ex As Exception
+            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+        End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
-        Dim AccessF As New FileStream(archivo, FileMode.Open)
+        Dim AccessF As New FileStream(archivo, FileMode.Open, FileAccess.Read)
         Dim MyReader As New BinaryReader(AccessF)
-        If MyReader.ReadString <> "Belvitia GasPSV - Tipo 1" Then
-            MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+        Try
+            If MyReader.ReadString <> "Belvitia GasPSV - Tipo 1" Then
+                MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+                MyReader.Close()
+                Exit Sub
+            End If
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxW, ComboBoxW, UnitConversionHelpers.MassFlowUnits, MyReader.ReadDouble, W)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMW, ComboBoxMW, MolarMassUnits, MyReader.ReadDouble, MW)
+            UnitConversionHelpers.ShowTemperatureOrZero(TextBoxT, ComboBoxT, MyReader.ReadDouble, T)
+            Me.TextBoxZ.Text = MyReader.ReadDouble()
+            Me.TextBoxK.Text = MyReader.ReadDouble()
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxP1, ComboBoxP1, MyReader.ReadDouble, P1)
+            ' OP is not saved; these buttons' CheckedChanged handlers set it.
+            Me.RadioButton10.Checked = (MyReader.ReadDouble <> 0)
+            Me.RadioButton16.Checked = (MyReader.ReadDouble <> 0)
+            Me.RadioButton21.Checked = (MyReader.ReadDouble <> 0)
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pzone)
+            Me.ComboBoxTipo.SelectedIndex = MyReader.ReadDouble()
+            Me.CheckBoxRD.Checked = (MyReader.ReadDouble <> 0)
+            cli = MyReader.ReadString()
+            loc1 = MyReader.ReadString()
+            proy = MyReader.ReadString()
+            tag = MyReader.ReadString()
+            date1 = MyReader.ReadString()
+            auth = MyReader.ReadString()
+        Finally
             MyReader.Close()
-            Exit Sub
-        End If
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxW, ComboBoxW, UnitConversionHelpers.MassFlowUnits, MyReader.ReadDouble, W)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxMW, ComboBoxMW, MolarMassUnits, MyReader.ReadDouble, MW)
-        UnitConversionHelpers.ShowTemperatureOrZero(TextBoxT, ComboBoxT, MyReader.ReadDouble, T)
-        Me.TextBoxZ.Text = MyReader.ReadDouble()
-        Me.TextBoxK.Text = MyReader.ReadDouble()
-        UnitConversionHelpers.ShowPressureOrZero(TextBoxP1, ComboBoxP1, MyReader.ReadDouble, P1)
-        ' OP is not saved; these buttons' CheckedChanged handlers set it.
-        Me.RadioButton10.Checked = (MyReader.ReadDouble <> 0)
-        Me.RadioButton16.Checked = (MyReader.ReadDouble <> 0)
-        Me.RadioButton21.Checked = (MyReader.ReadDouble <> 0)
-        UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pzone)
-        Me.ComboBoxTipo.SelectedIndex = MyReader.ReadDouble()
-        Me.CheckBoxRD.Checked = (MyReader.ReadDouble <> 0)
-        cli = MyReader.ReadString()
-        loc1 = MyReader.ReadString()
-        proy = MyReader.ReadString()
-        tag = MyReader.ReadString()
-        date1 = MyReader.ReadString()
-        auth = MyReader.ReadString()
-        MyReader.Close()
+        End Try
     End Sub
     Private Sub ToolStripButtonPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonPrint.Click
         MainForm.PrintDialog1.Document = Me.PrintDocument1
@@ -435,6 +444,10 @@ Public Class GasPSV
             Next
             UnitConversionHelpers.SelectedTag.DisplayAlerts = True
             UnitConversionHelpers.SelectedTag.Visible = True
+            UnitConversionHelpers.SelectedTag = Nothing
+        Else
+            ' Nothing was chosen: the hidden Excel is closed.
+            UnitConversionHelpers.SelectedTag.Quit()
             UnitConversionHelpers.SelectedTag = Nothing
         End If
     End Sub

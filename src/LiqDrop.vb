@@ -692,14 +692,15 @@ Public Class LiqDrop
 
   Private Sub ToolStripButtonLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLoad.Click
 
-    ' Any exception, including one raised inside CargoArchivo, is swallowed here. Fields already
-    ' read stay applied and the rest keep their old values.
-    On Error Resume Next
-
     If MsgBox(CommonStrings.GetStringLoad, MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.OpenFileDialog1.Title) = MsgBoxResult.No Then Exit Sub
 
     If Me.OpenFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
-    Me.CargoArchivo(Me.OpenFileDialog1.FileName)
+    ' A case that can't be read shows the open-case error; the fields read before stay loaded.
+    Try
+      Me.CargoArchivo(Me.OpenFileDialog1.FileName)
+    Catch ex As Exception
+      UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+    End Try
   End Sub
 
   ''' <summary>
@@ -708,38 +709,40 @@ Public Class LiqDrop
   ''' ToolStripButtonSave_Click exactly.
   ''' </summary>
   Public Sub CargoArchivo(ByVal Archivo As String)
-    Dim fs As New System.IO.FileStream(Archivo, IO.FileMode.Open)
+    Dim fs As New System.IO.FileStream(Archivo, IO.FileMode.Open, IO.FileAccess.Read)
     Dim Lectura As New System.IO.BinaryReader(fs)
+    Try
+      Dim Cabecera As String = Lectura.ReadString
 
-    Dim Cabecera As String = Lectura.ReadString
+      ' Files whose first string is any other header are refused before any field is changed.
+      If Not Cabecera = "Belvitia LiqDrop - Tipo 1" Then
+        MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+        Lectura.Close()
+        Exit Sub
+      End If
 
-    ' Files whose first string is any other header are refused before any field is changed.
-    If Not Cabecera = "Belvitia LiqDrop - Tipo 1" Then
-      MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxQ, ComboBoxQ, UnitConversionHelpers.CaudalArray, Lectura.ReadDouble, TextBoxQDbl)
+      UnitConversionHelpers.ShowPressureOrZero(TextBoxP1, ComboBoxP1, Lectura.ReadDouble, TextBoxP1Dbl)
+      UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, Lectura.ReadDouble, TextBoxP2Dbl)
+      UnitConversionHelpers.ShowDensityOrZero(TextBoxRho, ComboBoxRho, Lectura.ReadDouble, TextBoxRhoDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxMu, ComboBoxMu, UnitConversionHelpers.ViscosidadArray, Lectura.ReadDouble, TextBoxMuDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxD, ComboBoxD, UnitConversionHelpers.DiametroArray, Lectura.ReadDouble, TextBoxDDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxL, ComboBoxL, UnitConversionHelpers.LongitudArray, Lectura.ReadDouble, TextBoxLDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.LongitudArray, Lectura.ReadDouble, TextBoxHDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxEpsilon, ComboBoxEpsilon, UnitConversionHelpers.LengthArrayFine, Lectura.ReadDouble, TextBoxEpsilonDbl)
+      UnitConversionHelpers.ShowPlainOrZero(TextBoxk, Lectura.ReadDouble)
+      ' The method is restored after the values. Its change event clears the box of the unknown, and
+      ' in diameter mode also P1, P2, H, k and D, so those loaded values do not survive.
+      ComboBoxMet.SelectedIndex = CInt(Lectura.ReadDouble)
+      Cliente = Lectura.ReadString
+      Ubicacion = Lectura.ReadString
+      Proyecto = Lectura.ReadString
+      Tag = Lectura.ReadString
+      Fecha = Lectura.ReadString
+      Autor = Lectura.ReadString
+    Finally
       Lectura.Close()
-      Exit Sub
-    End If
-
-    UnitConversionHelpers.ShowScaledOrZero(TextBoxQ, ComboBoxQ, UnitConversionHelpers.CaudalArray, Lectura.ReadDouble, TextBoxQDbl)
-    UnitConversionHelpers.ShowPressureOrZero(TextBoxP1, ComboBoxP1, Lectura.ReadDouble, TextBoxP1Dbl)
-    UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, Lectura.ReadDouble, TextBoxP2Dbl)
-    UnitConversionHelpers.ShowDensityOrZero(TextBoxRho, ComboBoxRho, Lectura.ReadDouble, TextBoxRhoDbl)
-    UnitConversionHelpers.ShowScaledOrZero(TextBoxMu, ComboBoxMu, UnitConversionHelpers.ViscosidadArray, Lectura.ReadDouble, TextBoxMuDbl)
-    UnitConversionHelpers.ShowScaledOrZero(TextBoxD, ComboBoxD, UnitConversionHelpers.DiametroArray, Lectura.ReadDouble, TextBoxDDbl)
-    UnitConversionHelpers.ShowScaledOrZero(TextBoxL, ComboBoxL, UnitConversionHelpers.LongitudArray, Lectura.ReadDouble, TextBoxLDbl)
-    UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.LongitudArray, Lectura.ReadDouble, TextBoxHDbl)
-    UnitConversionHelpers.ShowScaledOrZero(TextBoxEpsilon, ComboBoxEpsilon, UnitConversionHelpers.LengthArrayFine, Lectura.ReadDouble, TextBoxEpsilonDbl)
-    UnitConversionHelpers.ShowPlainOrZero(TextBoxk, Lectura.ReadDouble)
-    ' The method is restored after the values. Its change event clears the box of the unknown, and
-    ' in diameter mode also P1, P2, H, k and D, so those loaded values do not survive.
-    ComboBoxMet.SelectedIndex = CInt(Lectura.ReadDouble)
-    Cliente = Lectura.ReadString
-    Ubicacion = Lectura.ReadString
-    Proyecto = Lectura.ReadString
-    Tag = Lectura.ReadString
-    Fecha = Lectura.ReadString
-    Autor = Lectura.ReadString
-    Lectura.Close()
+    End Try
 
   End Sub
 
@@ -754,30 +757,32 @@ Public Class LiqDrop
     End If
 
     If SaveFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
-    Dim fs As New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create)
-    Dim Grabar As New System.IO.BinaryWriter(fs)
-
-    ' The header must match the one checked in CargoArchivo.
-    Grabar.Write("Belvitia LiqDrop - Tipo 1")
-    Grabar.Write(TextBoxQDbl)
-    Grabar.Write(TextBoxP1Dbl)
-    Grabar.Write(TextBoxP2Dbl)
-    Grabar.Write(TextBoxRhoDbl)
-    Grabar.Write(TextBoxMuDbl)
-    Grabar.Write(TextBoxDDbl)
-    Grabar.Write(TextBoxLDbl)
-    Grabar.Write(TextBoxHDbl)
-    Grabar.Write(TextBoxEpsilonDbl)
-    Grabar.Write(TextBoxkDbl)
-    ' The index is written as a Double and read back with CInt.
-    Grabar.Write(CDbl(Me.ComboBoxMet.SelectedIndex))
-    Grabar.Write(Cliente)
-    Grabar.Write(Ubicacion)
-    Grabar.Write(Proyecto)
-    Grabar.Write(Tag)
-    Grabar.Write(Fecha)
-    Grabar.Write(Autor)
-    Grabar.Close()
+    Try
+      Using Grabar As New System.IO.BinaryWriter(New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create))
+        ' The header must match the one checked in CargoArchivo.
+        Grabar.Write("Belvitia LiqDrop - Tipo 1")
+        Grabar.Write(TextBoxQDbl)
+        Grabar.Write(TextBoxP1Dbl)
+        Grabar.Write(TextBoxP2Dbl)
+        Grabar.Write(TextBoxRhoDbl)
+        Grabar.Write(TextBoxMuDbl)
+        Grabar.Write(TextBoxDDbl)
+        Grabar.Write(TextBoxLDbl)
+        Grabar.Write(TextBoxHDbl)
+        Grabar.Write(TextBoxEpsilonDbl)
+        Grabar.Write(TextBoxkDbl)
+        ' The index is written as a Double and read back with CInt.
+        Grabar.Write(CDbl(Me.ComboBoxMet.SelectedIndex))
+        Grabar.Write(Cliente)
+        Grabar.Write(Ubicacion)
+        Grabar.Write(Proyecto)
+        Grabar.Write(Tag)
+        Grabar.Write(Fecha)
+        Grabar.Write(Autor)
+      End Using
+    Catch ex As Exception
+      UnitConversionHelpers.ClearStatus(ex.Message)
+    End Try
 
   End Sub
 
@@ -992,6 +997,10 @@ Public Class LiqDrop
       UnitConversionHelpers.SelectedTag.Visible = True
       UnitConversionHelpers.SelectedTag = Nothing
 
+    Else
+      ' Nothing was chosen: the hidden Excel is closed.
+      UnitConversionHelpers.SelectedTag.Quit()
+      UnitConversionHelpers.SelectedTag = Nothing
     End If
 
   End Sub

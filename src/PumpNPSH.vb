@@ -232,70 +232,79 @@ Public Class PumpNPSH
             SaveFileDialog1.FileName = etiqueta & ".nps"
         End If
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Dim AccessF As New FileStream(SaveFileDialog1.FileName, FileMode.Create)
-        Dim MyWriter As New BinaryWriter(AccessF)
-        ' The header and field order here must match CargoArchivo read for read.
-        MyWriter.Write("Belvitia PumpNPSH - Tipo 1")
-        MyWriter.Write(Q)
-        MyWriter.Write(Rho)
-        MyWriter.Write(Mu)
-        MyWriter.Write(Pv)
-        MyWriter.Write(P)
-        MyWriter.Write(CDbl(Me.CheckBoxPatm.Checked))
-        MyWriter.Write(H)
-        MyWriter.Write(CDbl(Me.ComboBoxTipo.SelectedIndex))
-        MyWriter.Write(CDbl(Me.ComboBoxLiq.SelectedIndex))
-        MyWriter.Write(n)
-        MyWriter.Write(Nbombas)
-        MyWriter.Write(D)
-        MyWriter.Write(L)
-        MyWriter.Write(Epsilon)
-        MyWriter.Write(Lacc)
-        MyWriter.Write(cliente)
-        MyWriter.Write(ubicacion)
-        MyWriter.Write(proyecto)
-        MyWriter.Write(etiqueta)
-        MyWriter.Write(fecha)
-        MyWriter.Write(autor)
-        MyWriter.Close()
+        Try
+            Using MyWriter As New BinaryWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create))
+                ' The header and field order here must match CargoArchivo read for read.
+                MyWriter.Write("Belvitia PumpNPSH - Tipo 1")
+                MyWriter.Write(Q)
+                MyWriter.Write(Rho)
+                MyWriter.Write(Mu)
+                MyWriter.Write(Pv)
+                MyWriter.Write(P)
+                MyWriter.Write(CDbl(Me.CheckBoxPatm.Checked))
+                MyWriter.Write(H)
+                MyWriter.Write(CDbl(Me.ComboBoxTipo.SelectedIndex))
+                MyWriter.Write(CDbl(Me.ComboBoxLiq.SelectedIndex))
+                MyWriter.Write(n)
+                MyWriter.Write(Nbombas)
+                MyWriter.Write(D)
+                MyWriter.Write(L)
+                MyWriter.Write(Epsilon)
+                MyWriter.Write(Lacc)
+                MyWriter.Write(cliente)
+                MyWriter.Write(ubicacion)
+                MyWriter.Write(proyecto)
+                MyWriter.Write(etiqueta)
+                MyWriter.Write(fecha)
+                MyWriter.Write(autor)
+            End Using
+        Catch ex As Exception
+            UnitConversionHelpers.ClearStatus(ex.Message)
+        End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(sender As Object, e As EventArgs) Handles ToolStripButtonLoad.Click
-        On Error Resume Next
         If MsgBox(CommonStrings.GetStringLoad, MsgBoxStyle.YesNo + MsgBoxStyle.Question, OpenFileDialog1.Title) = MsgBoxResult.No Then Exit Sub
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Call CargoArchivo(OpenFileDialog1.FileName)
+        Try
+            Call CargoArchivo(OpenFileDialog1.FileName)
+        Catch ex As Exception
+            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+        End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
-        Dim AccessF As New FileStream(archivo, FileMode.Open)
+        Dim AccessF As New FileStream(archivo, FileMode.Open, FileAccess.Read)
         Dim MyReader As New BinaryReader(AccessF)
-        ' A file without this exact header is rejected before any field changes.
-        If MyReader.ReadString <> "Belvitia PumpNPSH - Tipo 1" Then
-            MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+        Try
+            ' A file without this exact header is rejected before any field changes.
+            If MyReader.ReadString <> "Belvitia PumpNPSH - Tipo 1" Then
+                MsgBox(ErrorStrings.GetOpenCase, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError)
+                MyReader.Close()
+                Exit Sub
+            End If
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxQ, ComboBoxQ, UnitConversionHelpers.LiquidFlowUnits, MyReader.ReadDouble, Q)
+            UnitConversionHelpers.ShowDensityOrZero(TextBoxRho, ComboBoxRho, MyReader.ReadDouble, Rho)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMu, ComboBoxMu, UnitConversionHelpers.Viscosidad, MyReader.ReadDouble, Mu)
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxPv, ComboBoxPv, MyReader.ReadDouble, Pv)
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxP, ComboBoxP, MyReader.ReadDouble, P)
+            Me.CheckBoxPatm.Checked = (MyReader.ReadDouble <> 0)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.Longitud, MyReader.ReadDouble, H)
+            Me.ComboBoxTipo.SelectedIndex = MyReader.ReadDouble()
+            Me.ComboBoxLiq.SelectedIndex = MyReader.ReadDouble()
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxN, MyReader.ReadDouble)
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxNbombas, MyReader.ReadDouble)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxD, ComboBoxD, UnitConversionHelpers.Diametro, MyReader.ReadDouble, D)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxL, ComboBoxL, UnitConversionHelpers.Longitud, MyReader.ReadDouble, L)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxEpsilon, ComboBoxEpsilon, UnitConversionHelpers.Rugosidad, MyReader.ReadDouble, Epsilon)
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxLacc, MyReader.ReadDouble)
+            cliente = MyReader.ReadString()
+            ubicacion = MyReader.ReadString()
+            proyecto = MyReader.ReadString()
+            etiqueta = MyReader.ReadString()
+            fecha = MyReader.ReadString()
+            autor = MyReader.ReadString()
+        Finally
             MyReader.Close()
-            Exit Sub
-        End If
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxQ, ComboBoxQ, UnitConversionHelpers.LiquidFlowUnits, MyReader.ReadDouble, Q)
-        UnitConversionHelpers.ShowDensityOrZero(TextBoxRho, ComboBoxRho, MyReader.ReadDouble, Rho)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxMu, ComboBoxMu, UnitConversionHelpers.Viscosidad, MyReader.ReadDouble, Mu)
-        UnitConversionHelpers.ShowPressureOrZero(TextBoxPv, ComboBoxPv, MyReader.ReadDouble, Pv)
-        UnitConversionHelpers.ShowPressureOrZero(TextBoxP, ComboBoxP, MyReader.ReadDouble, P)
-        Me.CheckBoxPatm.Checked = (MyReader.ReadDouble <> 0)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.Longitud, MyReader.ReadDouble, H)
-        Me.ComboBoxTipo.SelectedIndex = MyReader.ReadDouble()
-        Me.ComboBoxLiq.SelectedIndex = MyReader.ReadDouble()
-        UnitConversionHelpers.ShowPlainOrZero(TextBoxN, MyReader.ReadDouble)
-        UnitConversionHelpers.ShowPlainOrZero(TextBoxNbombas, MyReader.ReadDouble)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxD, ComboBoxD, UnitConversionHelpers.Diametro, MyReader.ReadDouble, D)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxL, ComboBoxL, UnitConversionHelpers.Longitud, MyReader.ReadDouble, L)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxEpsilon, ComboBoxEpsilon, UnitConversionHelpers.Rugosidad, MyReader.ReadDouble, Epsilon)
-        UnitConversionHelpers.ShowPlainOrZero(TextBoxLacc, MyReader.ReadDouble)
-        cliente = MyReader.ReadString()
-        ubicacion = MyReader.ReadString()
-        proyecto = MyReader.ReadString()
-        etiqueta = MyReader.ReadString()
-        fecha = MyReader.ReadString()
-        autor = MyReader.ReadString()
-        MyReader.Close()
+        End Try
     End Sub
     Private Sub ToolStripButtonPrint_Click(sender As Object, e As EventArgs) Handles ToolStripButtonPrint.Click
         MainForm.PrintDialog1.Document = Me.PrintDocument1
@@ -419,6 +428,10 @@ Public Class PumpNPSH
             UnitConversionHelpers.SelectedTag.DisplayAlerts = True
             UnitConversionHelpers.SelectedTag.Visible = True
             ' Only the reference is dropped; Excel stays open and visible for the user.
+            UnitConversionHelpers.SelectedTag = Nothing
+        Else
+            ' Nothing was chosen: the hidden Excel is closed.
+            UnitConversionHelpers.SelectedTag.Quit()
             UnitConversionHelpers.SelectedTag = Nothing
         End If
     End Sub

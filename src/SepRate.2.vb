@@ -399,65 +399,65 @@ Partial Public Class SepRate
 
         If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
             ' FileMode.Create overwrites an existing file with that name.
-            Dim fs As New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create)
-            Dim binWriter As New IO.BinaryWriter(fs)
-            ' The format tag is written first. The values after it carry no names, so a reader
-            ' must consume them in exactly this order and with the same types.
-            binWriter.Write("Belvitia SepRate - Tipo 1")
-            binWriter.Write(GasSpecificGravity)
-            binWriter.Write(CompressibilityFactor)
-            binWriter.Write(GasViscosity)
-            binWriter.Write(Rhol)
-            binWriter.Write(Mul)
-            binWriter.Write(HeavyLiquidDensity)
-            binWriter.Write(HeavyViscosity)
-            ' Selection indices are stored as Double, and -1 is written when nothing is selected.
-            binWriter.Write(CDbl(ComboTipoSep.SelectedIndex))
-            binWriter.Write(VesselDiameter)
-            binWriter.Write(Height)
-            binWriter.Write(HeavyHeight)
-            binWriter.Write(CDbl(ComboBoxME.SelectedIndex))
-            binWriter.Write(Pressure)
-            binWriter.Write(Temperature)
-            binWriter.Write(NormalLiquidLevel)
-            ' Residence times are written in seconds, as the fields hold them, not as the typed
-            ' minutes.
-            binWriter.Write(Taul)
-            binWriter.Write(INLL)
-            binWriter.Write(HeavyResidenceTime)
-            binWriter.Write(HighLiquidLevel)
-            binWriter.Write(LowLiquidLevel)
-            binWriter.Write(InterfaceHighLevel)
-            binWriter.Write(ILLL)
-            binWriter.Write(vBD_1.Diameter)
-            binWriter.Write(vBD_1.Length)
-            binWriter.Write(vBD_2.Height)
-            binWriter.Write(vBD_2.Width)
-            binWriter.Write(vBD_2.Depth)
-            binWriter.Write(vBD_3.Height)
-            binWriter.Write(vBD_3.Length)
-            binWriter.Write(vBD_4.Length)
-            binWriter.Write(vBD_4.Width)
-            binWriter.Write(vBD_4.Sagitta)
-            binWriter.Write(vBD_4.Depth)
-            binWriter.Write(vBD_5.Dd)
-            binWriter.Write(vBD_5.Vtcoeff)
-            ' BinaryWriter.Write(String) throws ArgumentNullException on Nothing, so every Rotulo_
-            ' field must hold a string, even an empty one, before saving.
-            binWriter.Write(Rotulo_Cliente)
-            binWriter.Write(Rotulo_Ubicacion)
-            binWriter.Write(Rotulo_Proyecto)
-            binWriter.Write(Rotulo_Tag)
-            binWriter.Write(Rotulo_Fecha)
-            binWriter.Write(Rotulo_Autor)
-            binWriter.Close()
+            Try
+                Using binWriter As New IO.BinaryWriter(New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create))
+                    ' The format tag is written first. The values after it carry no names, so a reader
+                    ' must consume them in exactly this order and with the same types.
+                    binWriter.Write("Belvitia SepRate - Tipo 1")
+                    binWriter.Write(GasSpecificGravity)
+                    binWriter.Write(CompressibilityFactor)
+                    binWriter.Write(GasViscosity)
+                    binWriter.Write(Rhol)
+                    binWriter.Write(Mul)
+                    binWriter.Write(HeavyLiquidDensity)
+                    binWriter.Write(HeavyViscosity)
+                    ' Selection indices are stored as Double, and -1 is written when nothing is selected.
+                    binWriter.Write(CDbl(ComboTipoSep.SelectedIndex))
+                    binWriter.Write(VesselDiameter)
+                    binWriter.Write(Height)
+                    binWriter.Write(HeavyHeight)
+                    binWriter.Write(CDbl(ComboBoxME.SelectedIndex))
+                    binWriter.Write(Pressure)
+                    binWriter.Write(Temperature)
+                    binWriter.Write(NormalLiquidLevel)
+                    ' Residence times are written in seconds, as the fields hold them, not as the typed
+                    ' minutes.
+                    binWriter.Write(Taul)
+                    binWriter.Write(INLL)
+                    binWriter.Write(HeavyResidenceTime)
+                    binWriter.Write(HighLiquidLevel)
+                    binWriter.Write(LowLiquidLevel)
+                    binWriter.Write(InterfaceHighLevel)
+                    binWriter.Write(ILLL)
+                    binWriter.Write(vBD_1.Diameter)
+                    binWriter.Write(vBD_1.Length)
+                    binWriter.Write(vBD_2.Height)
+                    binWriter.Write(vBD_2.Width)
+                    binWriter.Write(vBD_2.Depth)
+                    binWriter.Write(vBD_3.Height)
+                    binWriter.Write(vBD_3.Length)
+                    binWriter.Write(vBD_4.Length)
+                    binWriter.Write(vBD_4.Width)
+                    binWriter.Write(vBD_4.Sagitta)
+                    binWriter.Write(vBD_4.Depth)
+                    binWriter.Write(vBD_5.Dd)
+                    binWriter.Write(vBD_5.Vtcoeff)
+                    ' BinaryWriter.Write(String) throws ArgumentNullException on Nothing, so every Rotulo_
+                    ' field must hold a string, even an empty one, before saving.
+                    binWriter.Write(Rotulo_Cliente)
+                    binWriter.Write(Rotulo_Ubicacion)
+                    binWriter.Write(Rotulo_Proyecto)
+                    binWriter.Write(Rotulo_Tag)
+                    binWriter.Write(Rotulo_Fecha)
+                    binWriter.Write(Rotulo_Autor)
+                End Using
+            Catch ex As Exception
+                UnitConversionHelpers.ClearStatus(ex.Message)
+            End Try
         End If
     End Sub
 
     Private Sub OpenFile(sender As Object, e As EventArgs) Handles LoadToolStripMenuItem.Click
-        ' Any error raised here, or passed up from CargoArchivo, is skipped and execution
-        ' continues, so a failed load shows no message.
-        On Error Resume Next
         ' Answering No returns before any dialog opens or any file is read.
         If MsgBox(CommonStrings.GetStringLoad(), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, OpenFileDialog1.Title) = MsgBoxResult.No Then
             Exit Sub
@@ -465,7 +465,12 @@ Partial Public Class SepRate
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         Else
-            Call CargoArchivo(OpenFileDialog1.FileName)
+            ' A case that can't be read shows the open-case error; the fields read before stay loaded.
+            Try
+                Call CargoArchivo(OpenFileDialog1.FileName)
+            Catch ex As Exception
+                UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase())
+            End Try
         End If
 
     End Sub

@@ -6,99 +6,101 @@ Partial Public Class SepRate
     Public Sub CargoArchivo(archivo As String)
 
         ' FileMode.Open throws if the file does not exist and never creates one.
-        Dim fs_LeerArchivo As New FileStream(archivo, FileMode.Open)
+        Dim fs_LeerArchivo As New FileStream(archivo, FileMode.Open, FileAccess.Read)
         Dim ob_LeerArchivo As New BinaryReader(fs_LeerArchivo)
+        Try
+            'Parte 1 - Datos de la programación
+            Dim temp_LeerArchivo As String = ob_LeerArchivo.ReadString 'Lee el encabezado y guarda en una var temporal
 
-        'Parte 1 - Datos de la programación
-        Dim temp_LeerArchivo As String = ob_LeerArchivo.ReadString 'Lee el encabezado y guarda en una var temporal
+            ' A file whose first string differs is rejected before any field is read, so the form
+            ' keeps its current values.
+            If temp_LeerArchivo <> "Belvitia SepRate - Tipo 1" Then
+                MsgBox(ErrorStrings.GetOpenCase(), MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError())
+                ob_LeerArchivo.Close()
+                Exit Sub
+            End If
 
-        ' A file whose first string differs is rejected before any field is read, so the form
-        ' keeps its current values.
-        If temp_LeerArchivo <> "Belvitia SepRate - Tipo 1" Then
-            MsgBox(ErrorStrings.GetOpenCase(), MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError())
+            ' Every value after the header is read by position, one ReadDouble or ReadString per
+            ' field. Adding, removing or reordering any call here shifts every later field, so the
+            ' sequence must match the order the case is written in.
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxSG, ob_LeerArchivo.ReadDouble())
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxZ, ob_LeerArchivo.ReadDouble())
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMug, ComboBoxMug, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, GasViscosity)
+            UnitConversionHelpers.ShowDensityOrZero(TextBoxRhol, ComboBoxRhol, ob_LeerArchivo.ReadDouble, Rhol)
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMul, ComboBoxMul, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, Mul)
+            UnitConversionHelpers.ShowDensityOrZero(TextBoxRhoh, ComboBoxRhoh, ob_LeerArchivo.ReadDouble, HeavyLiquidDensity)
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, HeavyViscosity)
+
+            ' The separator type and internals choice are stored as Doubles and rounded by CInt. The
+            ' resulting index must be within the combo's item count, or setting SelectedIndex throws.
+            Me.ComboTipoSep.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, VesselDiameter)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, Height)
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxHe, ComboBoxHe, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HeavyHeight)
+
+            ComboBoxME.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
+
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxP, ComboBoxP, ob_LeerArchivo.ReadDouble, Pressure)
+
+            UnitConversionHelpers.ShowTemperatureOrZero(TextBoxT, ComboBoxT, ob_LeerArchivo.ReadDouble, Temperature)
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, NormalLiquidLevel)
+            ' The stored value is 60 times what the box shows, so 300 read shows 5.
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxTauL, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, INLL)
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxTauH, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
+
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HighLiquidLevel)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, LowLiquidLevel)
+
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, InterfaceHighLevel)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, ILLL)
+
+            'ME1H
+            UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS1.Diameter)
+            ' k is stored in m/s and shown in the unit of each internals dialog's k combo.
+            UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxk, FormaS1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS1.Length)
+
+            'ME2H
+            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Height)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Width)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxk, FormaS2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS2.Depth)
+
+
+            'ME3H
+            UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS3.Height)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxk, FormaS3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS3.Length)
+
+            'ME4H
+            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Length)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Width)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Sagitta)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxk, FormaS4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS4.Depth)
+
+            'Copio los datos del criterio de Souders
+            UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxDd, ob_LeerArchivo.ReadDouble * 1000000)
+            ' The box shows the stored value times 100, so 0.8 read shows 80.
+            UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxVcoeff, ob_LeerArchivo.ReadDouble * 100)
+
+            ' The six label strings come last and in this order, with Tag before Fecha, which differs
+            ' from their declaration order.
+            Rotulo_Cliente = ob_LeerArchivo.ReadString
+            Rotulo_Ubicacion = ob_LeerArchivo.ReadString
+            Rotulo_Proyecto = ob_LeerArchivo.ReadString
+            Rotulo_Tag = ob_LeerArchivo.ReadString
+            Rotulo_Fecha = ob_LeerArchivo.ReadString
+            Rotulo_Autor = ob_LeerArchivo.ReadString
+
+            ' Closing the BinaryReader also closes the FileStream it wraps.
+        Finally
             ob_LeerArchivo.Close()
-            Exit Sub
-        End If
-
-        ' Every value after the header is read by position, one ReadDouble or ReadString per
-        ' field. Adding, removing or reordering any call here shifts every later field, so the
-        ' sequence must match the order the case is written in.
-        UnitConversionHelpers.ShowPlainOrZero(TextBoxSG, ob_LeerArchivo.ReadDouble())
-        UnitConversionHelpers.ShowPlainOrZero(TextBoxZ, ob_LeerArchivo.ReadDouble())
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxMug, ComboBoxMug, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, GasViscosity)
-        UnitConversionHelpers.ShowDensityOrZero(TextBoxRhol, ComboBoxRhol, ob_LeerArchivo.ReadDouble, Rhol)
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxMul, ComboBoxMul, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, Mul)
-        UnitConversionHelpers.ShowDensityOrZero(TextBoxRhoh, ComboBoxRhoh, ob_LeerArchivo.ReadDouble, HeavyLiquidDensity)
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, HeavyViscosity)
-
-        ' The separator type and internals choice are stored as Doubles and rounded by CInt. The
-        ' resulting index must be within the combo's item count, or setting SelectedIndex throws.
-        Me.ComboTipoSep.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, VesselDiameter)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, Height)
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxHe, ComboBoxHe, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HeavyHeight)
-
-        ComboBoxME.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
-
-        UnitConversionHelpers.ShowPressureOrZero(TextBoxP, ComboBoxP, ob_LeerArchivo.ReadDouble, Pressure)
-
-        UnitConversionHelpers.ShowTemperatureOrZero(TextBoxT, ComboBoxT, ob_LeerArchivo.ReadDouble, Temperature)
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, NormalLiquidLevel)
-        ' The stored value is 60 times what the box shows, so 300 read shows 5.
-        UnitConversionHelpers.ShowPlainOrZero(TextBoxTauL, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, INLL)
-        UnitConversionHelpers.ShowPlainOrZero(TextBoxTauH, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
-
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HighLiquidLevel)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, LowLiquidLevel)
-
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, InterfaceHighLevel)
-        UnitConversionHelpers.ShowScaledOrZero(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, ILLL)
-
-        'ME1H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS1.Diameter)
-        ' k is stored in m/s and shown in the unit of each internals dialog's k combo.
-        UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxk, FormaS1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS1.Length)
-
-        'ME2H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Height)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Width)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxk, FormaS2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS2.Depth)
-
-
-        'ME3H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS3.Height)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxk, FormaS3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS3.Length)
-
-        'ME4H
-        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Length)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Width)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Sagitta)
-        UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxk, FormaS4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS4.Depth)
-
-        'Copio los datos del criterio de Souders
-        UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxDd, ob_LeerArchivo.ReadDouble * 1000000)
-        ' The box shows the stored value times 100, so 0.8 read shows 80.
-        UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxVcoeff, ob_LeerArchivo.ReadDouble * 100)
-
-        ' The six label strings come last and in this order, with Tag before Fecha, which differs
-        ' from their declaration order.
-        Rotulo_Cliente = ob_LeerArchivo.ReadString
-        Rotulo_Ubicacion = ob_LeerArchivo.ReadString
-        Rotulo_Proyecto = ob_LeerArchivo.ReadString
-        Rotulo_Tag = ob_LeerArchivo.ReadString
-        Rotulo_Fecha = ob_LeerArchivo.ReadString
-        Rotulo_Autor = ob_LeerArchivo.ReadString
-
-        ' Closing the BinaryReader also closes the FileStream it wraps.
-        ob_LeerArchivo.Close()
+        End Try
 
     End Sub
 

@@ -320,6 +320,10 @@ Partial Public Class SepRate
             UnitConversionHelpers.SelectedTag.DisplayAlerts = True
             UnitConversionHelpers.SelectedTag.Visible = True
             UnitConversionHelpers.SelectedTag = Nothing
+        Else
+            ' Nothing was chosen: the hidden Excel is closed.
+            UnitConversionHelpers.SelectedTag.Quit()
+            UnitConversionHelpers.SelectedTag = Nothing
         End If
     End Sub
 End Class

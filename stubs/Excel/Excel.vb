@@ -1,9 +1,9 @@
 ' Stand-in for Microsoft Excel, which these machines lack. CreateObject("Excel.Application")
 ' finds this class by its ProgId. It has only the members Belvitia calls: Workbooks.Open reads a
-' workbook saved as CSV, Cells.Replace replaces in every cell of a sheet, and Visible = True writes
-' the filled workbook to a new CSV file (what a user would see) in the folder named by the
-' environment variable BELVITIA_EXCEL_OUT, else by the setting Belvitia/Excel/Output, else in the
-' user's documents folder.
+' workbook saved as CSV, Cells.Replace replaces in every cell of a sheet, Quit drops the workbook
+' unseen, and Visible = True writes the filled workbook to a new CSV file (what a user would see)
+' in the folder named by the environment variable BELVITIA_EXCEL_OUT, else by the setting
+' Belvitia/Excel/Output, else in the user's documents folder.
 Namespace Excel
 
     <System.Runtime.InteropServices.ProgId("Excel.Application")>
@@ -22,6 +22,11 @@ Namespace Excel
                 If value AndAlso ActiveWorkbook IsNot Nothing Then ActiveWorkbook.WriteCopy()
             End Set
         End Property
+
+        ''' <summary>Closes the open workbook unseen, as Excel does when it quits.</summary>
+        Public Sub Quit()
+            ActiveWorkbook = Nothing
+        End Sub
     End Class
 
     Public Class Workbooks

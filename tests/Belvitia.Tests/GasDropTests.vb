@@ -231,6 +231,38 @@ Public Class GasDropTests
     End Sub
 
     <Fact>
+    Public Sub ACaseHeldOpenForReadingLoadsAndACutOneGivesTheOpenCaseMessage()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "gasdrop-" & Guid.NewGuid().ToString("N") & ".dpg")
+        Try
+            Ui.Run(Sub()
+                       Dim g = Open(2, "Panhandle B")
+                       g.TextBoxP1.Text = "7"
+                       g.TextBoxP2.Text = "6"
+                       g.TextBoxZ.Text = "0.9"
+                       g.ButtonCalc.PerformClick()
+                       Ui.FileAnswer = path
+                       g.ToolStripButtonSave.PerformClick()
+                       g.ToolStripButtonNew.PerformClick()
+                       ' Another program reads the case, so it may be opened for reading only, as a
+                       ' read-only file is.
+                       Using held As New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.Read)
+                           g.ToolStripButtonLoad.PerformClick()
+                       End Using
+                       Assert.Equal({"7", "6"}, {g.TextBoxP1.Text, g.TextBoxP2.Text})
+                       ' Cut after the header and the first fields.
+                       Using cut As New FileStream(path, FileMode.Open)
+                           cut.SetLength(60)
+                       End Using
+                       g.ToolStripButtonLoad.PerformClick()
+                       Assert.Equal(ErrorStrings.GetOpenCase(), Ui.Messages.Last())
+                       g.Close()
+                   End Sub)
+        Finally
+            File.Delete(path)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PipeClassTableGivesDiametersThicknessScheduleAndPressure()
         ' 3" at 300#: inside 3.068 in, outside 0.0889 m = 3.5 in, wall (3.5 − 3.068)/2 = 0.216 in,
         ' schedule 40, 5203445 Pa(a) at 38 °C = (5203445 − 101325)/98066.5 = 52.03 kgf/cm²(g).
