@@ -27,6 +27,7 @@ Public Class SepRate_ME1
         Call ControlHelper.ReadFactorInput(TextBoxD, ComboBoxD, D_Unit_Length, Diameter)
         ' A zero diameter blanks the area instead of showing zero.
         If Diameter = 0 Then
+            Area = 0
             TextBoxA.Text = ""
         Else
             ' Circle area from diameter, e.g. 0.1 gives about 0.007854.

@@ -21,6 +21,7 @@ Public Class SepRate_ME2
         '* Situation 1:if Height value is 0, blank the area textbox
         '* OR if Width value is 0, blank the area textbox.
         If (Width = 0 Or Height = 0) Then
+            Area = 0
             TextBoxA.Text = ""
             Return
         End If
@@ -44,6 +45,7 @@ Public Class SepRate_ME2
         '* Situation 1:if Height value is 0, blank the area textbox
         '* OR if Width value is 0, blank the area textbox.
         If (Width = 0 Or Height = 0) Then
+            Area = 0
             TextBoxA.Text = ""
             Return
         End If

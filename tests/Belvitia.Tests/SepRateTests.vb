@@ -204,6 +204,28 @@ Public Class SepRateTests
     End Sub
 
     <Fact>
+    Public Sub DesignAssistantCopiesTheEffectiveLengthOfTheChosenHorizontalSize()
+        Ui.Run(Sub()
+                   Dim f = Open()
+                   Fill(f, SepRateStrings.GetTipoHor2F(), SepRateStrings.GetIntHorizontal())
+                   Forms.SepRate_ME4.TextBoxk.Text = "0.1"
+                   ' The sweep ends on D 66 in, L 25 ft (Le 24 ft = 7.32 m). Row 6 is D 36 in,
+                   ' L 10 ft = 3.048 m: Le = L − 1 ft = 2.7432 m, NLL = D/2 = 0.4572 m.
+                   Ui.WhenShown(Of SepRate_DesignAssistant)(Sub(d)
+                                                                d.TextBoxQg.Text = "1000"
+                                                                d.TextBoxQl.Text = "5"
+                                                                d.Button1.PerformClick()
+                                                                d.ListViewMsgs.Items(6).Selected = True
+                                                                d.ButtonOK.PerformClick()
+                                                            End Sub)
+                   f.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoDiseno()
+                   Assert.Equal({"36", "3.05", "2.74", "0.46"}, {f.TextBoxDi.Text, f.TextBoxH.Text, f.TextBoxHe.Text, f.TextBoxNLL.Text})
+                   Assert.Equal(2.7432, f.HeavyHeight, 6)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StandardSizeWritesDiameterHeightAndLevels()
         Ui.Run(Sub()
                    Dim f = Open()
