@@ -56,9 +56,9 @@ Public Class ExpSize
     Private Sub ComboBoxVolPip_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxVolPip.SelectedIndexChanged, TextBoxVolPip.TextChanged
         ControlHelper.SyncFactorField(Me.TextBoxVolPip, Me.ComboBoxVolPip, sender, ControlHelper.tablaVolumen, volumeDisplacedPipe)
 
-        ' If both volumes are zero the total is not recomputed, so the total box keeps its last
-        ' value.
-        If volumeDisplacedPipe <> 0 Or extraAddedVolume <> 0 Then
+        ' While both volumes and the total are zero the total box stays as it is; otherwise the
+        ' total is recomputed, so setting both volumes back to zero shows a total of zero.
+        If volumeDisplacedPipe <> 0 Or extraAddedVolume <> 0 Or totalVolume <> 0 Then
             totalVolume = volumeDisplacedPipe + extraAddedVolume
             ControlHelper.ShowScaledValue(Me.TextBoxVolTotal, Me.ComboBoxVolTotal, ControlHelper.tablaVolumen, totalVolume)
         End If
@@ -67,7 +67,7 @@ Public Class ExpSize
     Private Sub ComboBoxVolAdic_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxVolAdic.SelectedIndexChanged, TextBoxVolAdic.TextChanged
         ControlHelper.SyncFactorField(Me.TextBoxVolAdic, Me.ComboBoxVolAdic, sender, ControlHelper.tablaVolumen, extraAddedVolume)
 
-        If volumeDisplacedPipe <> 0 Or extraAddedVolume <> 0 Then
+        If volumeDisplacedPipe <> 0 Or extraAddedVolume <> 0 Or totalVolume <> 0 Then
             totalVolume = volumeDisplacedPipe + extraAddedVolume
             ControlHelper.ShowScaledValue(Me.TextBoxVolTotal, Me.ComboBoxVolTotal, ControlHelper.tablaVolumen, totalVolume)
         End If

@@ -764,11 +764,12 @@ Friend Module UnitConversionHelpers
         ' This must be set before any drawing, since every coordinate below is read as
         ' millimetres.
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
+        Dim framePen As New Pen(Color.Black, 0.6F), rulePen As New Pen(Color.Black, 0.3F)
         ' PageBounds is in hundredths of an inch while the page unit is now millimetres, so /100 *
         ' 25.4 converts between them. A letter page 850 wide gives 215.9 mm, so the frame runs
         ' from 25 to 200.9 and leaves 15 mm on the right. Its height of 1100 gives 279.4 mm, so
         ' the frame ends at 264.4.
-        e.Graphics.DrawRectangle(New Pen(Color.Black, 0.6F), New Rectangle(25, 15, CInt(e.PageBounds.Width / 100 * 25.4 - 40), CInt(e.PageBounds.Height / 100 * 25.4 - 30)))
+        e.Graphics.DrawRectangle(framePen, New Rectangle(25, 15, CInt(e.PageBounds.Width / 100 * 25.4 - 40), CInt(e.PageBounds.Height / 100 * 25.4 - 30)))
         e.Graphics.DrawImage(My.Resources.Print_Logo, 29, 20, 26, 26)
         e.Graphics.DrawString("Belvitia " & Application.ProductVersion & " (Beta)", TitleBoldFont, Brushes.Black, 58, 19)
         ' Captions are read from label texts on other forms rather than passed in, so the header
@@ -776,7 +777,7 @@ Friend Module UnitConversionHelpers
         e.Graphics.DrawString(My.Forms.Splash.Label3.Text, TitleItalicFont, Brushes.Black, 58, 29)
         e.Graphics.DrawString(title, TitleFont, Brushes.Black, 58, 39)
         ' The rule ends at page width minus 15 mm, which is the frame's right edge.
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), 25, 50, Convert.ToInt16(e.PageBounds.Width / 100 * 25.4 - 15), 50)
+        e.Graphics.DrawLine(rulePen, 25, 50, Convert.ToInt16(e.PageBounds.Width / 100 * 25.4 - 15), 50)
         e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelClient.Text, BodyBoldFont, Brushes.Black, 30, 52)
         e.Graphics.DrawString(client, BodyFont, Brushes.Black, 70, 52)
         e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelLoc.Text, BodyBoldFont, Brushes.Black, 30, 58)
@@ -790,7 +791,9 @@ Friend Module UnitConversionHelpers
         ' The author pair shares the date row, with its label at 100 mm and its value at 130 mm.
         e.Graphics.DrawString(My.Forms._TitleBlockManager.LabelAuthor.Text, BodyBoldFont, Brushes.Black, 100, 76)
         e.Graphics.DrawString(author, BodyFont, Brushes.Black, 130, 76)
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), 25, 84, Convert.ToInt16(e.PageBounds.Width / 100 * 25.4 - 15), 84)
+        e.Graphics.DrawLine(rulePen, 25, 84, Convert.ToInt16(e.PageBounds.Width / 100 * 25.4 - 15), 84)
+        framePen.Dispose()
+        rulePen.Dispose()
 
     End Sub
 
@@ -833,16 +836,20 @@ Friend Module UnitConversionHelpers
     ''' </summary>
     ''' <param name="url">Defines the address</param>
     Public Function DownloadText(url As String) As String
-        Dim client As WebClient
+        Dim client As WebClient = Nothing
         Dim content As String
         Try
             client = New WebClient()
             ' Any failure in creating the client, opening the address or reading the text returns
             ' "1". Text that is exactly "1" therefore looks the same to the caller as a failure.
-            ' StreamReader decodes with its default UTF-8.
-            content = New StreamReader(client.OpenRead(url)).ReadToEnd()
+            ' StreamReader decodes with its default UTF-8; closing it closes the response stream.
+            Using reader As New StreamReader(client.OpenRead(url))
+                content = reader.ReadToEnd()
+            End Using
         Catch ex As Exception
             content = CStr(1)
+        Finally
+            If client IsNot Nothing Then client.Dispose()
         End Try
         Return content
     End Function
@@ -886,7 +893,7 @@ Friend Module UnitConversionHelpers
     ''' <summary>
     ''' Defines the gravity acceleration constant g.
     ''' </summary>
-    Public Const Gravity As Double = 9.81665
+    Public Const Gravity As Double = 9.80665
 
     ''' <summary>
     ''' Defines the standard air molecular weight.

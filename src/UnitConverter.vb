@@ -189,7 +189,7 @@ Public Class UnitConverter
     End Sub
 
     Private Sub ComboBoxG2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxG2.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxG2, ComboBoxG2, UnitConversionHelpers.units_VolFlowGas, oldVolFlowValue1)
+        UnitConversionHelpers.ShowScaledValue(TextBoxG2, ComboBoxG2, UnitConversionHelpers.units_VolFlowGas, oldVolFlowValue1)
 
         If Not IsNumeric(TextBoxG1.Text) Then
             TextBoxG2.Text = ""

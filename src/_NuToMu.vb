@@ -22,10 +22,11 @@ Public Class _NuToMu
             ' Example: 10 cSt with Rho 850 gives 10 × 0.85 / 1000 = 0.0085.
             Mu = Cstact * (Rho / 1000) / 1000
         Else
-            ' Climbs from 0.00181 at Rho 1000 in 0.00001 steps until the result passes SSUact, so
-            ' it needs that result to rise with inclin.
+            ' Climbs from 0.00181 at Rho 1000 in 0.00001 steps until the Saybolt seconds of inclin
+            ' pass SSUact. They rise with inclin only for a positive Rho (with Rho 0 they stay 0),
+            ' so without a density Mu is left 0, as in the cSt branch.
             Dim inclin As Double = 1.81 * Rho / 1000000
-            Do While SSUact >= CDbl(FlowCalculations.CalculateReynoldsNumber(inclin, Rho))
+            Do While Rho > 0 AndAlso SSUact >= CDbl(FlowCalculations.CalculateReynoldsNumber(inclin, Rho))
                 inclin += 0.00001
             Loop
             Mu = inclin

@@ -498,12 +498,12 @@ Public Class _PipingClass
 
     Private Sub ComboBoxPat38_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxPat38.SelectedIndexChanged
         ' Only the display unit changes here. The value is the one cached by the last rating
-        ' choice.
-        UnitConversionHelpers.WritePressureOutput(TextBoxPat38, ComboBoxPat38, Pa38)
+        ' choice, so nothing is shown while no rating is selected (N/A after a schedule pick).
+        If ListBoxRating.SelectedIndex <> -1 Then UnitConversionHelpers.WritePressureOutput(TextBoxPat38, ComboBoxPat38, Pa38)
     End Sub
 
     Private Sub ComboBoxPat93_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxPat93.SelectedIndexChanged
-        UnitConversionHelpers.WritePressureOutput(TextBoxPat93, ComboBoxPat93, Pa93)
+        If ListBoxRating.SelectedIndex <> -1 Then UnitConversionHelpers.WritePressureOutput(TextBoxPat93, ComboBoxPat93, Pa93)
     End Sub
 
     Private Sub ListBoxRating_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBoxRating.SelectedIndexChanged
@@ -572,6 +572,8 @@ Public Class _PipingClass
             ' is about to be rebuilt.
             If ListBoxSchedule.SelectedIndex <> -1 Then
                 TextBoxDi.Text = ""
+                TextBoxt.Text = ""
+                InnerDiameter = 0
                 TextBoxPat38.Text = ""
                 TextBoxPat93.Text = ""
                 TextBoxSch.Text = ""
@@ -590,8 +592,8 @@ Public Class _PipingClass
                 End If
             Next
 
-            ' With no rating selected none of these branches runs, and the inner diameter keeps
-            ' its last value.
+            ' With no rating selected none of these branches runs, and the inner diameter stays
+            ' unset (0) until a schedule is picked.
             If ListBoxRating.SelectedItem = "150#" Then
                 UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, DnSc5(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
                 TextBoxSch.Text = DnSc5(ListBoxDn.SelectedIndex, 1)
@@ -608,8 +610,9 @@ Public Class _PipingClass
 
             ' PairTable is read by the same size row, so its row order has to follow DString.
             UnitConversionHelpers.ShowScaledOrZero(TextBoxDe, ComboBoxDe, UnitConversionHelpers.DiameterUnits, UnitConversionHelpers.PairTable(ListBoxDn.SelectedIndex, 1), OuterDiameter)
-            ' This has to come after both diameters above are set, since it is computed from them.
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxt, ComboBoxt, UnitConversionHelpers.DiameterUnits, (OuterDiameter - InnerDiameter) / 2, Thickness)
+            ' This has to come after both diameters above are set, since it is computed from them,
+            ' and is skipped while the size has no inner diameter yet.
+            If InnerDiameter <> 0 Then UnitConversionHelpers.ShowScaledOrZero(TextBoxt, ComboBoxt, UnitConversionHelpers.DiameterUnits, (OuterDiameter - InnerDiameter) / 2, Thickness)
         End If
 
     End Sub

@@ -65,21 +65,21 @@ Public Class _Units
 
     ''' <summary>
     ''' Key names must stay the same as those read in _Units_Load, or a saved choice is never read
-    ''' back.
+    ''' back. A box left with no selection keeps its stored value.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
-        SaveSetting("Belvitia", "Unidades", "CaudalLiq", Me.ComboBoxQliq.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "CaudalGas", Me.ComboBoxQgas.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Temperatura", Me.ComboBoxT.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Presion", Me.ComboBoxP.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "PresionDif", Me.ComboBoxDP.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Densidad", Me.ComboBoxRho.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Diametro", Me.ComboBoxD.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Altura", Me.ComboBoxH.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Peso", Me.ComboBoxW.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Area", Me.ComboBoxA.SelectedItem)
-        SaveSetting("Belvitia", "Unidades", "Rugosidad", Me.ComboBoxEpsilon.SelectedItem)
+        If Me.ComboBoxQliq.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "CaudalLiq", Me.ComboBoxQliq.SelectedItem)
+        If Me.ComboBoxQgas.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "CaudalGas", Me.ComboBoxQgas.SelectedItem)
+        If Me.ComboBoxT.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Temperatura", Me.ComboBoxT.SelectedItem)
+        If Me.ComboBoxP.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Presion", Me.ComboBoxP.SelectedItem)
+        If Me.ComboBoxDP.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "PresionDif", Me.ComboBoxDP.SelectedItem)
+        If Me.ComboBoxRho.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Densidad", Me.ComboBoxRho.SelectedItem)
+        If Me.ComboBoxD.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Diametro", Me.ComboBoxD.SelectedItem)
+        If Me.ComboBoxH.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Altura", Me.ComboBoxH.SelectedItem)
+        If Me.ComboBoxW.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Peso", Me.ComboBoxW.SelectedItem)
+        If Me.ComboBoxA.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Area", Me.ComboBoxA.SelectedItem)
+        If Me.ComboBoxEpsilon.SelectedItem IsNot Nothing Then SaveSetting("Belvitia", "Unidades", "Rugosidad", Me.ComboBoxEpsilon.SelectedItem)
 
         Me.Close()
 

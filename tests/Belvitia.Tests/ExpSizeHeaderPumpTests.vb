@@ -57,6 +57,30 @@ Public Class ExpSizeHeaderPumpTests
     End Sub
 
     <Fact>
+    Public Sub ExpansionVesselTotalFollowsVolumesSetBackToZero()
+        Ui.Run(Sub()
+                   Ui.Press(Forms.MainForm.MetroButtonExpSize)
+                   Dim f = Forms.ExpSize
+                   For Each c In {f.ComboBoxVolPip, f.ComboBoxVolAdic, f.ComboBoxVolTotal, f.ComboBoxD, f.ComboBoxH}
+                       c.SelectedIndex = 0
+                   Next
+                   f.TextBoxHLL.Text = "80"
+                   f.TextBoxLLL.Text = "20"
+                   f.TextBoxRelHD.Text = "3.8"
+                   f.TextBoxVolPip.Text = "5"
+                   Assert.Equal("5", f.TextBoxVolTotal.Text)
+                   ' Both volumes back to zero: total 0, so the first size with L/D < 3.8 holds it,
+                   ' 24 in × 5 ft = 60 in (L/D 2.5).
+                   f.TextBoxVolPip.Text = "0"
+                   f.TextBoxVolAdic.Text = "0"
+                   f.ButtonCalc.PerformClick()
+                   Assert.Equal({"0", "24", "60"}, {f.TextBoxVolTotal.Text, f.TextBoxD.Text, f.TextBoxH.Text})
+                   Assert.Empty(Ui.Messages)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TwoPhaseLineWithZTypedThenComputed()
         Ui.Run(Sub()
                    Ui.Press(Forms.MainForm.MetroButtonTwoSize)

@@ -234,7 +234,8 @@ Public Class GasDropTests
     Public Sub PipeClassTableGivesDiametersThicknessScheduleAndPressure()
         ' 3" at 300#: inside 3.068 in, outside 0.0889 m = 3.5 in, wall (3.5 − 3.068)/2 = 0.216 in,
         ' schedule 40, 5203445 Pa(a) at 38 °C = (5203445 − 101325)/98066.5 = 52.03 kgf/cm²(g).
-        ' Schedule 80XS, 80S instead: 2.9 in inside, wall 0.3 in, no rating values.
+        ' Schedule 80XS, 80S instead: 2.9 in inside, wall 0.3 in, no rating values. Then 4": no
+        ' schedule yet, so no inside diameter and no wall; 40ST, 40S: 4.026 in, wall 0.237 in.
         Dim seen As String() = Nothing
         Ui.Run(Sub()
                    Ui.WhenShown(Of _PipingClass)(Sub(f)
@@ -243,10 +244,14 @@ Public Class GasDropTests
                                                      Dim rating = {f.TextBoxDi.Text, f.ComboBoxDi.Text, f.TextBoxDe.Text, f.TextBoxt.Text, f.TextBoxSch.Text, f.TextBoxPat38.Text}
                                                      f.ListBoxSchedule.SelectedItem = "80XS, 80S"
                                                      seen = rating.Concat({f.TextBoxDi.Text, f.TextBoxt.Text, f.TextBoxPat38.Text}).ToArray()
+                                                     f.ListBoxDn.SelectedIndex = 4
+                                                     seen = seen.Concat({f.TextBoxDi.Text, f.TextBoxt.Text}).ToArray()
+                                                     f.ListBoxSchedule.SelectedItem = "40ST, 40S"
+                                                     seen = seen.Concat({f.TextBoxDi.Text, f.TextBoxt.Text}).ToArray()
                                                      f.Button1.PerformClick()
                                                  End Sub)
                    Ui.Press(Forms.MainForm.MetroButtonTypicalPiping)
                End Sub)
-        Assert.Equal({"3.07", "in", "3.5", "0.22", "40", "52.03", "2.9", "0.3", "N/A"}, seen)
+        Assert.Equal({"3.07", "in", "3.5", "0.22", "40", "52.03", "2.9", "0.3", "N/A", "", "", "4.03", "0.24"}, seen)
     End Sub
 End Class

@@ -135,6 +135,24 @@ Public Class LiqDropTests
     End Sub
 
     <Fact>
+    Public Sub SayboltWithoutDensityGivesNoViscosityAndReturns()
+        ' Density cleared: the dialog gets 0 kg/m³, at which every viscosity is 0 SSU, so no μ
+        ' passes 97.82 SSU; the dialog closes with μ 0 as the cSt way does.
+        Ui.Run(Sub()
+                   Dim f = Open(1, Nothing, Nothing, Nothing, "", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+                   Ui.WhenShown(Of _NuToMu)(Sub(d)
+                                                d.RadioButtonSSU.Checked = True
+                                                d.TextBoxSSU.Text = "97.82"
+                                                d.Button1.PerformClick()
+                                            End Sub)
+                   Ui.Click(f.LabelMu)
+                   Assert.Equal("0 True", f.TextBoxMu.Text & " " & f.Enabled)
+                   Forms.ViscosityForm.Dispose()
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FittingsDialogSumsK()
         ' Globe valve 0.35 + gate valve 0.2 − globe valve 0.35 + elbow 0.4 = 0.6.
         Ui.Run(Sub()

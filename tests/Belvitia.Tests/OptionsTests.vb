@@ -78,6 +78,35 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub UnitsSaveKeepsAStoredUnitThatIsNotListed()
+        Dim restore = Keep("Unidades", "CaudalLiq", "CaudalGas", "Temperatura", "Presion", "PresionDif", "Densidad", "Diametro", "Altura", "Peso", "Area", "Rugosidad")
+        Ui.Run(Sub()
+                   Try
+                       ' A stored liquid flow unit that the list lacks leaves its box unselected.
+                       SaveSetting("Belvitia", "Unidades", "CaudalLiq", "gal/min")
+                       Forms.MainForm.MetroTabControl1.SelectedTab = Forms.MainForm.TabPageOptions
+                       Dim failure As String = ""
+                       Ui.WhenShown(Of _Units)(Sub(f)
+                                                   f.ComboBoxQgas.SelectedItem = "MSCFD"
+                                                   f.ComboBoxEpsilon.SelectedItem = "ft"
+                                                   Try
+                                                       f.Button1.PerformClick()
+                                                   Catch ex As Exception
+                                                       failure = ex.GetType().Name
+                                                       f.Close()
+                                                   End Try
+                                               End Sub)
+                       Forms.MainForm.MetroButtonDefUnits.PerformClick()
+                       Assert.Equal({"", "gal/min", "MSCFD", "ft"}, {failure, GetSetting("Belvitia", "Unidades", "CaudalLiq", ""),
+                                    GetSetting("Belvitia", "Unidades", "CaudalGas", ""), GetSetting("Belvitia", "Unidades", "Rugosidad", "")})
+                   Finally
+                       Forms.MainForm.MetroTabControl1.SelectTab(0)
+                       restore()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub IterationStepsAreShownAgainWhenReopened()
         Dim restore = Keep("Iteracion", "CaudalLiq", "CaudalGas", "Presion", "Diametro")
         Ui.Run(Sub()

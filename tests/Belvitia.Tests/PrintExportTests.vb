@@ -307,7 +307,7 @@ Public Class PrintExportTests
                               SetTag(p.ToolStripButtonTitle, "P-101")
                               rows = Export(p.ToolStripButtonXLS, Shipped("PumpNPSH"), "PumpNPSH.csv")
                               Assert.Contains("Tag|P-101|", rows)
-                              Assert.Contains(String.Join("|", p.LabelNPSH.Text, "18.37", p.ComboBoxNPSH.Text), rows)
+                              Assert.Contains(String.Join("|", p.LabelNPSH.Text, "18.39", p.ComboBoxNPSH.Text), rows)
                               p.Close()
 
                               Dim g = ReliefValveTests.OpenGas(CommonStrings.GetPsvConventional, "0")

@@ -4,8 +4,8 @@ Imports System.IO
 ''' Pump NPSH available (PumpNPSH), opened from the main window. Common case: water 1000 kg/m³,
 ''' 1 cP, Pv 0.1 bar(a), static head 2 m; suction line 100 mm, 10 m, ε 0.05 mm, fittings L/D 100
 ''' (Le = 10 + 100·0.1 = 20 m); 36 m³/h per pump = 0.01 m³/s, v = 0.01/(π/4·0.1²) = 1.27324 m/s;
-''' g = 9.81665. Re = 127324, Swamee–Jain f = 1.325/ln(0.00005/0.37 + 5.74/Re^0.9)² = 0.019819,
-''' Hf = f·Le/D·v²/2/g = 0.019819·200·0.81057/9.81665 = 0.32729 m.
+''' g = 9.80665. Re = 127324, Swamee–Jain f = 1.325/ln(0.00005/0.37 + 5.74/Re^0.9)² = 0.019819,
+''' Hf = f·Le/D·v²/2/g = 0.019819·200·0.81057/9.80665 = 0.32763 m.
 ''' </summary>
 Public Class PumpNpshTests
 
@@ -42,7 +42,7 @@ Public Class PumpNpshTests
     <Fact>
     Public Sub CentrifugalCaseSharesTheFlowAndGivesTheHandNpsh()
         ' 72 m³/h for 2 pumps: 36 m³/h each, as above. P 1 bar(a): (100000 − 10000)/(1000·g)
-        ' = 9.16810 m; NPSHa = 9.16810 + 2 − 0.32729 = 10.84 m, no acceleration head.
+        ' = 9.17745 m; NPSHa = 9.17745 + 2 − 0.32763 = 10.85 m = 35.60 ft, no acceleration head.
         Ui.Run(Sub()
                    Dim f = Open()
                    Assert.Equal({PumpNpshStrings.GetMsgInicio()}, Ui.Messages.ToArray())
@@ -51,9 +51,9 @@ Public Class PumpNpshTests
                    f.TextBoxNbombas.Text = "2"
                    f.TextBoxP.Text = "1"
                    f.ButtonCalc.PerformClick()
-                   Assert.Equal("10.84", f.TextBoxNPSH.Text)
+                   Assert.Equal("10.85", f.TextBoxNPSH.Text)
                    f.ComboBoxNPSH.SelectedItem = "ft"
-                   Assert.Equal("35.57", f.TextBoxNPSH.Text)
+                   Assert.Equal("35.6", f.TextBoxNPSH.Text)
                    Assert.Contains(PumpNpshStrings.GetStringHa2(), f.ListViewMsgs.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                    Assert.Single(Ui.Messages)
                    f.Close()
@@ -62,12 +62,12 @@ Public Class PumpNpshTests
 
     <Fact>
     Public Sub TriplexCaseSubtractsTheAccelerationHead()
-        ' Ha = L·v·n·C/(K·g) = 10·1.27324·300·0.066/(2.0·9.81665) = 12.8405 m. P 3 bar(a):
-        ' 290000/9816.65 = 29.5416 m; NPSHa = 29.5416 + 2 − 0.32729 − 12.8405 = 18.37 m.
+        ' Ha = L·v·n·C/(K·g) = 10·1.27324·300·0.066/(2.0·9.80665) = 12.8536 m. P 3 bar(a):
+        ' 290000/9806.65 = 29.5718 m; NPSHa = 29.5718 + 2 − 0.32763 − 12.8536 = 18.39 m.
         Ui.Run(Sub()
                    Dim f = Triplex("3")
-                   Assert.Equal("18.37", f.TextBoxNPSH.Text)
-                   Assert.Contains(PumpNpshStrings.GetStringHa1() & " 12.841 m", f.ListViewMsgs.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                   Assert.Equal("18.39", f.TextBoxNPSH.Text)
+                   Assert.Contains(PumpNpshStrings.GetStringHa1() & " 12.854 m", f.ListViewMsgs.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                    Assert.Single(Ui.Messages)
                    f.Close()
                End Sub)
@@ -75,7 +75,7 @@ Public Class PumpNpshTests
 
     <Fact>
     Public Sub NpshBelowZeroGivesAnpaNegativo()
-        ' The triplex case at 1 bar(a): 9.16810 + 2 − 0.32729 − 12.8405 = −2.00 m.
+        ' The triplex case at 1 bar(a): 9.17745 + 2 − 0.32763 − 12.8536 = −2.00 m.
         Ui.Run(Sub()
                    Dim f = Triplex("1")
                    Assert.Equal("-2", f.TextBoxNPSH.Text)
@@ -138,7 +138,7 @@ Public Class PumpNpshTests
                                      f.TextBoxN.Text, f.TextBoxNbombas.Text, f.TextBoxD.Text, f.TextBoxL.Text, f.TextBoxEpsilon.Text, f.TextBoxLacc.Text})
                        Assert.Equal({4, 3}, {f.ComboBoxTipo.SelectedIndex, f.ComboBoxLiq.SelectedIndex})
                        f.ButtonCalc.PerformClick()
-                       Assert.Equal("18.37", f.TextBoxNPSH.Text)
+                       Assert.Equal("18.39", f.TextBoxNPSH.Text)
                        Ui.WhenShown(Of _TitleBlockManager)(Sub(t)
                                                                tag = t.TextBoxTag.Text
                                                                t.ButtonOK.PerformClick()

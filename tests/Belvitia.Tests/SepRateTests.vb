@@ -73,9 +73,9 @@ Public Class SepRateTests
                    ' droplet 150 µm, 80 % of Vt. Segments: A(INLL) = 0.25388 m², A(NLL) = π/4·D²/2
                    ' = 0.91207 m², light band 0.65819 m², gas 0.91207 m².
                    ' Ql = 0.65819·5/300 = 39.49 m³/h; Qh = 0.25388·5/300 = 15.23 m³/h.
-                   ' Vt: Cd 0.34 → 0.330 m/s, Re = 40.18·150e-6·Vt/1.2e-5 → Cd 0.717 → 0.227 → … →
-                   ' Cd 0.8647, Vt 0.2072 m/s; adopted 0.8·0.2072 = 0.1658 m/s.
-                   ' Qg = 0.1658·5·0.91207/(1.524 − 0.762)·86400·50.452 = 4324.63 MSm³/d.
+                   ' Vt: Cd 0.34 → 0.330 m/s, Re = 40.18·150e-6·Vt/1.2e-5 → Cd 0.718 → 0.227 → … →
+                   ' Cd 0.8649, Vt 0.2071 m/s (g = 9.80665); adopted 0.8·0.2071 = 0.1657 m/s.
+                   ' Qg = 0.1657·5·0.91207/(1.524 − 0.762)·86400·50.452 = 4321.81 MSm³/d.
                    ' Nozzles: inlet 0.276 m → 12; light 3.2 in → 4; heavy 2.3 in → 3.
                    Fill(f, SepRateStrings.GetTipoHor3F(), SepRateStrings.GetIntNinguno())
                    f.TextBoxDi.Text = "60"
@@ -89,7 +89,7 @@ Public Class SepRateTests
                    Forms.SepRate_ME5.TextBoxDd.Text = "150"
                    Forms.SepRate_ME5.TextBoxVcoeff.Text = "80"
                    f.ButtonGo.PerformClick()
-                   Assert.Equal("4324.63", f.TextBoxQg.Text)
+                   Assert.Equal("4321.81", f.TextBoxQg.Text)
                    Assert.Equal("39.49", f.TextBoxQl.Text)
                    Assert.Equal("15.23", f.TextBoxQh.Text)
                    Assert.Contains(SepRateStrings.GetStringVtermOutput() & "0.207 m/s.", Messages(f))
