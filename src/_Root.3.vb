@@ -43,10 +43,10 @@ Partial Public Class _Root
                 Next
 
                 If WC_Browser.ReadyState = WebBrowserReadyState.Complete Then
-                    ' Only a body of exactly 31 characters, with the 21-character marker text
-                    ' starting at offset 9, counts as a valid answer. Any other page, shorter ones
-                    ' included, leaves the version check silent.
-                    If WC_Browser.Document.Body.InnerText.ToString().Length = 31 AndAlso WC_Browser.Document.Body.InnerText.ToString().Substring(9, 21) = "BelvitiaLatestVersion" Then   'Si lo cargó correctamente
+                    ' Only a body of exactly 28 characters, the 7-character version followed by the
+                    ' 21-character marker text, counts as a valid answer. Any other page, shorter
+                    ' ones included, leaves the version check silent.
+                    If WC_Browser.Document.Body.InnerText.ToString().Length = 28 AndAlso WC_Browser.Document.Body.InnerText.ToString().Substring(7, 21) = "BelvitiaLatestVersion" Then   'Si lo cargó correctamente
                         _currentIndex = CInt(Replace(Application.ProductVersion, ".", ""))
                         _pendingText = WC_Browser.Document.Body.InnerText.ToString().Substring(0, 7)
                         _selectedIndex = CInt(Replace(_pendingText, ".", ""))
