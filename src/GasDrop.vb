@@ -160,8 +160,15 @@ Public Class GasDrop
             Exit Sub
         End If
 
-        ' These limits are checked against the values held before solving. In Pin mode P1 is not
-        ' solved yet, so it is checked again after the calculation.
+        ' These limits are checked against the values held before solving. The unknown pressure
+        ' still holds the last run's result, so it takes the known one here; in Pin mode P1 is
+        ' checked again after the calculation.
+        If ComboBoxMet.SelectedItem = GasDropStrings.GetStringPin() Then
+            P1 = P2
+        ElseIf ComboBoxMet.SelectedItem = GasDropStrings.GetStringPout() Then
+            P2 = P1
+        End If
+
         If ComboBoxEq.SelectedItem = "Oliphant" And (P1 > 791325 Or P2 > 791325) Then 'Validation -----------------------------
 
             MsgBox(GasDropStrings.GetErrorOliphant(), MsgBoxStyle.Exclamation, MessageTexts.GetMsgBoxAttention())
@@ -188,8 +195,9 @@ Public Class GasDrop
             Case GasDropStrings.GetStringPin()
 
                 ' P1 starts at P2 and rises by one step before the first evaluation, so P1 never
-                ' equals P2. The loop ends only when the computed flow exceeds Q. The result is
-                ' the first stepped pressure above the answer, up to one step high.
+                ' equals P2. The loop ends when the computed flow exceeds Q, or with the message
+                ' when the equation gives no flow. The result is the first stepped pressure above
+                ' the answer, up to one step high.
                 P1 = P2
 
                 ' Choke test at the outlet. Q per day at 101325 Pa and 288.15 K becomes actual m/s
@@ -220,6 +228,15 @@ Public Class GasDrop
                     ' The fittings are added as equivalent length L + Lacc·D, where Lacc is an
                     ' Leq/D ratio. For example, L = 1000 m, Lacc = 200 and D = 0.1 m give 1020 m.
                     Qcalc = FrictionCalculator.CalculateGasFlowRate(P1, P2, D, L + Lacc * D, SG, μ, ε, Tf, Ereal, Z, ComboBoxEq.SelectedItem)
+
+                    ' A flow of zero or less (e.g. AGA with an efficiency of 0) never exceeds Q at
+                    ' any P1, so it ends the run.
+                    If Qcalc <= 0 Then
+                        ControlHelper.ClearStatus(ErrorMessages.GetMissingData())
+                        Me.Cursor = Cursors.Default
+                        InputError()
+                        Exit Sub
+                    End If
 
                     If Qcalc > Q Then
                         Exit Do
@@ -281,8 +298,16 @@ Public Class GasDrop
                     Z = FrictionCalculator.CalculateCompressibilityFactor(Pm, Tf, SG)
                 End If
 
-                ' Flow mode solves in one call and overwrites Q.
+                ' Flow mode solves in one call and overwrites Q. A flow of zero or less is no
+                ' result and ends the run.
                 Q = FrictionCalculator.CalculateGasFlowRate(P1, P2, D, L + Lacc * D, SG, μ, ε, Tf, Ereal, Z, ComboBoxEq.SelectedItem)
+
+                If Q <= 0 Then
+                    ControlHelper.ClearStatus(ErrorMessages.GetMissingData())
+                    Me.Cursor = Cursors.Default
+                    InputError()
+                    Exit Sub
+                End If
 
                 ControlHelper.ShowScaledValue(TextBoxQ, ComboBoxQ, ControlHelper.CaudalGas, Q)
 

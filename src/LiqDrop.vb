@@ -224,7 +224,7 @@ Public Class LiqDrop
           UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
-        ElseIf TextBoxP1Dbl <= TextBoxP2Dbl + TextBoxHDbl * TextBoxRhoDbl * 9.81665 Then
+        ElseIf TextBoxP1Dbl <= TextBoxP2Dbl + TextBoxHDbl * TextBoxRhoDbl * 9.80665 Then
           UnitConversionHelpers.ClearStatus(LiqDropStrings.GetErrorP1P2H)
           LiqDropReset()
           Exit Sub
@@ -232,7 +232,7 @@ Public Class LiqDrop
 
       Case LiqDropStrings.GetMetodoDiametro
 
-        If ComboBoxDPfDbl >= 0 And TextBoxLDbl <= 0 Then
+        If ComboBoxDPfDbl > 0 And TextBoxLDbl <= 0 Then
           UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolL)
           LiqDropReset()
           Exit Sub
@@ -251,9 +251,9 @@ Public Class LiqDrop
 
         ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
         ' The inlet pressure is outlet pressure plus friction loss plus static head. The same
-        ' 9.81665 factor is used in every method and in the check above, and these must stay
-        ' equal.
-        TextBoxP1Dbl = TextBoxP2Dbl + ComboBoxDPfDbl + TextBoxHDbl * TextBoxRhoDbl * 9.81665
+        ' standard gravity, 9.80665, is used in every method and in the check above, and these
+        ' must stay equal.
+        TextBoxP1Dbl = TextBoxP2Dbl + ComboBoxDPfDbl + TextBoxHDbl * TextBoxRhoDbl * 9.80665
         ' Mean velocity is v = 4Q/(πD²), and Re = v·rho·D/mu. For Q = 0.01, D = 0.1, rho = 1000
         ' and mu = 0.001, v ≈ 1.273 and Re ≈ 127300.
         ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
@@ -305,7 +305,7 @@ Public Class LiqDrop
         ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
         ' The outlet pressure is inlet pressure minus friction loss minus static head, the inverse
         ' of the inlet-pressure case.
-        TextBoxP2Dbl = TextBoxP1Dbl - ComboBoxDPfDbl - TextBoxHDbl * TextBoxRhoDbl * 9.81665
+        TextBoxP2Dbl = TextBoxP1Dbl - ComboBoxDPfDbl - TextBoxHDbl * TextBoxRhoDbl * 9.80665
         ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
         TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 
@@ -344,12 +344,12 @@ Public Class LiqDrop
 
         TextBoxQDbl = 0
         ' The flow grows from zero in fixed steps until friction alone exceeds the pressure left
-        ' after lifting the liquid by H, which is P1 - P2 - H·rho·9.81665. The result is the first
+        ' after lifting the liquid by H, which is P1 - P2 - H·rho·9.80665. The result is the first
         ' step past the balance, so it overshoots by up to one step.
         Do
           TextBoxQDbl += CDbl(GetSetting("Belvitia", "Iteracion", "CaudalLiq", CStr(0.0001)))
           ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
-        Loop Until ComboBoxDPfDbl > TextBoxP1Dbl - TextBoxP2Dbl - TextBoxHDbl * TextBoxRhoDbl * 9.81665 'Final.
+        Loop Until ComboBoxDPfDbl > TextBoxP1Dbl - TextBoxP2Dbl - TextBoxHDbl * TextBoxRhoDbl * 9.80665 'Final.
         ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
         TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 

@@ -103,6 +103,24 @@ Public Class GasDropTests
     End Sub
 
     <Fact>
+    Public Sub InletPressureModeEndsWhenTheEquationGivesNoFlow()
+        ' AGA with an efficiency of 0 gives Q = 0 at every P1, which never exceeds 60000 Sm³/d:
+        ' the run ends with the message and a blank P1 instead of stepping P1 for ever.
+        Dim run = Threading.Tasks.Task.Run(Sub() Ui.Run(Sub()
+                                                            Dim g = Open(0, "AGA Fully Turbulent")
+                                                            g.TextBoxEff.Text = "0"
+                                                            g.TextBoxP2.Text = "6"
+                                                            g.TextBoxQ.Text = "60"
+                                                            g.TextBoxZ.Text = "0.9"
+                                                            g.ButtonCalc.PerformClick()
+                                                            Assert.Equal({ErrorStrings.GetMissingData()}, Ui.Messages.ToArray())
+                                                            Assert.Equal("", g.TextBoxP1.Text)
+                                                            g.Close()
+                                                        End Sub))
+        Assert.True(run.Wait(TimeSpan.FromSeconds(60)), "Calculate did not return")
+    End Sub
+
+    <Fact>
     Public Sub MissingInputOrReversedPressuresGiveTheMessageAndBlankTheUnknown()
         Ui.Run(Sub()
                    Dim g = Open(2, "Weymouth")

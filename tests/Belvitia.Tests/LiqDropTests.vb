@@ -51,10 +51,10 @@ Public Class LiqDropTests
     Public Sub OutletPressureLaminarWithRise()
         ' D = 0.1 m: v = 0.04/(π·0.01) = 1.2732 m/s, Re = 1.2732·1000·0.1/0.1 = 1273 (laminar),
         ' f = 64/1273.24 = 0.0503, ΔP = 12.8/(π·1e-4) = 40743.7 Pa.
-        ' P2 = 500000 − 40743.7 − 10·1000·9.81665 = 361089.8 Pa.
+        ' P2 = 500000 − 40743.7 − 10·1000·9.80665 = 361189.8 Pa.
         Ui.Run(Sub()
                    Dim f = Open(1, "36", "500", Nothing, "1000", "100", "100", "100", "10", "0", Nothing)
-                   Assert.Equal("36 | 500 | 361.09 | 100 | 1.27 | 40.74 | 1273 - Laminar | 0.0503", Calculate(f))
+                   Assert.Equal("36 | 500 | 361.19 | 100 | 1.27 | 40.74 | 1273 - Laminar | 0.0503", Calculate(f))
                End Sub)
     End Sub
 
@@ -221,7 +221,7 @@ Public Class LiqDropTests
                    f.CargoArchivo(path)
                    f.ComboBoxP1.SelectedItem = "kPa(a)"
                    Assert.Equal("850 | 100", f.TextBoxRho.Text & " | " & f.TextBoxMu.Text)
-                   ' ΔP = 40743.7 Pa, ρ·g·H = 850·9.81665·10 = 83441.5 Pa: P2 = 375814.8 Pa.
+                   ' ΔP = 40743.7 Pa, ρ·g·H = 850·9.80665·10 = 83356.5 Pa: P2 = 375899.8 Pa.
                    Dim tag As String = Nothing
                    Ui.WhenShown(Of _TitleBlockManager)(Sub(d)
                                                            tag = d.TextBoxTag.Text
@@ -229,7 +229,7 @@ Public Class LiqDropTests
                                                        End Sub)
                    f.ToolStripButtonTitle.PerformClick()
                    Assert.Equal("LL-7", tag)
-                   Assert.Equal("375.81", Calculate(f).Split("|"c)(2).Trim())
+                   Assert.Equal("375.9", Calculate(f).Split("|"c)(2).Trim())
                End Sub)
         IO.File.Delete(path)
     End Sub

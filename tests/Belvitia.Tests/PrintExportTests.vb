@@ -28,7 +28,7 @@ Public Class PrintExportTests
         Return g
     End Function
 
-    ''' <summary>Laminar case of LiqDropTests: P2 = 500000 − 40743.7 − 10·1000·9.81665 = 361089.8 Pa.</summary>
+    ''' <summary>Laminar case of LiqDropTests: P2 = 500000 − 40743.7 − 10·1000·9.80665 = 361189.8 Pa.</summary>
     Private Shared Function LiquidLine() As LiqDrop
         Ui.Press(Forms.MainForm.MetroButtonLiqDrop)
         Dim f = Forms.LiqDrop
@@ -42,7 +42,7 @@ Public Class PrintExportTests
             boxes(i).Text = values(i)
         Next
         f.ButtonCalc.PerformClick()
-        Assert.Equal("361.09", f.TextBoxP2.Text)
+        Assert.Equal("361.19", f.TextBoxP2.Text)
         Return f
     End Function
 
@@ -181,7 +181,7 @@ Public Class PrintExportTests
                    Dim f = LiquidLine()
                    Dim sheet = Page(f.PrintDocument1)
                    Assert.True(Shows(sheet, PrintStrings.LD_Titulo, UnitConversionHelpers.TitleFont, 58, 39))
-                   Assert.True(Shows(sheet, "361.09 kPa(a)", UnitConversionHelpers.BodyItalicFont, 70, 126))
+                   Assert.True(Shows(sheet, "361.19 kPa(a)", UnitConversionHelpers.BodyItalicFont, 70, 126))
                    f.Close()
                End Sub)
     End Sub
@@ -249,7 +249,7 @@ Public Class PrintExportTests
                               SaveSetting("Belvitia", "Ubicaciones", "LiqDrop", Shipped("LiqDrop"))
                               Dim f = LiquidLine()
                               Dim rows = Export(f.ToolStripButtonXLS, Shipped("LiqDrop"), "LiqDrop.csv")
-                              Assert.Contains(String.Join("|", f.LabelP2.Text, "361.09", "kPa(a)"), rows)
+                              Assert.Contains(String.Join("|", f.LabelP2.Text, "361.19", "kPa(a)"), rows)
                               Assert.Contains(String.Join("|", f.LabelDPf.Text, f.TextBoxDPf.Text, f.ComboBoxDPf.Text), rows)
                               Assert.Contains(String.Join("|", f.LabelRe.Text, f.TextBoxRe.Text, ""), rows)
                               f.Close()
