@@ -20,7 +20,7 @@ Friend Class CodeStrings
     <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
     Friend Shared Function GetResourceManager() As Global.System.Resources.ResourceManager
         If Object.ReferenceEquals(resourceMan, Nothing) Then
-            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Class27", GetType(CodeStrings).Assembly)
+            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Belvitia._Mat_Piping_Strings", GetType(CodeStrings).Assembly)
             resourceMan = temp
         End If
         Return resourceMan
