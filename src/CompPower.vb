@@ -195,14 +195,14 @@ Public Class CompPower
         If error1 Then
             ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & CompPowerStrings.ErrorFaltanDatos, 2)
             VaciaTextBox()
-            Call UnitConversionHelpers.ClearStatus(CompPowerStrings.ErrorFaltanDatos)
+            Call UnitConversionHelpers.ShowErrorMessage(CompPowerStrings.ErrorFaltanDatos)
             TabControl1.SelectTab(1)
             Exit Sub
         End If
         If Pd <= Ps Then
             ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & CompPowerStrings.ErrorPsPd, 2)
             VaciaTextBox()
-            Call UnitConversionHelpers.ClearStatus(CompPowerStrings.ErrorPsPd)
+            Call UnitConversionHelpers.ShowErrorMessage(CompPowerStrings.ErrorPsPd)
             TabControl1.SelectTab(1)
             Exit Sub
         End If
@@ -222,7 +222,7 @@ Public Class CompPower
             ListViewMsgs.Items.Add(CompPowerStrings.StringEtapas & ": " & N & " - " & CompPowerStrings.StringT150, 2)
             If N = MaximumStages Then
                 ListViewMsgs.Items.Add(CompPowerStrings.StringNmax & " (" & MaximumStages & ")", 2)
-                Call UnitConversionHelpers.ShowErrorMessage(CompPowerStrings.StringNmax)
+                Call UnitConversionHelpers.ShowWarningMessage(CompPowerStrings.StringNmax)
                 Exit Do
             End If
             ListViewMsgs.Items.Add(CompPowerStrings.StringIncrStages, 0)
@@ -328,7 +328,7 @@ Public Class CompPower
                 MyWriter.Write(auth)
             End Using
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ex.Message)
+            UnitConversionHelpers.ShowErrorMessage(ex.Message)
         End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLoad.Click
@@ -337,7 +337,7 @@ Public Class CompPower
         Try
             Call CargoArchivo(OpenFileDialog1.FileName)
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+            UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetOpenCase)
         End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
@@ -418,7 +418,7 @@ Public Class CompPower
             ' machine.
             UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
         Catch
-            Call UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing)
+            Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
         End Try
         ' Last template folder from the per-user settings, defaulting to Templates\CompPower

@@ -101,7 +101,7 @@ Public Class ExpSize
         Next
         ' When nothing matches, the result boxes are not updated and the fields keep the last pair
         ' tried.
-        ControlHelper.ClearStatus(ExpSizeStrings.StringNingunoEncontrado())
+        ControlHelper.ShowErrorMessage(ExpSizeStrings.StringNingunoEncontrado())
         Exit Sub
 ShowResult:
         ' newHeigth goes to the diameter box and newRadius to the height/length box.

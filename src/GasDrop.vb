@@ -232,7 +232,7 @@ Public Class GasDrop
                     ' A flow of zero or less (e.g. AGA with an efficiency of 0) never exceeds Q at
                     ' any P1, so it ends the run.
                     If Qcalc <= 0 Then
-                        ControlHelper.ClearStatus(ErrorMessages.GetMissingData())
+                        ControlHelper.ShowErrorMessage(ErrorMessages.GetMissingData())
                         Me.Cursor = Cursors.Default
                         InputError()
                         Exit Sub
@@ -303,7 +303,7 @@ Public Class GasDrop
                 Q = FrictionCalculator.CalculateGasFlowRate(P1, P2, D, L + Lacc * D, SG, μ, ε, Tf, Ereal, Z, ComboBoxEq.SelectedItem)
 
                 If Q <= 0 Then
-                    ControlHelper.ClearStatus(ErrorMessages.GetMissingData())
+                    ControlHelper.ShowErrorMessage(ErrorMessages.GetMissingData())
                     Me.Cursor = Cursors.Default
                     InputError()
                     Exit Sub
@@ -627,7 +627,7 @@ Public Class GasDrop
             Try
                 CargoArchivo(OpenFileDialog1.FileName)
             Catch ex As Exception
-                ControlHelper.ClearStatus(ErrorMessages.GetOpenCase())
+                ControlHelper.ShowErrorMessage(ErrorMessages.GetOpenCase())
             End Try
         End If
 
@@ -739,7 +739,7 @@ Public Class GasDrop
                 Binary.Write(autor)
             End Using
         Catch ex As Exception
-            ControlHelper.ClearStatus(ex.Message)
+            ControlHelper.ShowErrorMessage(ex.Message)
         End Try
 
     End Sub
@@ -781,7 +781,7 @@ Public Class GasDrop
             ' installed.
             ControlHelper.SelectedTag = CreateObject("Excel.Application")
         Catch ex As Exception
-            ControlHelper.ClearStatus(MessageTexts.GetExcelMissing())
+            ControlHelper.ShowErrorMessage(MessageTexts.GetExcelMissing())
             Exit Sub
         End Try
 

@@ -158,7 +158,7 @@ Public Class GasPSV
         ' Overpressure applies to the gauge part only.
         P2 = P1 + (P1 - 101325) * OP
         If Pzone >= P2 Then
-            Call UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolP1LessP2)
+            Call UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolP1LessP2)
             ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & ErrorStrings.GetSymbolP1LessP2, 2)
             VaciaTextBox()
             Exit Sub
@@ -172,7 +172,7 @@ Public Class GasPSV
         ' Gauge back pressure over gauge set pressure.
         Dim PbPset As Double = (Pzone - 101325) / (P1 - 101325)
         If ComboBoxTipo.Text = CommonStrings.GetPsvConventional And PbPset > 0.1 Then
-            UnitConversionHelpers.ShowErrorMessage(GasPsvStrings.ErrorConvencional10Pset)
+            UnitConversionHelpers.ShowWarningMessage(GasPsvStrings.ErrorConvencional10Pset)
             ListViewMsgs.Items.Add(GasPsvStrings.ErrorConvencional10Pset, 2)
         End If
         If ComboBoxTipo.Text = CommonStrings.GetPsvBalanced Then
@@ -180,7 +180,7 @@ Public Class GasPSV
                 Kb = FlowCalculations.GetPressureRatioFactor(P1, Pzone, OP)
             Else
                 ' Past the correlation's range the user types Kb from the manufacturer's data.
-                UnitConversionHelpers.ShowErrorMessage(GasPsvStrings.ErrorBalanceada50Pset)
+                UnitConversionHelpers.ShowWarningMessage(GasPsvStrings.ErrorBalanceada50Pset)
                 ListViewMsgs.Items.Add(GasPsvStrings.ErrorBalanceada50Pset, 2)
                 Dim KbText As String = InputBox(GasPsvStrings.StringPbPsetMayor05, GasPsvStrings.StringKb)
                 If IsNumeric(KbText) Then
@@ -189,7 +189,7 @@ Public Class GasPSV
                     Kb = 0
                 End If
                 If Kb <= 0 Then
-                    Call UnitConversionHelpers.ClearStatus(GasPsvStrings.ErrorKbNulo)
+                    Call UnitConversionHelpers.ShowErrorMessage(GasPsvStrings.ErrorKbNulo)
                     ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & GasPsvStrings.ErrorKbNulo, 2)
                     VaciaTextBox()
                     Exit Sub
@@ -243,7 +243,7 @@ Public Class GasPSV
                 Exit Sub
             End If
         Next
-        Call UnitConversionHelpers.ClearStatus(GasPsvStrings.ErrorMuchoCaudal)
+        Call UnitConversionHelpers.ShowErrorMessage(GasPsvStrings.ErrorMuchoCaudal)
         ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & GasPsvStrings.ErrorMuchoCaudal, 2)
         TabControl1.SelectTab(1)
         Me.TextBoxAorif.Text = ""
@@ -323,7 +323,7 @@ Public Class GasPSV
                 MyWriter.Write(auth)
             End Using
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ex.Message)
+            UnitConversionHelpers.ShowErrorMessage(ex.Message)
         End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLoad.Click
@@ -332,7 +332,7 @@ Public Class GasPSV
         Try
             Call CargoArchivo(OpenFileDialog1.FileName)
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+            UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetOpenCase)
         End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
@@ -410,7 +410,7 @@ Public Class GasPSV
         Try
             UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
         Catch
-            Call UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing)
+            Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
         End Try
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "GasPSV", Application.StartupPath & "\Templates\GasPSV")

@@ -59,33 +59,33 @@ Public Class HeaderRate
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         If _pressure <= 0 Then
-            ControlHelper.ClearStatus(ErrorMessages.GetSymbolP())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolP())
             Exit Sub
         End If
 
         If _temperature <= 0 Then
-            ControlHelper.ClearStatus(ErrorMessages.GetSymbolT())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolT())
             Exit Sub
         End If
 
         If specifigGravity <= 0 Then
-            ControlHelper.ClearStatus(ErrorMessages.GetSymbolSg())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolSg())
             Exit Sub
         End If
 
         If kp <= 1 Then
-            ControlHelper.ClearStatus(ErrorMessages.GetSymbolCpCv())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolCpCv())
             Exit Sub
         End If
 
         ' The Mach fraction must lie strictly between 0 and 1.
         If kFactor <= 0 Or kFactor >= 1 Then
-            ControlHelper.ClearStatus(ErrorMessages.GetSymbolMa())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolMa())
             Exit Sub
         End If
 
         If constant <= 0 Then
-            ControlHelper.ClearStatus(ErrorMessages.GetSymbolZ())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolZ())
             Exit Sub
         End If
 

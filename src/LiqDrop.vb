@@ -179,11 +179,11 @@ Public Class LiqDrop
 
     'Se controlan errores
     If TextBoxRhoDbl <= 0 Then
-      UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolRho)
+      UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolRho)
       LiqDropReset()
       Exit Sub
     ElseIf TextBoxMuDbl <= 0 Then
-      UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolMu)
+      UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolMu)
       LiqDropReset()
       Exit Sub
     End If
@@ -193,11 +193,11 @@ Public Class LiqDrop
       Case LiqDropStrings.GetMetodoPin
 
         If TextBoxLDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolL)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolL)
           LiqDropReset()
           Exit Sub
         ElseIf TextBoxP2Dbl <= 0 Or TextBoxQDbl <= 0 Or TextBoxDDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
         End If
@@ -205,11 +205,11 @@ Public Class LiqDrop
       Case LiqDropStrings.GetMetodoPout
 
         If TextBoxLDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolL)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolL)
           LiqDropReset()
           Exit Sub
         ElseIf TextBoxP1Dbl <= 0 Or TextBoxQDbl <= 0 Or TextBoxDDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
         End If
@@ -217,15 +217,15 @@ Public Class LiqDrop
       Case LiqDropStrings.GetMetodoCaudal
 
         If TextBoxLDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolL)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolL)
           LiqDropReset()
           Exit Sub
         ElseIf TextBoxP1Dbl <= 0 Or TextBoxP2Dbl <= 0 Or TextBoxDDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
         ElseIf TextBoxP1Dbl <= TextBoxP2Dbl + TextBoxHDbl * TextBoxRhoDbl * 9.80665 Then
-          UnitConversionHelpers.ClearStatus(LiqDropStrings.GetErrorP1P2H)
+          UnitConversionHelpers.ShowErrorMessage(LiqDropStrings.GetErrorP1P2H)
           LiqDropReset()
           Exit Sub
         End If
@@ -233,11 +233,11 @@ Public Class LiqDrop
       Case LiqDropStrings.GetMetodoDiametro
 
         If ComboBoxDPfDbl > 0 And TextBoxLDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolL)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolL)
           LiqDropReset()
           Exit Sub
         ElseIf ComboBoxDPfDbl = 0 And ComboBoxvDbl = 0 Or TextBoxQDbl <= 0 Then
-          UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData)
+          UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
         End If
@@ -699,7 +699,7 @@ Public Class LiqDrop
     Try
       Me.CargoArchivo(Me.OpenFileDialog1.FileName)
     Catch ex As Exception
-      UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+      UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetOpenCase)
     End Try
   End Sub
 
@@ -781,7 +781,7 @@ Public Class LiqDrop
         Grabar.Write(Autor)
       End Using
     Catch ex As Exception
-      UnitConversionHelpers.ClearStatus(ex.Message)
+      UnitConversionHelpers.ShowErrorMessage(ex.Message)
     End Try
 
   End Sub
@@ -919,7 +919,7 @@ Public Class LiqDrop
       ' touched.
       UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
     Catch ex As Exception
-      UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing)
+      UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
       Exit Sub
     End Try
 

@@ -128,7 +128,7 @@ Public Class LiqPSV
         ' Overpressure applies to the gauge part only.
         P2 = P1 + (P1 - 101325) * OP
         If Pzone >= P2 Then
-            Call UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolP1LessP2)
+            Call UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolP1LessP2)
             ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & ErrorStrings.GetSymbolP1LessP2, 2)
             VaciaTextBox()
             Exit Sub
@@ -188,7 +188,7 @@ Public Class LiqPSV
                 Exit Sub
             End If
         Next
-        Call UnitConversionHelpers.ClearStatus(GasPsvStrings.ErrorMuchoCaudal)
+        Call UnitConversionHelpers.ShowErrorMessage(GasPsvStrings.ErrorMuchoCaudal)
         ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & GasPsvStrings.ErrorMuchoCaudal, 2)
         TabControl1.SelectTab(1)
         Me.TextBoxAorif.Text = ""
@@ -266,7 +266,7 @@ Public Class LiqPSV
                 MyWriter.Write(auth)
             End Using
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ex.Message)
+            UnitConversionHelpers.ShowErrorMessage(ex.Message)
         End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLoad.Click
@@ -275,7 +275,7 @@ Public Class LiqPSV
         Try
             Call CargoArchivo(OpenFileDialog1.FileName)
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+            UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetOpenCase)
         End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
@@ -348,7 +348,7 @@ Public Class LiqPSV
         Try
             UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
         Catch
-            Call UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing)
+            Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
         End Try
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "LiqPSV", Application.StartupPath & "\Templates\LiqPSV")

@@ -28,9 +28,9 @@ Public Class LiqValve
 
     Private Sub ButtonCalc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonCalc.Click
         'check empty
-        If DActual <= 0 Then : UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolQ()) : Exit Sub : End If
-        If PActual <= 0 Then : UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolDp()) : Exit Sub : End If
-        If SGactual <= 0 Then : UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolSg()) : Exit Sub : End If
+        If DActual <= 0 Then : UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolQ()) : Exit Sub : End If
+        If PActual <= 0 Then : UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolDp()) : Exit Sub : End If
+        If SGactual <= 0 Then : UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolSg()) : Exit Sub : End If
         ' The guards above keep the division and square root defined. The constants turn flow into
         ' US gpm and pressure drop into psi: 0.000630901964 and 27579.03 with SG 1 give 10 ×
         ' √(1/4) = 5.0.

@@ -138,7 +138,7 @@ Public Class PumpNPSH
             Falta = ErrorStrings.GetMissingData
         End If
         If Falta IsNot Nothing Then
-            Call UnitConversionHelpers.ClearStatus(Falta)
+            Call UnitConversionHelpers.ShowErrorMessage(Falta)
             ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & Falta, 1)
             Exit Sub
         End If
@@ -164,7 +164,7 @@ Public Class PumpNPSH
         NPSH = (P - Pv) / (Rho * UnitConversionHelpers.Gravity) + H - Hf - Ha
         UnitConversionHelpers.ShowScaledValue(TextBoxNPSH, ComboBoxNPSH, UnitConversionHelpers.Longitud, NPSH)
         If NPSH < 0 Then
-            Call UnitConversionHelpers.ClearStatus(PumpNpshStrings.GetAnpaNegativo)
+            Call UnitConversionHelpers.ShowErrorMessage(PumpNpshStrings.GetAnpaNegativo)
             ListViewMsgs.Items.Add(PumpNpshStrings.GetAnpaNegativo, 2)
         Else
             ListViewMsgs.Items.Add(CommonStrings.GetMsgFinished, 0)
@@ -259,7 +259,7 @@ Public Class PumpNPSH
                 MyWriter.Write(autor)
             End Using
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ex.Message)
+            UnitConversionHelpers.ShowErrorMessage(ex.Message)
         End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(sender As Object, e As EventArgs) Handles ToolStripButtonLoad.Click
@@ -268,7 +268,7 @@ Public Class PumpNPSH
         Try
             Call CargoArchivo(OpenFileDialog1.FileName)
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+            UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetOpenCase)
         End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
@@ -358,7 +358,7 @@ Public Class PumpNPSH
             ' machine.
             UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
         Catch
-            Call UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing)
+            Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
         End Try
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "PumpNPSH", Application.StartupPath & "\Templates\PumpNPSH")

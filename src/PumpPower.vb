@@ -60,7 +60,7 @@ Public Class PumpPower
         ' Efficiency must lie in (0, 1], meaning 1 to 100 percent. Only the inputs of the chosen
         ' mode are checked.
         If RadioButtonDP.Checked = True And (varQ <= 0 Or varDP <= 0 Or varEff <= 0 Or varEff > 1) Then
-            Call UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData())
+            Call UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData())
             ' Clears any earlier result so it is not left showing next to invalid inputs.
             Me.TextBoxP.Text = ""
             Exit Sub
@@ -68,7 +68,7 @@ Public Class PumpPower
 
         ' P2 must be strictly above P1, so the pressure rise is positive.
         If RadioButtonP1P2.Checked = True And (varQ <= 0 Or varP1 <= 0 Or varP2 <= 0 Or varP1 >= varP2 Or varEff <= 0 Or varEff > 1) Then
-            Call UnitConversionHelpers.ClearStatus(ErrorStrings.GetMissingData())
+            Call UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData())
             Me.TextBoxP.Text = ""
             Exit Sub
         End If

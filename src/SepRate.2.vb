@@ -452,7 +452,7 @@ Partial Public Class SepRate
                     binWriter.Write(Rotulo_Autor)
                 End Using
             Catch ex As Exception
-                UnitConversionHelpers.ClearStatus(ex.Message)
+                UnitConversionHelpers.ShowErrorMessage(ex.Message)
             End Try
         End If
     End Sub
@@ -469,7 +469,7 @@ Partial Public Class SepRate
             Try
                 Call CargoArchivo(OpenFileDialog1.FileName)
             Catch ex As Exception
-                UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase())
+                UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetOpenCase())
             End Try
         End If
 

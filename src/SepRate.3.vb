@@ -140,11 +140,11 @@ Partial Public Class SepRate
     ''' </summary>
     Private Sub ComputeSurgeHoldup(sender As Object, e As EventArgs) Handles ButtonGoLL.Click
         If HighLiquidLevel <= 0 Then
-            UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolHll())
+            UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolHll())
             Exit Sub
         End If
         If LowLiquidLevel <= 0 Then
-            UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolLll())
+            UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolLll())
             Exit Sub
         End If
 
@@ -152,31 +152,31 @@ Partial Public Class SepRate
         ' level differences are positive. The first failing check exits and leaves the result
         ' boxes with their previous values.
         If (HighLiquidLevel <= NormalLiquidLevel) Then
-            UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorHllMenorNll())
+            UnitConversionHelpers.ShowErrorMessage(SepRateStrings.GetErrorHllMenorNll())
             Exit Sub
         End If
         If (NormalLiquidLevel <= LowLiquidLevel) Then
-            UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorNllMenorLll())
+            UnitConversionHelpers.ShowErrorMessage(SepRateStrings.GetErrorNllMenorLll())
             Exit Sub
         End If
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
             If InterfaceHighLevel <= 0 Then
-                UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolIhll())
+                UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolIhll())
                 Exit Sub
             End If
             If ILLL <= 0 Then
-                UnitConversionHelpers.ClearStatus(ErrorStrings.GetSymbolIlll())
+                UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolIlll())
                 Exit Sub
             End If
 
             ' The interface levels follow the same rule, 0 < ILLL < INLL < IHLL. Two-phase types
             ' skip these checks.
             If InterfaceHighLevel <= INLL Then
-                UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorIhllMenorInll())
+                UnitConversionHelpers.ShowErrorMessage(SepRateStrings.GetErrorIhllMenorInll())
                 Exit Sub
             End If
             If INLL <= ILLL Then
-                UnitConversionHelpers.ClearStatus(SepRateStrings.GetErrorInllMenorIlll())
+                UnitConversionHelpers.ShowErrorMessage(SepRateStrings.GetErrorInllMenorIlll())
                 Exit Sub
             End If
         End If
@@ -328,7 +328,7 @@ Partial Public Class SepRate
         ' in the box instead of calling the correlation. The check reads the fields, not the text
         ' boxes.
         If (Pressure <= 0 Or Temperature <= 0 Or GasSpecificGravity <= 0) Then
-            UnitConversionHelpers.ShowErrorMessage(SepRateStrings.GetErrorAutoCompleteZ())
+            UnitConversionHelpers.ShowWarningMessage(SepRateStrings.GetErrorAutoCompleteZ())
             TextBoxZ.Text = 1
         Else
             ' Z is shown to two decimals.

@@ -286,7 +286,7 @@ Partial Public Class SepRate
             ' Excel is driven late-bound; CreateObject fails when it is not installed.
             UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
         Catch
-            UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing())
+            UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing())
             Exit Sub
         End Try
         MainForm.OpenFileDialogExcel.InitialDirectory = GetSetting("Belvitia", "Ubicaciones", "SepRate", Application.StartupPath & "\Templates\SepRate")

@@ -17,14 +17,14 @@ Public Class SepRate_DesignAssistant
 
         ' Only gas and light liquid must be positive. Qh may stay at zero.
         If Qg <= 0 Or Ql <= 0 Then   'This line implements restrictions that fluids must be definded
-            ControlHelper.ClearStatus(SepRateDesignAssistantStrings.GetErrorDatos())
+            ControlHelper.ShowErrorMessage(SepRateDesignAssistantStrings.GetErrorDatos())
             Principal.ComboBoxMethod.SelectedIndex = 0
             Me.Close()
             Return
         End If
         Principal.VerificacionDatos(False)
         If Principal.SR_VariableVacia Then   'Se verifica si hay variables vacías (sin contar las de líquido pesado)
-            ControlHelper.ClearStatus(ErrorMessages.GetMissingData())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetMissingData())
             Principal.ListViewMsgs.Items.Add(SepRateStrings.GetMsgAlto(), 2)
             Principal.TabControl1.SelectTab(2)
             Principal.ComboBoxMethod.SelectedIndex = 0

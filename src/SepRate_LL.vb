@@ -6,7 +6,7 @@ Public Class SepRate_LL
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
         ' Val reads only the leading number, so non-numeric text counts as 0 and passes.
         If Val(Me.TextBoxLL.Text) < 0 Or Val(Me.TextBoxLL.Text) > 100 Then
-            ControlHelper.ClearStatus(SepRateLLStrings.ErrorPorcentage)
+            ControlHelper.ShowErrorMessage(SepRateLLStrings.ErrorPorcentage)
         Else
             Me.LowLevelRatio = Val(Me.TextBoxLL.Text) / 100
         End If

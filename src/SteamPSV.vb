@@ -138,7 +138,7 @@ Public Class SteamPSV
                 ' Empty, non-numeric and zero answers all stop here, since a zero Kb would divide
                 ' by zero in Areq.
                 If Kb = 0 Then
-                    Call UnitConversionHelpers.ClearStatus(GasPsvStrings.ErrorKbNulo)
+                    Call UnitConversionHelpers.ShowErrorMessage(GasPsvStrings.ErrorKbNulo)
                     Exit Sub
                 End If
             End If
@@ -157,7 +157,7 @@ Public Class SteamPSV
             Kn = 1
             ListViewMsgs.Items.Add("Kn = " & Math.Round(Kn, 4), 0)
         ElseIf P2 > 22057000.0 Then
-            Call UnitConversionHelpers.ClearStatus(SteamPsvStrings.ErrorKn)
+            Call UnitConversionHelpers.ShowErrorMessage(SteamPsvStrings.ErrorKn)
             VaciaTextBox()
             Exit Sub
         ElseIf P2 > 10339000.0 Then
@@ -185,7 +185,7 @@ Public Class SteamPSV
             End If
         Next i
         ' Reached only when no orifice in the table is large enough.
-        Call UnitConversionHelpers.ClearStatus(GasPsvStrings.ErrorMuchoCaudal)
+        Call UnitConversionHelpers.ShowErrorMessage(GasPsvStrings.ErrorMuchoCaudal)
         ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & GasPsvStrings.ErrorMuchoCaudal, 2)
         TabControl1.SelectTab(1)
         VaciaTextBox()
@@ -277,7 +277,7 @@ NoErrorOrif:
                 MyWriter.Write(auth)
             End Using
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ex.Message)
+            UnitConversionHelpers.ShowErrorMessage(ex.Message)
         End Try
     End Sub
     Private Sub ToolStripButtonLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLoad.Click
@@ -286,7 +286,7 @@ NoErrorOrif:
         Try
             Call CargoArchivo(OpenFileDialog1.FileName)
         Catch ex As Exception
-            UnitConversionHelpers.ClearStatus(ErrorStrings.GetOpenCase)
+            UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetOpenCase)
         End Try
     End Sub
     Public Sub CargoArchivo(ByVal archivo As String)
@@ -357,7 +357,7 @@ NoErrorOrif:
             ' machine.
             UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
         Catch
-            Call UnitConversionHelpers.ClearStatus(CommonStrings.GetExcelMissing)
+            Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
         End Try
         ' Last template folder from the per-user settings, defaulting to Templates\SteamPSV beside

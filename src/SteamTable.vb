@@ -60,12 +60,12 @@ Public Class SteamTable
         If RadioButtonT.Checked = True Then
             ' Zero is treated as missing input.
             If T = 0 Then
-                ControlHelper.ClearStatus(ErrorMessages.GetSymbolT())
+                ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolT())
                 Exit Sub
             End If
             ' Temperatures outside 273.15 to 647.096 K are rejected before the formula runs.
             If T < 273.15 Or T > 647.096 Then
-                ControlHelper.ClearStatus(SteamTableStrings.ErrorT())
+                ControlHelper.ShowErrorMessage(SteamTableStrings.ErrorT())
                 Exit Sub
             End If
             Var1 = T + Gamma3 / (T - Eta1)
@@ -80,11 +80,11 @@ Public Class SteamTable
             ControlHelper.ShowPressureValue(TextBoxP, ComboBoxP, P)
         Else
             If P = 0 Then
-                ControlHelper.ClearStatus(ErrorMessages.GetSymbolP())
+                ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolP())
                 Exit Sub
             End If
             If P < 611.213 Or P > (22.064 * (10 ^ 6)) Then
-                ControlHelper.ClearStatus(SteamTableStrings.ErrorP())
+                ControlHelper.ShowErrorMessage(SteamTableStrings.ErrorP())
                 Exit Sub
             End If
             ' Fourth root of pressure in MPa, undoing the fourth power of the other branch; 1 MPa

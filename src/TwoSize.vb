@@ -56,29 +56,29 @@ Public Class TwoSize
     Private Sub ButtonCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCalc.Click
         'Empieza calculo 
         If gasFlow <= 0 Or liquidFlow <= 0 Then
-            ControlHelper.ClearStatus(ErrorMessages.GetSymbolQ())
+            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolQ())
         Else
             '
             'Ro gas
             If specificGravity <= 0 Then
-                ControlHelper.ClearStatus(ErrorMessages.GetSymbolSg())
+                ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolSg())
             Else
                 '
                 'Z 
                 If zFactor <= 0 Then
-                    ControlHelper.ClearStatus(ErrorMessages.GetSymbolZ())
+                    ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolZ())
                 Else
                     If liquidDensity <= 0 Then
-                        ControlHelper.ClearStatus(ErrorMessages.GetSymbolRho())
+                        ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolRho())
                     Else
                         If pressure <= 0 Then
-                            ControlHelper.ClearStatus(ErrorMessages.GetSymbolP())
+                            ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolP())
                         Else
                             If temperature <= 0 Then
-                                ControlHelper.ClearStatus(ErrorMessages.GetSymbolT())
+                                ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolT())
                             Else
                                 If cFactor <= 0 Then
-                                    ControlHelper.ClearStatus(ErrorMessages.GetSymbolC())
+                                    ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolC())
                                 Else
                                     ' Reaching this point takes a positive Z from the text box
                                     ' even when it is about to be replaced here. The replacement

@@ -801,7 +801,7 @@ Friend Module UnitConversionHelpers
     ''' Shows an error message.
     ''' </summary>
     ''' <param name="text">Defines the message</param>
-    Public Sub ClearStatus(text As String)
+    Public Sub ShowErrorMessage(text As String)
         MsgBox(text, MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError())
     End Sub
 
@@ -809,7 +809,7 @@ Friend Module UnitConversionHelpers
     ''' Shows an attention message.
     ''' </summary>
     ''' <param name="text">Defines the message</param>
-    Public Sub ShowErrorMessage(text As String)
+    Public Sub ShowWarningMessage(text As String)
         MsgBox(text, MsgBoxStyle.Exclamation, CommonStrings.GetMsgBoxAttention())
     End Sub
 

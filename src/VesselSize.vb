@@ -92,34 +92,34 @@ Public Class VesselSize
         Dim Pg As Double = P - 101325
         ' Division 1 covers design pressures above 15 psig (103421 Pa gauge).
         If Pg <= 103421.4 Then
-            Call UnitConversionHelpers.ClearStatus(VesselSizeStrings.Error_Psmall)
+            Call UnitConversionHelpers.ShowErrorMessage(VesselSizeStrings.Error_Psmall)
             VaciaTextBox()
             Exit Sub
         End If
         ' The stresses in the material list hold from -20 °F (244.26 K) to 650 °F (616.48 K).
         If T < 244.26 Or T > 616.48 Then
-            Call UnitConversionHelpers.ClearStatus(VesselSizeStrings.Error_NoT)
+            Call UnitConversionHelpers.ShowErrorMessage(VesselSizeStrings.Error_NoT)
             VaciaTextBox()
             Exit Sub
         End If
         If D <= 0 Or H <= 0 Then
-            Call UnitConversionHelpers.ClearStatus(VesselSizeStrings.Error_DH)
+            Call UnitConversionHelpers.ShowErrorMessage(VesselSizeStrings.Error_DH)
             VaciaTextBox()
             Exit Sub
         End If
         If JointEfficiency <= 0 Or JointEfficiency > 1 Then
-            Call UnitConversionHelpers.ClearStatus(VesselSizeStrings.Error_NoJE)
+            Call UnitConversionHelpers.ShowErrorMessage(VesselSizeStrings.Error_NoJE)
             VaciaTextBox()
             Exit Sub
         End If
         If S <= 0 Then
-            Call UnitConversionHelpers.ClearStatus(VesselSizeStrings.Error_NoMAS)
+            Call UnitConversionHelpers.ShowErrorMessage(VesselSizeStrings.Error_NoMAS)
             VaciaTextBox()
             Exit Sub
         End If
         ' UG-27(c)(1) holds up to P = 0.385 S E, which also keeps the heads within their limits.
         If Pg > 0.385 * S * JointEfficiency Then
-            Call UnitConversionHelpers.ClearStatus(VesselSizeStrings.Error_OutRange)
+            Call UnitConversionHelpers.ShowErrorMessage(VesselSizeStrings.Error_OutRange)
             VaciaTextBox()
             Exit Sub
         End If

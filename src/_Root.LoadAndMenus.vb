@@ -20,11 +20,11 @@ Partial Public Class _Root
             ' Sub stops the rest of the load from running, so no tables or settings are set up on
             ' this path.
             If System.DateTime.Today > target Then
-                UnitConversionHelpers.ClearStatus(RootStrings.GetExpiredVersion1() & target & "." & Environment.NewLine & Environment.NewLine & RootStrings.GetExpiredVersion2())
+                UnitConversionHelpers.ShowErrorMessage(RootStrings.GetExpiredVersion1() & target & "." & Environment.NewLine & Environment.NewLine & RootStrings.GetExpiredVersion2())
                 Application.Exit()
                 Exit Sub
             Else
-                UnitConversionHelpers.ShowErrorMessage(RootStrings.GetBetaVersion())
+                UnitConversionHelpers.ShowWarningMessage(RootStrings.GetBetaVersion())
 
                 Dim WC_Browser As New WebBrowser
                 WC_Browser.ScriptErrorsSuppressed = True
@@ -536,7 +536,7 @@ Partial Public Class _Root
             OpenWithDefaultProgram(IO.Path.Combine(Application.StartupPath, "User's Guide.pdf"))
 
         Catch
-            UnitConversionHelpers.ClearStatus(RootStrings.GetNoPdf())
+            UnitConversionHelpers.ShowErrorMessage(RootStrings.GetNoPdf())
 
         End Try
     End Sub
@@ -735,7 +735,7 @@ Partial Public Class _Root
             OpenWithDefaultProgram(IO.Path.Combine(Application.StartupPath, "License.txt"))
 
         Catch
-            UnitConversionHelpers.ClearStatus(RootStrings.GetNoLicense())
+            UnitConversionHelpers.ShowErrorMessage(RootStrings.GetNoLicense())
         End Try
 
     End Sub
