@@ -779,7 +779,7 @@ Public Class GasDrop
         Try
             ' Excel is driven late-bound through COM. CreateObject fails when Excel is not
             ' installed.
-            ControlHelper.SelectedTag = CreateObject("Excel.Application")
+            ControlHelper.ExcelApp = CreateObject("Excel.Application")
         Catch ex As Exception
             ControlHelper.ShowErrorMessage(MessageTexts.GetExcelMissing())
             Exit Sub
@@ -794,14 +794,14 @@ Public Class GasDrop
 
         If MainForm.OpenFileDialogExcel.FileName <> "" Then
 
-            ControlHelper.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
+            ControlHelper.ExcelApp.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
             ' Alerts are off only while the placeholders are replaced and are turned back on
             ' before Excel is shown.
-            ControlHelper.SelectedTag.DisplayAlerts = False
+            ControlHelper.ExcelApp.DisplayAlerts = False
 
             ' Each {TOKEN} is replaced by the displayed text and unit, not by the internal value,
             ' on every sheet of the opened template.
-            For Each ws As Object In ControlHelper.SelectedTag.ActiveWorkbook.Worksheets
+            For Each ws As Object In ControlHelper.ExcelApp.ActiveWorkbook.Worksheets
                 With ws.Cells
                     .Replace("{AUTHOR}", autor)
                     .Replace("{CLIENT}", cliente)
@@ -860,16 +860,16 @@ Public Class GasDrop
                 End With
             Next
 
-            ControlHelper.SelectedTag.DisplayAlerts = True
+            ControlHelper.ExcelApp.DisplayAlerts = True
             ' The workbook is left open and unsaved in a visible Excel. Only this reference is
             ' released.
-            ControlHelper.SelectedTag.Visible = True
-            ControlHelper.SelectedTag = Nothing
+            ControlHelper.ExcelApp.Visible = True
+            ControlHelper.ExcelApp = Nothing
 
         Else
             ' Nothing was chosen: the hidden Excel is closed.
-            ControlHelper.SelectedTag.Quit()
-            ControlHelper.SelectedTag = Nothing
+            ControlHelper.ExcelApp.Quit()
+            ControlHelper.ExcelApp = Nothing
         End If
 
     End Sub

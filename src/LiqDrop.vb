@@ -917,7 +917,7 @@ Public Class LiqDrop
     Try
       ' Excel is bound late, so a failure here means it cannot be started, and nothing else is
       ' touched.
-      UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
+      UnitConversionHelpers.ExcelApp = CreateObject("Excel.Application")
     Catch ex As Exception
       UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
       Exit Sub
@@ -931,11 +931,11 @@ Public Class LiqDrop
 
     If My.Forms.MainForm.OpenFileDialogExcel.FileName <> "" Then
 
-      UnitConversionHelpers.SelectedTag.Workbooks.Open(My.Forms.MainForm.OpenFileDialogExcel.FileName)
+      UnitConversionHelpers.ExcelApp.Workbooks.Open(My.Forms.MainForm.OpenFileDialogExcel.FileName)
       ' Alerts stay off while placeholders are replaced across every sheet of the opened workbook.
-      UnitConversionHelpers.SelectedTag.DisplayAlerts = False
+      UnitConversionHelpers.ExcelApp.DisplayAlerts = False
 
-      For Each Hoja As Object In UnitConversionHelpers.SelectedTag.ActiveWorkbook.Worksheets
+      For Each Hoja As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
         Dim Celdas As Object = Hoja.Cells
         Celdas.Replace("{AUTHOR}", Autor)
         Celdas.Replace("{CLIENT}", Cliente)
@@ -991,16 +991,16 @@ Public Class LiqDrop
         Celdas = Nothing
       Next
 
-      UnitConversionHelpers.SelectedTag.DisplayAlerts = True
+      UnitConversionHelpers.ExcelApp.DisplayAlerts = True
       ' The workbook is left open and visible for the user, and only this program's reference is
       ' released.
-      UnitConversionHelpers.SelectedTag.Visible = True
-      UnitConversionHelpers.SelectedTag = Nothing
+      UnitConversionHelpers.ExcelApp.Visible = True
+      UnitConversionHelpers.ExcelApp = Nothing
 
     Else
       ' Nothing was chosen: the hidden Excel is closed.
-      UnitConversionHelpers.SelectedTag.Quit()
-      UnitConversionHelpers.SelectedTag = Nothing
+      UnitConversionHelpers.ExcelApp.Quit()
+      UnitConversionHelpers.ExcelApp = Nothing
     End If
 
   End Sub

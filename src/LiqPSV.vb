@@ -346,7 +346,7 @@ Public Class LiqPSV
     End Sub
     Private Sub ToolStripButtonXLS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonXLS.Click
         Try
-            UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
+            UnitConversionHelpers.ExcelApp = CreateObject("Excel.Application")
         Catch
             Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
@@ -355,8 +355,8 @@ Public Class LiqPSV
         MainForm.OpenFileDialogExcel.FileName = ""
         MainForm.OpenFileDialogExcel.ShowDialog()
         If MainForm.OpenFileDialogExcel.FileName <> "" Then
-            UnitConversionHelpers.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = False
+            UnitConversionHelpers.ExcelApp.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = False
             ' Each worksheet gets the text now on the form: {X-T} caption, {X} value, {X-U} unit.
             Dim Fields As String(,) = {
                 {"AUTHOR", auth}, {"CLIENT", cli}, {"PROJ", proy}, {"DATE", date1}, {"LOC", loc1},
@@ -372,18 +372,18 @@ Public Class LiqPSV
                 {"AORIF-T", Me.LabelAorif.Text}, {"AORIF", Me.TextBoxAorif.Text},
                 {"AORIF-U", Me.ComboBoxAorif.Text}, {"ORIF-T", Me.LabelOrif.Text},
                 {"ORIF", Me.TextBoxOrif.Text}}
-            For Each SkpObjWksht As Object In UnitConversionHelpers.SelectedTag.ActiveWorkbook.Worksheets
+            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
                 For i As Integer = 0 To Fields.GetUpperBound(0)
                     SkpObjWksht.Cells.Replace("{" & Fields(i, 0) & "}", Fields(i, 1))
                 Next
             Next
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = True
-            UnitConversionHelpers.SelectedTag.Visible = True
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = True
+            UnitConversionHelpers.ExcelApp.Visible = True
+            UnitConversionHelpers.ExcelApp = Nothing
         Else
             ' Nothing was chosen: the hidden Excel is closed.
-            UnitConversionHelpers.SelectedTag.Quit()
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp.Quit()
+            UnitConversionHelpers.ExcelApp = Nothing
         End If
     End Sub
 End Class

@@ -356,7 +356,7 @@ Public Class PumpNPSH
         Try
             ' Late-bound Excel instance. Creation fails when Excel is not registered on the
             ' machine.
-            UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
+            UnitConversionHelpers.ExcelApp = CreateObject("Excel.Application")
         Catch
             Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
@@ -365,11 +365,11 @@ Public Class PumpNPSH
         MainForm.OpenFileDialogExcel.FileName = ""
         MainForm.OpenFileDialogExcel.ShowDialog()
         If MainForm.OpenFileDialogExcel.FileName <> "" Then
-            UnitConversionHelpers.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = False
+            UnitConversionHelpers.ExcelApp.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = False
             ' Each worksheet gets the text currently on the form: {X-T} caption, {X} value, {X-U}
             ' unit.
-            For Each SkpObjWksht As Object In UnitConversionHelpers.SelectedTag.ActiveWorkbook.Worksheets
+            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
                 With SkpObjWksht.Cells
                     .Replace("{AUTHOR}", autor)
                     .Replace("{CLIENT}", cliente)
@@ -425,14 +425,14 @@ Public Class PumpNPSH
                     .Replace("{NPSH-U}", Me.ComboBoxNPSH.Text)
                 End With
             Next
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = True
-            UnitConversionHelpers.SelectedTag.Visible = True
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = True
+            UnitConversionHelpers.ExcelApp.Visible = True
             ' Only the reference is dropped; Excel stays open and visible for the user.
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp = Nothing
         Else
             ' Nothing was chosen: the hidden Excel is closed.
-            UnitConversionHelpers.SelectedTag.Quit()
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp.Quit()
+            UnitConversionHelpers.ExcelApp = Nothing
         End If
     End Sub
 End Class

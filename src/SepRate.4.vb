@@ -284,7 +284,7 @@ Partial Public Class SepRate
     Private Sub ExportToExcel(sender As Object, e As EventArgs) Handles ExportToExcelToolStripMenuItem.Click
         Try
             ' Excel is driven late-bound; CreateObject fails when it is not installed.
-            UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
+            UnitConversionHelpers.ExcelApp = CreateObject("Excel.Application")
         Catch
             UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing())
             Exit Sub
@@ -293,12 +293,12 @@ Partial Public Class SepRate
         MainForm.OpenFileDialogExcel.FileName = ""
         MainForm.OpenFileDialogExcel.ShowDialog()
         If MainForm.OpenFileDialogExcel.FileName <> "" Then
-            UnitConversionHelpers.SelectedTag.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = False
+            UnitConversionHelpers.ExcelApp.Workbooks.Open(MainForm.OpenFileDialogExcel.FileName)
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = False
             ' Each worksheet gets the text now on the form: {X-T} caption, {X} value, {X-U} unit;
             ' a heading's {X} gets its text.
             Dim Rows As String(,) = ReportRows()
-            For Each SkpObjWksht As Object In UnitConversionHelpers.SelectedTag.ActiveWorkbook.Worksheets
+            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
                 With SkpObjWksht.Cells
                     .Replace("{AUTHOR}", Rotulo_Autor)
                     .Replace("{CLIENT}", Rotulo_Cliente)
@@ -317,13 +317,13 @@ Partial Public Class SepRate
                     Next
                 End With
             Next
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = True
-            UnitConversionHelpers.SelectedTag.Visible = True
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = True
+            UnitConversionHelpers.ExcelApp.Visible = True
+            UnitConversionHelpers.ExcelApp = Nothing
         Else
             ' Nothing was chosen: the hidden Excel is closed.
-            UnitConversionHelpers.SelectedTag.Quit()
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp.Quit()
+            UnitConversionHelpers.ExcelApp = Nothing
         End If
     End Sub
 End Class

@@ -355,7 +355,7 @@ NoErrorOrif:
         Try
             ' Late-bound Excel instance. Creation fails when Excel is not registered on the
             ' machine.
-            UnitConversionHelpers.SelectedTag = CreateObject("Excel.Application")
+            UnitConversionHelpers.ExcelApp = CreateObject("Excel.Application")
         Catch
             Call UnitConversionHelpers.ShowErrorMessage(CommonStrings.GetExcelMissing)
             Exit Sub
@@ -369,13 +369,13 @@ NoErrorOrif:
         frmPrincipal.OpenFileDialogExcel.ShowDialog()
         ' The dialog result is not checked; an empty FileName means nothing was chosen.
         If frmPrincipal.OpenFileDialogExcel.FileName <> "" Then
-            UnitConversionHelpers.SelectedTag.Workbooks.Open(frmPrincipal.OpenFileDialogExcel.FileName)
+            UnitConversionHelpers.ExcelApp.Workbooks.Open(frmPrincipal.OpenFileDialogExcel.FileName)
             ' Alerts stay off while the placeholders are replaced and are turned back on before
             ' Excel is shown.
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = False
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = False
             ' Each worksheet gets the text currently on the form, so results appear only if a
             ' calculation has filled the boxes.
-            For Each SkpObjWksht As Object In UnitConversionHelpers.SelectedTag.ActiveWorkbook.Worksheets
+            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
                 With SkpObjWksht.Cells
                     .Replace("{AUTHOR}", auth)
                     .Replace("{CLIENT}", cli)
@@ -415,14 +415,14 @@ NoErrorOrif:
                     .Replace("{ORIF}", Me.TextBoxOrif.Text)
                 End With
             Next
-            UnitConversionHelpers.SelectedTag.DisplayAlerts = True
-            UnitConversionHelpers.SelectedTag.Visible = True
+            UnitConversionHelpers.ExcelApp.DisplayAlerts = True
+            UnitConversionHelpers.ExcelApp.Visible = True
             ' Only the reference is dropped; Excel stays open and visible for the user.
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp = Nothing
         Else
             ' Nothing was chosen: the hidden Excel is closed.
-            UnitConversionHelpers.SelectedTag.Quit()
-            UnitConversionHelpers.SelectedTag = Nothing
+            UnitConversionHelpers.ExcelApp.Quit()
+            UnitConversionHelpers.ExcelApp = Nothing
         End If
     End Sub
 End Class

@@ -868,9 +868,9 @@ Friend Module UnitConversionHelpers
 #Region "Objects"
 
     ''' <summary>
-    ''' Defines the selected tag.
+    ''' The Excel application that an export is filling in.
     ''' </summary>
-    Public SelectedTag As Object
+    Public ExcelApp As Object
 
 #End Region
 
