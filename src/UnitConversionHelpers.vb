@@ -859,9 +859,9 @@ Friend Module UnitConversionHelpers
 #Region "Strings"
 
     ''' <summary>
-    ''' Defines the active text.
+    ''' The last window state of the main window other than minimized, as its number.
     ''' </summary>
-    Public ActiveText As String
+    Public LastWindowState As String
 
 #End Region
 

@@ -759,7 +759,7 @@ Partial Public Class _Root
         If Me.WindowState <> FormWindowState.Minimized Then
             ' Only the Normal or Maximized state is stored, as its integer value. Minimized never
             ' overwrites the last visible state.
-            UnitConversionHelpers.ActiveText = CStr(CInt(Me.WindowState))
+            UnitConversionHelpers.LastWindowState = CStr(CInt(Me.WindowState))
         End If
 
         ' With the option off, the tray icon's visibility is left unchanged. With it on,

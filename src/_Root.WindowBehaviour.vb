@@ -13,7 +13,7 @@ Partial Public Class _Root
                 Me.Visible = False
             Else
                 Me.Visible = True
-                Me.WindowState = UnitConversionHelpers.ActiveText
+                Me.WindowState = UnitConversionHelpers.LastWindowState
             End If
         End If
     End Sub
