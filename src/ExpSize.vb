@@ -79,14 +79,14 @@ Public Class ExpSize
 
     Private Sub ButtonCalc_Click(sender As Object, e As EventArgs) Handles ButtonCalc.Click
 
-        ' The first matching pair in table order wins, with FactorsA in the outer loop, so
+        ' The first matching pair in table order wins, with VesselDiameters in the outer loop, so
         ' reordering either table changes the result.
-        For i As Integer = LBound(ControlHelper.FactorsA) To UBound(ControlHelper.FactorsA)
+        For i As Integer = LBound(ControlHelper.VesselDiameters) To UBound(ControlHelper.VesselDiameters)
             ' 0.0254 m per inch, e.g. 24 in gives 0.6096 m.
-            newHeigth = ControlHelper.FactorsA(i) * 0.0254 'inches to meters
-            For j As Integer = LBound(ControlHelper.FactorsB) To UBound(ControlHelper.FactorsB)
+            newHeigth = ControlHelper.VesselDiameters(i) * 0.0254 'inches to meters
+            For j As Integer = LBound(ControlHelper.VesselLengths) To UBound(ControlHelper.VesselLengths)
                 ' 0.3048 m per foot, e.g. 10 ft gives 3.048 m.
-                newRadius = ControlHelper.FactorsB(j) * 0.3048 'feet to meters
+                newRadius = ControlHelper.VesselLengths(j) * 0.3048 'feet to meters
                 partialSolution()
 
                 ' A pair is taken only if length/diameter (newRadius/newHeigth) is strictly below

@@ -100,20 +100,20 @@ Public Class HeaderRate
         ListView1.Items.Clear()
         rateVolume = kFactor * velocitySound
 
-        For i = LBound(ControlHelper.PairTable, 1) To UBound(ControlHelper.PairTable, 1)
+        For i = LBound(ControlHelper.PipeSizes, 1) To UBound(ControlHelper.PipeSizes, 1)
 
             Dim area, caudalAbierto As Double
 
             ' Each table size is taken as an inside diameter in inches and turned into metres
             ' before the circle area.
-            area = (Math.PI / 4) * ((ControlHelper.PairTable(i, 0) * 0.0254) ^ 2)
+            area = (Math.PI / 4) * ((ControlHelper.PipeSizes(i, 0) * 0.0254) ^ 2)
             caudalAbierto = (area * rateVolume)
 
             ' Actual m³/s to standard m³/day: ×86400, then corrected to 101325 Pa and 288.15 K and
             ' divided by Z.
             caudalAbierto = caudalAbierto * 3600 * 24 * (_pressure / 101325) * (288.15 / _temperature) * (1 / constant)
 
-            ListView1.Items.Add(CStr(ControlHelper.PairTable(i, 0)))
+            ListView1.Items.Add(CStr(ControlHelper.PipeSizes(i, 0)))
             ListView1.Items(ListView1.Items.Count - 1).SubItems().Add(CStr(Math.Round((caudalAbierto) / ControlHelper.CaudalGas(ComboBoxUnidades.SelectedIndex).Factor, 1)))
 
         Next

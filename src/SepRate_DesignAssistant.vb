@@ -38,24 +38,24 @@ Public Class SepRate_DesignAssistant
         '
         ' Hacer cálculos
         '
-        For i = LBound(ControlHelper.FactorsA) To UBound(ControlHelper.FactorsA)
-            For j = LBound(ControlHelper.FactorsB) To UBound(ControlHelper.FactorsB)
-                ' FactorsA is a diameter in inches and FactorsB a height in feet, so times 12
+        For i = LBound(ControlHelper.VesselDiameters) To UBound(ControlHelper.VesselDiameters)
+            For j = LBound(ControlHelper.VesselLengths) To UBound(ControlHelper.VesselLengths)
+                ' VesselDiameters is a diameter in inches and VesselLengths a height in feet, so times 12
                 ' gives a unitless L/D. Both bounds are inclusive: 24 in with 8 ft gives 96/24 = 4
                 ' and is kept, and 24 in with 12 ft gives exactly 6 and is also kept.
-                If ControlHelper.FactorsB(j) * 12 / ControlHelper.FactorsA(i) >= 3 And ControlHelper.FactorsB(j) * 12 / ControlHelper.FactorsA(i) <= 6 Then
+                If ControlHelper.VesselLengths(j) * 12 / ControlHelper.VesselDiameters(i) >= 3 And ControlHelper.VesselLengths(j) * 12 / ControlHelper.VesselDiameters(i) <= 6 Then
                     ' Añadir columnas D, L y L/D a la tabla
-                    ListViewMsgs.Items.Add(CStr(ControlHelper.FactorsA(i)))
-                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(ControlHelper.FactorsB(j)))
-                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(ControlHelper.FactorsB(j) * 12 / ControlHelper.FactorsA(i), 1)))
+                    ListViewMsgs.Items.Add(CStr(ControlHelper.VesselDiameters(i)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(ControlHelper.VesselLengths(j)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(ControlHelper.VesselLengths(j) * 12 / ControlHelper.VesselDiameters(i), 1)))
 
                     'Calcular o actualizar datos en la ventana principal
                     If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
                         Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.VesselDiameter)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.Height)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
                         'Actualizar NLL
                         ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.Height * 0.3, Principal.NormalLiquidLevel)
                         'Actualizar INLL
@@ -63,11 +63,11 @@ Public Class SepRate_DesignAssistant
                         ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.Height * 0.15, Principal.INLL)
                     Else
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.FactorsA(i) * 0.0254, Principal.VesselDiameter)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048, Principal.Height)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
                         'Actualizar He
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ControlHelper.FactorsB(j) * 0.3048 - 0.3048, Principal.HeavyHeight)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ControlHelper.VesselLengths(j) * 0.3048 - 0.3048, Principal.HeavyHeight)
                         'Actualizar NLL
                         ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.VesselDiameter * 0.5, Principal.NormalLiquidLevel)
                         'Actualizar INLL

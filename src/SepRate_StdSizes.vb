@@ -9,12 +9,12 @@ Public Class SepRate_StdSizes
 
       Dim I
 
-      For I = LBound(UnitConversionHelpers.FactorsA) To UBound(UnitConversionHelpers.FactorsA)
-        ListBoxD.Items.Add(UnitConversionHelpers.FactorsA(I))
+      For I = LBound(UnitConversionHelpers.VesselDiameters) To UBound(UnitConversionHelpers.VesselDiameters)
+        ListBoxD.Items.Add(UnitConversionHelpers.VesselDiameters(I))
       Next I
 
-      For I = LBound(UnitConversionHelpers.FactorsB) To UBound(UnitConversionHelpers.FactorsB)
-        ListBoxH.Items.Add(UnitConversionHelpers.FactorsB(I))
+      For I = LBound(UnitConversionHelpers.VesselLengths) To UBound(UnitConversionHelpers.VesselLengths)
+        ListBoxH.Items.Add(UnitConversionHelpers.VesselLengths(I))
       Next I
 
       If My.Forms.SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or

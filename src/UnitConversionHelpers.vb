@@ -1111,19 +1111,19 @@ Friend Module UnitConversionHelpers
 #Region "Doubles"
 
     ''' <summary>
-    ''' Defines the calculated double variable in SI.
+    ''' Standard vessel diameters, in inches.
     ''' </summary>
-    Public FactorsA As Double() = New Double(7) {}
+    Public VesselDiameters As Double() = New Double(7) {}
 
     ''' <summary>
-    ''' Defines the calculated double variable in SI.
+    ''' Standard vessel lengths (heights of a vertical vessel), in feet.
     ''' </summary>
-    Public FactorsB As Double() = New Double(8) {}
+    Public VesselLengths As Double() = New Double(8) {}
 
     ''' <summary>
-    ''' Defines first double X array.
+    ''' Nominal pipe sizes in inches (column 0) and their outside diameters in metres (column 1).
     ''' </summary>
-    Public PairTable As Double(,) = New Double(14, 1) {}
+    Public PipeSizes As Double(,) = New Double(14, 1) {}
 
     ''' <summary>
     ''' Defines the long table of double values.

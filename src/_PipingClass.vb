@@ -608,8 +608,8 @@ Public Class _PipingClass
                 TextBoxSch.Text = DnSc40(ListBoxDn.SelectedIndex, 1)
             End If
 
-            ' PairTable is read by the same size row, so its row order has to follow DString.
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxDe, ComboBoxDe, UnitConversionHelpers.DiameterUnits, UnitConversionHelpers.PairTable(ListBoxDn.SelectedIndex, 1), OuterDiameter)
+            ' PipeSizes is read by the same size row, so its row order has to follow DString.
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxDe, ComboBoxDe, UnitConversionHelpers.DiameterUnits, UnitConversionHelpers.PipeSizes(ListBoxDn.SelectedIndex, 1), OuterDiameter)
             ' This has to come after both diameters above are set, since it is computed from them,
             ' and is skipped while the size has no inner diameter yet.
             If InnerDiameter <> 0 Then UnitConversionHelpers.ShowScaledOrZero(TextBoxt, ComboBoxt, UnitConversionHelpers.DiameterUnits, (OuterDiameter - InnerDiameter) / 2, Thickness)
