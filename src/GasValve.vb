@@ -21,14 +21,14 @@ Public Class GasValve
         Else
             ShowInTaskbar = True
         End If
-        ControlHelper.PopulateUnitCombo(ComboBoxQ, ControlHelper.stU_Gasto, "CaudalGas")
+        ControlHelper.PopulateUnitCombo(ComboBoxQ, ControlHelper.GasFlowUnits, "CaudalGas")
         ControlHelper.PopulatePressureUnits(ComboBoxP1)
-        ControlHelper.PopulateUnitCombo(ComboBoxDP, ControlHelper.stU_Presion, "PresionDif")
+        ControlHelper.PopulateUnitCombo(ComboBoxDP, ControlHelper.DiffPressureUnits, "PresionDif")
         ControlHelper.PopulateTemperatureUnits(ComboBoxT)
     End Sub
 
     Private Sub TextBoxQ_TextChanged(sender As Object, e As EventArgs) Handles TextBoxQ.TextChanged, ComboBoxQ.SelectedIndexChanged
-        ControlHelper.SyncFactorField(TextBoxQ, ComboBoxQ, sender, ControlHelper.stU_Gasto, sngQ)
+        ControlHelper.SyncFactorField(TextBoxQ, ComboBoxQ, sender, ControlHelper.GasFlowUnits, sngQ)
     End Sub
 
     Private Sub TextBoxP1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxP1.TextChanged, ComboBoxP1.SelectedIndexChanged
@@ -36,7 +36,7 @@ Public Class GasValve
     End Sub
 
     Private Sub TextBoxDP_TextChanged(sender As Object, e As EventArgs) Handles TextBoxDP.TextChanged, ComboBoxDP.SelectedIndexChanged
-        ControlHelper.SyncFactorField(TextBoxDP, ComboBoxDP, sender, ControlHelper.stU_Presion, sngDP)
+        ControlHelper.SyncFactorField(TextBoxDP, ComboBoxDP, sender, ControlHelper.DiffPressureUnits, sngDP)
     End Sub
 
     Private Sub TextBoxT_TextChanged(sender As Object, e As EventArgs) Handles TextBoxT.TextChanged, ComboBoxT.SelectedIndexChanged

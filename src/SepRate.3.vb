@@ -26,21 +26,21 @@ Partial Public Class SepRate
             UnitConversionHelpers.ShowPlainOrZero(TextBoxSG, ob_LeerArchivo.ReadDouble())
             UnitConversionHelpers.ShowPlainOrZero(TextBoxZ, ob_LeerArchivo.ReadDouble())
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxMug, ComboBoxMug, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, GasViscosity)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMug, ComboBoxMug, UnitConversionHelpers.ViscosityUnits, ob_LeerArchivo.ReadDouble, GasViscosity)
             UnitConversionHelpers.ShowDensityOrZero(TextBoxRhol, ComboBoxRhol, ob_LeerArchivo.ReadDouble, Rhol)
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxMul, ComboBoxMul, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, Mul)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMul, ComboBoxMul, UnitConversionHelpers.ViscosityUnits, ob_LeerArchivo.ReadDouble, Mul)
             UnitConversionHelpers.ShowDensityOrZero(TextBoxRhoh, ComboBoxRhoh, ob_LeerArchivo.ReadDouble, HeavyLiquidDensity)
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, ob_LeerArchivo.ReadDouble, HeavyViscosity)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.ViscosityUnits, ob_LeerArchivo.ReadDouble, HeavyViscosity)
 
             ' The separator type and internals choice are stored as Doubles and rounded by CInt. The
             ' resulting index must be within the combo's item count, or setting SelectedIndex throws.
             Me.ComboTipoSep.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, VesselDiameter)
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, Height)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, VesselDiameter)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, Height)
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxHe, ComboBoxHe, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HeavyHeight)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, HeavyHeight)
 
             ComboBoxME.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
 
@@ -48,39 +48,39 @@ Partial Public Class SepRate
 
             UnitConversionHelpers.ShowTemperatureOrZero(TextBoxT, ComboBoxT, ob_LeerArchivo.ReadDouble, Temperature)
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, NormalLiquidLevel)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, NormalLiquidLevel)
             ' The stored value is 60 times what the box shows, so 300 read shows 5.
             UnitConversionHelpers.ShowPlainOrZero(TextBoxTauL, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, INLL)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, INLL)
             UnitConversionHelpers.ShowPlainOrZero(TextBoxTauH, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
 
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, HighLiquidLevel)
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, LowLiquidLevel)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, HighLiquidLevel)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, LowLiquidLevel)
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, InterfaceHighLevel)
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ob_LeerArchivo.ReadDouble, ILLL)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, InterfaceHighLevel)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, ILLL)
 
             'ME1H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS1.Diameter)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS1.Diameter)
             ' k is stored in m/s and shown in the unit of each internals dialog's k combo.
             UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxk, FormaS1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS1.Length)
 
             'ME2H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Height)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS2.Width)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS2.Height)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS2.Width)
             UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxk, FormaS2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS2.Depth)
 
 
             'ME3H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS3.Height)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS3.Height)
             UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxk, FormaS3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS3.Length)
 
             'ME4H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Length)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Width)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DatTd_Longitud_D, ob_LeerArchivo.ReadDouble, FormaS4.Sagitta)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS4.Length)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS4.Width)
+            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS4.Sagitta)
             UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxk, FormaS4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS4.Depth)
 
             'Copio los datos del criterio de Souders
@@ -106,23 +106,23 @@ Partial Public Class SepRate
 
 
     Private Sub ParseH(sender As Object, e As EventArgs) Handles TextBoxH.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.DatTd_Longitud, Height)
+        UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, Height)
     End Sub
 
     Private Sub ParseHLL(sender As Object, e As EventArgs) Handles TextBoxHLL.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, HighLiquidLevel)
+        UnitConversionHelpers.ReadFactorInput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.LengthUnits, HighLiquidLevel)
     End Sub
 
     Private Sub ParseLLL(sender As Object, e As EventArgs) Handles TextBoxLLL.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, LowLiquidLevel)
+        UnitConversionHelpers.ReadFactorInput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.LengthUnits, LowLiquidLevel)
     End Sub
 
     Private Sub FormatHLL(sender As Object, e As EventArgs) Handles ComboBoxHLL.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.DatTd_Longitud, HighLiquidLevel)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.LengthUnits, HighLiquidLevel)
     End Sub
 
     Private Sub FormatLLL(sender As Object, e As EventArgs) Handles ComboBoxLLL.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.DatTd_Longitud, LowLiquidLevel)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxLLL, ComboBoxLLL, UnitConversionHelpers.LengthUnits, LowLiquidLevel)
     End Sub
 
     ''' <summary>
@@ -130,7 +130,7 @@ Partial Public Class SepRate
     ''' value.
     ''' </summary>
     Private Sub FormatNLL2(sender As Object, e As EventArgs) Handles ComboBoxNLL2.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxNLL2, ComboBoxNLL2, UnitConversionHelpers.DatTd_Longitud, NormalLiquidLevel)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxNLL2, ComboBoxNLL2, UnitConversionHelpers.LengthUnits, NormalLiquidLevel)
     End Sub
 
     ''' <summary>
@@ -316,11 +316,11 @@ Partial Public Class SepRate
     End Sub
 
     Private Sub FormatMuh(sender As Object, e As EventArgs) Handles ComboBoxMuh.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, HeavyViscosity)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.ViscosityUnits, HeavyViscosity)
     End Sub
 
     Private Sub ParseMuh(sender As Object, e As EventArgs) Handles TextBoxMuh.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.DatTd_Viscosidad, HeavyViscosity)
+        UnitConversionHelpers.ReadFactorInput(TextBoxMuh, ComboBoxMuh, UnitConversionHelpers.ViscosityUnits, HeavyViscosity)
     End Sub
 
     Private Sub ComputeZ(sender As Object, e As EventArgs) Handles LabelZ.Click
@@ -337,25 +337,25 @@ Partial Public Class SepRate
     End Sub
 
     Private Sub FormatIHLL(sender As Object, e As EventArgs) Handles ComboBoxIHLL.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, InterfaceHighLevel)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.LengthUnits, InterfaceHighLevel)
     End Sub
 
     Private Sub FormatILLL(sender As Object, e As EventArgs) Handles ComboBoxILLL.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ILLL)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.LengthUnits, ILLL)
     End Sub
 
     Private Sub ParseILLL(sender As Object, e As EventArgs) Handles TextBoxILLL.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.DatTd_Longitud, ILLL)
+        UnitConversionHelpers.ReadFactorInput(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.LengthUnits, ILLL)
     End Sub
 
     ''' <summary>
     ''' The second INLL box shows the same INLL field as TextBoxINLL.
     ''' </summary>
     Private Sub FormatINLL2(sender As Object, e As EventArgs) Handles ComboBoxINLL2.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxINLL2, ComboBoxINLL2, UnitConversionHelpers.DatTd_Longitud, INLL)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxINLL2, ComboBoxINLL2, UnitConversionHelpers.LengthUnits, INLL)
     End Sub
 
     Private Sub ParseIHLL(sender As Object, e As EventArgs) Handles TextBoxIHLL.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.DatTd_Longitud, InterfaceHighLevel)
+        UnitConversionHelpers.ReadFactorInput(TextBoxIHLL, ComboBoxIHLL, UnitConversionHelpers.LengthUnits, InterfaceHighLevel)
     End Sub
 End Class

@@ -53,26 +53,26 @@ Public Class SepRate_DesignAssistant
                     If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
                         Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
                         'Actualizar NLL
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.Height * 0.3, Principal.NormalLiquidLevel)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, Principal.Height * 0.3, Principal.NormalLiquidLevel)
                         'Actualizar INLL
                         If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then _
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.Height * 0.15, Principal.INLL)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, Principal.Height * 0.15, Principal.INLL)
                     Else
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
                         'Actualizar He
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ControlHelper.VesselLengths(j) * 0.3048 - 0.3048, Principal.HeavyHeight)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048 - 0.3048, Principal.HeavyHeight)
                         'Actualizar NLL
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, Principal.VesselDiameter * 0.5, Principal.NormalLiquidLevel)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, Principal.VesselDiameter * 0.5, Principal.NormalLiquidLevel)
                         'Actualizar INLL
                         If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then _
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, Principal.VesselDiameter * 0.25, Principal.INLL)
+                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, Principal.VesselDiameter * 0.25, Principal.INLL)
                     End If
                     ' This must run after D, H and the levels are written to the main window and
                     ' before the percentages, which read its results.
@@ -100,27 +100,27 @@ Public Class SepRate_DesignAssistant
     End Sub
 
     Private Sub TextBoxQg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxQg.TextChanged
-        ControlHelper.ReadFactorInput(TextBoxQg, ComboBoxQg, ControlHelper.strUnidadesQgas, Qg)
+        ControlHelper.ReadFactorInput(TextBoxQg, ComboBoxQg, ControlHelper.GasFlowUnits, Qg)
     End Sub
 
     Private Sub ComboBoxQg_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxQg.SelectedIndexChanged
-        ControlHelper.WriteScaledOutput(TextBoxQg, ComboBoxQg, ControlHelper.strUnidadesQgas, Qg)
+        ControlHelper.WriteScaledOutput(TextBoxQg, ComboBoxQg, ControlHelper.GasFlowUnits, Qg)
     End Sub
 
     Private Sub TextBoxQl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxQl.TextChanged
-        ControlHelper.ReadFactorInput(TextBoxQl, ComboBoxQl, ControlHelper.strUnidadesQLiquid, Ql)
+        ControlHelper.ReadFactorInput(TextBoxQl, ComboBoxQl, ControlHelper.LiquidFlowUnits, Ql)
     End Sub
 
     Private Sub ComboBoxQl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxQl.SelectedIndexChanged
-        ControlHelper.WriteScaledOutput(TextBoxQl, ComboBoxQl, ControlHelper.strUnidadesQLiquid, Ql)
+        ControlHelper.WriteScaledOutput(TextBoxQl, ComboBoxQl, ControlHelper.LiquidFlowUnits, Ql)
     End Sub
 
     Private Sub TextBoxQh_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxQh.TextChanged
-        ControlHelper.ReadFactorInput(TextBoxQh, ComboBoxQh, ControlHelper.strUnidadesQLiquid, Qh)
+        ControlHelper.ReadFactorInput(TextBoxQh, ComboBoxQh, ControlHelper.LiquidFlowUnits, Qh)
     End Sub
 
     Private Sub ComboBoxQh_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxQh.SelectedIndexChanged
-        ControlHelper.WriteScaledOutput(TextBoxQh, ComboBoxQh, ControlHelper.strUnidadesQLiquid, Qh)
+        ControlHelper.WriteScaledOutput(TextBoxQh, ComboBoxQh, ControlHelper.LiquidFlowUnits, Qh)
     End Sub
 
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
@@ -151,30 +151,30 @@ Public Class SepRate_DesignAssistant
     ''' </summary>
     Private Sub ListViewMsgs_SetVariables()
         'Actualizar Di
-        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.strUnidadesDiametro, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, Principal.VesselDiameter)
+        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.DiameterUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, Principal.VesselDiameter)
         'Actualziar H
-        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, Principal.Height)
+        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, Principal.Height)
         Select Case Principal.ComboTipoSep.SelectedItem
             Case SepRateStrings.GetTipoVert2F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
             Case SepRateStrings.GetTipoVert3F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
                 'Actualizar INLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, Principal.INLL)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, Principal.INLL)
             Case SepRateStrings.GetTipoHor2F()
                 'Actualizar He (as in the loop: L less 1 ft)
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
             Case SepRateStrings.GetTipoHor3F()
                 'Actualizar He (as in the loop: L less 1 ft)
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
                 'Actualizar INLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.strUnidadesLongitud, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.25, Principal.INLL)
+                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.25, Principal.INLL)
         End Select
     End Sub
 

@@ -14,17 +14,17 @@ Public Class SepRate_ME1
         If Form_Material_Browser.ListView.SelectedItems.Count = 1 Then
             ' The material list gives roughness in feet, so 0.3048 converts it to metres, e.g.
             ' 0.00015 ft becomes 0.00004572 m.
-            Call ControlHelper.ShowScaledOrZero(TextBoxk, ComboBoxk, k_Unit_Length, _
+            Call ControlHelper.ShowScaledOrZero(TextBoxk, ComboBoxk, VelocityUnits, _
                                                        Form_Material_Browser.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
         End If
     End Sub
 
     Private Sub TextBoxk_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
-        Call ControlHelper.SyncFactorField(TextBoxk, ComboBoxk, sender, k_Unit_Length, Length)
+        Call ControlHelper.SyncFactorField(TextBoxk, ComboBoxk, sender, VelocityUnits, Length)
     End Sub
 
     Private Sub TextBoxD_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxD.TextChanged
-        Call ControlHelper.ReadFactorInput(TextBoxD, ComboBoxD, D_Unit_Length, Diameter)
+        Call ControlHelper.ReadFactorInput(TextBoxD, ComboBoxD, DiameterUnits, Diameter)
         ' A zero diameter blanks the area instead of showing zero.
         If Diameter = 0 Then
             Area = 0
@@ -32,17 +32,17 @@ Public Class SepRate_ME1
         Else
             ' Circle area from diameter, e.g. 0.1 gives about 0.007854.
             Area = Math.PI / 4 * (Diameter ^ 2)
-            Call ControlHelper.ShowScaledValue(TextBoxA, ComboBoxA, A_Unit_Area, Area)
+            Call ControlHelper.ShowScaledValue(TextBoxA, ComboBoxA, AreaUnits, Area)
 
         End If
     End Sub
 
     Private Sub ComboBoxD_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxD.SelectedIndexChanged
-        Call ControlHelper.WriteScaledOutput(TextBoxD, ComboBoxD, D_Unit_Length, Diameter)
+        Call ControlHelper.WriteScaledOutput(TextBoxD, ComboBoxD, DiameterUnits, Diameter)
     End Sub
 
     Private Sub ComboBoxA_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxA.SelectedIndexChanged
-        Call ControlHelper.WriteScaledOutput(TextBoxA, ComboBoxA, A_Unit_Area, Area)
+        Call ControlHelper.WriteScaledOutput(TextBoxA, ComboBoxA, AreaUnits, Area)
     End Sub
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click

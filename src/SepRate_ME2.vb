@@ -16,7 +16,7 @@ Public Class SepRate_ME2
 
     Private Sub TextBoxH_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxH.TextChanged
         '* Read the height entry in the selected unit and keep it in base units.
-        Call UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.m_H, Height)
+        Call UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.DiameterUnits, Height)
 
         '* Situation 1:if Height value is 0, blank the area textbox
         '* OR if Width value is 0, blank the area textbox.
@@ -31,16 +31,16 @@ Public Class SepRate_ME2
         Area = (Height * Width)   ' if weldament profile is a triangle, Area = Height * Width / 2
 
         '* Show the area in the selected area unit.
-        Call UnitConversionHelpers.ShowScaledValue(TextBoxA, ComboBoxA, UnitConversionHelpers.m_A, Area)
+        Call UnitConversionHelpers.ShowScaledValue(TextBoxA, ComboBoxA, UnitConversionHelpers.AreaUnits, Area)
     End Sub
 
     ''' <summary>
-    ''' Width uses the same unit table, m_H, as the height, so both lengths are in the same base
+    ''' Width uses the same unit table, DiameterUnits, as the height, so both lengths are in the same base
     ''' unit and their product is a base area.
     ''' </summary>
     Private Sub TextBoxW_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxW.TextChanged
         '* Read the width entry in the selected unit and keep it in base units.
-        Call UnitConversionHelpers.ReadFactorInput(TextBoxW, ComboBoxW, UnitConversionHelpers.m_H, Width)
+        Call UnitConversionHelpers.ReadFactorInput(TextBoxW, ComboBoxW, UnitConversionHelpers.DiameterUnits, Width)
 
         '* Situation 1:if Height value is 0, blank the area textbox
         '* OR if Width value is 0, blank the area textbox.
@@ -55,7 +55,7 @@ Public Class SepRate_ME2
         Area = (Height * Width)   ' if weldament profile is a tri angle, Area = Height * Width / 2
 
         '* Show the area in the selected area unit.
-        Call UnitConversionHelpers.ShowScaledValue(TextBoxA, ComboBoxA, UnitConversionHelpers.m_A, Area)
+        Call UnitConversionHelpers.ShowScaledValue(TextBoxA, ComboBoxA, UnitConversionHelpers.AreaUnits, Area)
     End Sub
 
     ''' <summary>
@@ -63,11 +63,11 @@ Public Class SepRate_ME2
     ''' unit.
     ''' </summary>
     Private Sub ComboBoxH_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBoxH.SelectedIndexChanged
-        Call UnitConversionHelpers.WriteScaledOutput(TextBoxH, ComboBoxH, UnitConversionHelpers.m_H, Height)
+        Call UnitConversionHelpers.WriteScaledOutput(TextBoxH, ComboBoxH, UnitConversionHelpers.DiameterUnits, Height)
     End Sub
 
     Private Sub ComboBoxW_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBoxW.SelectedIndexChanged
-        Call UnitConversionHelpers.WriteScaledOutput(TextBoxW, ComboBoxW, UnitConversionHelpers.m_H, Width)
+        Call UnitConversionHelpers.WriteScaledOutput(TextBoxW, ComboBoxW, UnitConversionHelpers.DiameterUnits, Width)
     End Sub
 
     ''' <summary>
@@ -76,11 +76,11 @@ Public Class SepRate_ME2
     ''' </summary>
     Private Sub TextBoxk_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
         '* Keeps the entry and its unit selection in step, depending on which control raised the change.
-        Call UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, CType(sender, Control), UnitConversionHelpers.m_k, Depth)
+        Call UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, CType(sender, Control), UnitConversionHelpers.VelocityUnits, Depth)
     End Sub
 
     Private Sub ComboBoxA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxA.SelectedIndexChanged
-        Call UnitConversionHelpers.WriteScaledOutput(TextBoxA, ComboBoxA, UnitConversionHelpers.m_A, Area)
+        Call UnitConversionHelpers.WriteScaledOutput(TextBoxA, ComboBoxA, UnitConversionHelpers.AreaUnits, Area)
     End Sub
 
     Public Sub ButtonGo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -93,7 +93,7 @@ Public Class SepRate_ME2
         If (My.Forms.SepRate_MEV.ListView.SelectedItems.Count = 1) Then
             ' Needs exactly one selected row with a numeric second column, or CDbl throws; the
             ' value is scaled by 0.3048 before it is stored.
-            Call UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.m_k, CDbl(My.Forms.SepRate_MEV.ListView.SelectedItems(0).SubItems(1).Text) * 0.3048, Depth)
+            Call UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(My.Forms.SepRate_MEV.ListView.SelectedItems(0).SubItems(1).Text) * 0.3048, Depth)
         End If
 
     End Sub

@@ -17,7 +17,7 @@ Public Class SepRate_ME4
     ''' One handler serves both the text box and its unit list.
     ''' </summary>
     Private Sub TextBoxk_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
-        UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, sender, UnitConversionHelpers.DepthUnits, Depth)
+        UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, sender, UnitConversionHelpers.VelocityUnits, Depth)
     End Sub
 
     Private Sub TextBoxX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxX.TextChanged
@@ -86,7 +86,7 @@ Public Class SepRate_ME4
 
         If DB_Browse.ListView.SelectedItems.Count = 1 Then
             ' Subitem 1 holds feet, and 0.3048 converts it to metres; 10 ft gives 3.048.
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.DepthUnits, CDbl(DB_Browse.ListView.SelectedItems.Item(0).SubItems(1).Text) * 0.3048, Depth)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(DB_Browse.ListView.SelectedItems.Item(0).SubItems(1).Text) * 0.3048, Depth)
         End If
 
     End Sub

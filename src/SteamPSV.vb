@@ -42,11 +42,11 @@ Public Class SteamPSV
             Me.ShowInTaskbar = True
         End If
         UnitConversionHelpers.ShowInfoMessage(GasPsvStrings.StringAdvertenciaAPI)
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxQ, UnitConversionHelpers.uv_CaudalMasico, "CaudalMasico")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxQ, UnitConversionHelpers.MassFlowUnits, "CaudalMasico")
         UnitConversionHelpers.PopulatePressureUnits(ComboBoxP1)
         UnitConversionHelpers.PopulatePressureUnits(ComboBoxP2)
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxAreq, UnitConversionHelpers.uv_Areas, "Area")
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxAorif, UnitConversionHelpers.uv_Areas, "Area")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxAreq, UnitConversionHelpers.AreaUnits, "Area")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxAorif, UnitConversionHelpers.AreaUnits, "Area")
         ' Item order matters: Save writes SelectedIndex and CargoArchivo restores it, so
         ' reordering these changes the type of saved cases.
         ComboBoxTipo.Items.Add(CommonStrings.GetPsvConventional)
@@ -66,7 +66,7 @@ Public Class SteamPSV
         loc1 = ""
     End Sub
     Private Sub Q_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxQ.SelectedIndexChanged, TextBoxQ.TextChanged
-        Call UnitConversionHelpers.SyncFactorField(Me.TextBoxQ, Me.ComboBoxQ, sender, UnitConversionHelpers.uv_CaudalMasico, Q)
+        Call UnitConversionHelpers.SyncFactorField(Me.TextBoxQ, Me.ComboBoxQ, sender, UnitConversionHelpers.MassFlowUnits, Q)
     End Sub
     Private Sub P1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxP1.SelectedIndexChanged, TextBoxP1.TextChanged
         Call UnitConversionHelpers.SyncPressureField(Me.TextBoxP1, Me.ComboBoxP1, sender, P1)
@@ -168,7 +168,7 @@ Public Class SteamPSV
         ' = 10, P2 = 1,201,325 Pa, Kd 0.975 and the other factors 1 give
         ' 190.4*36000/(1201.325*0.975)*0.000001, about 0.00585 m².
         Areq = 190.4 * Q * 3600 / (P2 / 1000 * Kd * Kb * Kc * Kn * Ksh) * 0.000001
-        UnitConversionHelpers.ShowScaledValue(TextBoxAreq, ComboBoxAreq, UnitConversionHelpers.uv_Areas, Areq)
+        UnitConversionHelpers.ShowScaledValue(TextBoxAreq, ComboBoxAreq, UnitConversionHelpers.AreaUnits, Areq)
         ' A rupture disk alone gets only a required area; no orifice is picked.
         If ComboBoxTipo.Text = CommonStrings.GetPsvRd Then
             Me.TextBoxAorif.Text = "N/A (RD)"
@@ -192,7 +192,7 @@ Public Class SteamPSV
         Exit Sub
 NoErrorOrif:
         Aorif = UnitConversionHelpers.OrificeAreas(i).Area * 0.00064516
-        UnitConversionHelpers.ShowScaledValue(TextBoxAorif, ComboBoxAorif, UnitConversionHelpers.uv_Areas, Aorif)
+        UnitConversionHelpers.ShowScaledValue(TextBoxAorif, ComboBoxAorif, UnitConversionHelpers.AreaUnits, Aorif)
         Me.TextBoxOrif.Text = UnitConversionHelpers.OrificeAreas(i).Letter
         ListViewMsgs.Items.Add(CommonStrings.GetMsgFinished, 0)
     End Sub
@@ -203,12 +203,12 @@ NoErrorOrif:
         UnitConversionHelpers.ReadNumericInput(Me.TextBoxKsh, Ksh)
     End Sub
     Private Sub Areq2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxAreq.TextChanged, ComboBoxAreq.SelectedIndexChanged
-        Call UnitConversionHelpers.SyncFactorField(Me.TextBoxAreq, Me.ComboBoxAreq, sender, UnitConversionHelpers.uv_Areas, Areq)
+        Call UnitConversionHelpers.SyncFactorField(Me.TextBoxAreq, Me.ComboBoxAreq, sender, UnitConversionHelpers.AreaUnits, Areq)
         ' The orifice area unit follows the required area unit.
         If Me.ComboBoxAorif.Items.Count > 0 Then Me.ComboBoxAorif.SelectedIndex = Me.ComboBoxAreq.SelectedIndex
     End Sub
     Private Sub Aorif_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxAorif.TextChanged, ComboBoxAorif.SelectedIndexChanged
-        Call UnitConversionHelpers.SyncFactorField(Me.TextBoxAorif, Me.ComboBoxAorif, sender, UnitConversionHelpers.uv_Areas, Aorif)
+        Call UnitConversionHelpers.SyncFactorField(Me.TextBoxAorif, Me.ComboBoxAorif, sender, UnitConversionHelpers.AreaUnits, Aorif)
     End Sub
     Private Sub ToolStripButtonNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonNew.Click
         If MsgBox(CommonStrings.GetStringNew, MsgBoxStyle.YesNo + MsgBoxStyle.Question, CommonStrings.GetMsgBoxQuestion) = MsgBoxResult.No Then Exit Sub
@@ -299,7 +299,7 @@ NoErrorOrif:
                 MyReader.Close()
                 Exit Sub
             End If
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxQ, ComboBoxQ, UnitConversionHelpers.uv_CaudalMasico, MyReader.ReadDouble, Q)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxQ, ComboBoxQ, UnitConversionHelpers.MassFlowUnits, MyReader.ReadDouble, Q)
             UnitConversionHelpers.ShowPressureOrZero(TextBoxP1, ComboBoxP1, MyReader.ReadDouble, P1)
             ' OP is not saved; it is set again by these buttons' CheckedChanged handlers.
             Me.RadioButton10.Checked = (MyReader.ReadDouble <> 0)

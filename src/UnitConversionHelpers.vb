@@ -1081,17 +1081,16 @@ Friend Module UnitConversionHelpers
     ''' <summary>
     ''' Other names that the forms use for the same tables; each is the same array object.
     ''' </summary>
-    Public CaudalArray As UnitOption() = LiquidFlowUnits, CaudalLiq As UnitOption() = LiquidFlowUnits, strUnidadesQLiquid As UnitOption() = LiquidFlowUnits, units_VolFlowLiq As UnitOption() = LiquidFlowUnits, FlowRateUnits As UnitOption() = LiquidFlowUnits, QliquidFU As UnitOption() = LiquidFlowUnits
-    Public CaudalGas As UnitOption() = GasFlowUnits, stU_Gasto As UnitOption() = GasFlowUnits, strUnidadesQgas As UnitOption() = GasFlowUnits, units_VolFlowGas As UnitOption() = GasFlowUnits, QgasFU As UnitOption() = GasFlowUnits
-    Public PresionDif As UnitOption() = PressureUnits, PresionDifArray As UnitOption() = PressureUnits, DiffPressureUnits As UnitOption() = PressureUnits, stU_Presion As UnitOption() = PressureUnits, DeltaP As UnitOption() = PressureUnits
-    Public Velocidad As UnitOption() = VelocityUnits, VelocidadArray As UnitOption() = VelocityUnits, k_Unit_Length As UnitOption() = VelocityUnits, m_k As UnitOption() = VelocityUnits, DepthUnits As UnitOption() = VelocityUnits
-    Public Viscosidad As UnitOption() = ViscosityUnits, ViscosidadArray As UnitOption() = ViscosityUnits, DatTd_Viscosidad As UnitOption() = ViscosityUnits
-    Public Diametro As UnitOption() = DiameterUnits, DiametroArray As UnitOption() = DiameterUnits, DiametrosPipa As UnitOption() = DiameterUnits, tablaDiameter As UnitOption() = DiameterUnits, strUnidadesDiametro As UnitOption() = DiameterUnits, DatTd_Longitud_D As UnitOption() = DiameterUnits, D_BELVITIA As UnitOption() = DiameterUnits, D_Unit_Length As UnitOption() = DiameterUnits, m_H As UnitOption() = DiameterUnits
-    Public Longitud As UnitOption() = LengthUnits, LongitudArray As UnitOption() = LengthUnits, Longitudes As UnitOption() = LengthUnits, DatTd_Longitud As UnitOption() = LengthUnits, strUnidadesLongitud As UnitOption() = LengthUnits
-    Public tablaAltura As UnitOption() = DimensionUnits, units_Diameters As UnitOption() = DimensionUnits, H_BELVITIA As UnitOption() = DimensionUnits
-    Public Rugosidad As UnitOption() = ThicknessUnits, LengthArrayFine As UnitOption() = ThicknessUnits, Epsilon As UnitOption() = ThicknessUnits
-    Public tablaVolumen As UnitOption() = VolumeUnits, W_BELVITIA As UnitOption() = MassUnits, uv_CaudalMasico As UnitOption() = MassFlowUnits
-    Public uv_Areas As UnitOption() = AreaUnits, m_A As UnitOption() = AreaUnits, A_Unit_Area As UnitOption() = AreaUnits, A_BELVITIA As UnitOption() = AreaUnits
+    Public CaudalArray As UnitOption() = LiquidFlowUnits, CaudalLiq As UnitOption() = LiquidFlowUnits, units_VolFlowLiq As UnitOption() = LiquidFlowUnits, FlowRateUnits As UnitOption() = LiquidFlowUnits
+    Public CaudalGas As UnitOption() = GasFlowUnits, units_VolFlowGas As UnitOption() = GasFlowUnits
+    Public PresionDif As UnitOption() = PressureUnits, PresionDifArray As UnitOption() = PressureUnits, DiffPressureUnits As UnitOption() = PressureUnits
+    Public Velocidad As UnitOption() = VelocityUnits, VelocidadArray As UnitOption() = VelocityUnits
+    Public Viscosidad As UnitOption() = ViscosityUnits, ViscosidadArray As UnitOption() = ViscosityUnits
+    Public Diametro As UnitOption() = DiameterUnits, DiametroArray As UnitOption() = DiameterUnits, DiametrosPipa As UnitOption() = DiameterUnits, tablaDiameter As UnitOption() = DiameterUnits
+    Public Longitud As UnitOption() = LengthUnits, LongitudArray As UnitOption() = LengthUnits, Longitudes As UnitOption() = LengthUnits
+    Public tablaAltura As UnitOption() = DimensionUnits
+    Public Rugosidad As UnitOption() = ThicknessUnits, LengthArrayFine As UnitOption() = ThicknessUnits
+    Public tablaVolumen As UnitOption() = VolumeUnits
 
     ''' <summary>
     ''' A standard relief valve orifice: its letter and its effective area in in².

@@ -70,8 +70,8 @@ Public Class UnitConverter
         UnitConversionHelpers.PopulateUnitCombo(ComboBoxL1, UnitConversionHelpers.units_VolFlowLiq, "CaudalLiq")
         UnitConversionHelpers.PopulateUnitCombo(ComboBoxL2, UnitConversionHelpers.units_VolFlowLiq, "CaudalLiq")
 
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxD1, UnitConversionHelpers.units_Diameters, "Altura")
-        UnitConversionHelpers.PopulateUnitCombo(ComboBoxD2, UnitConversionHelpers.units_Diameters, "Altura")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxD1, UnitConversionHelpers.DimensionUnits, "Altura")
+        UnitConversionHelpers.PopulateUnitCombo(ComboBoxD2, UnitConversionHelpers.DimensionUnits, "Altura")
 
         UnitConversionHelpers.PopulateDensityUnits(ComboBoxRho1)
         UnitConversionHelpers.PopulateDensityUnits(ComboBoxRho2)
@@ -245,8 +245,8 @@ Public Class UnitConverter
     ''' The height row uses the same pattern, with its own unit table and stored value.
     ''' </summary>
     Private Sub TextBoxD1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxD1.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.units_Diameters, oldDiamValue)
-        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.units_Diameters, oldDiamValue)
+        UnitConversionHelpers.ReadFactorInput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.DimensionUnits, oldDiamValue)
+        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.DimensionUnits, oldDiamValue)
 
         If Not IsNumeric(TextBoxD1.Text) Then
             TextBoxD2.Text = ""
@@ -254,7 +254,7 @@ Public Class UnitConverter
     End Sub
 
     Private Sub ComboBoxD1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxD1.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.units_Diameters, oldDiamValue)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.DimensionUnits, oldDiamValue)
     End Sub
 
     Private Sub PictureBoxD_Click(sender As Object, e As EventArgs) Handles PictureBoxD.Click
@@ -262,7 +262,7 @@ Public Class UnitConverter
     End Sub
 
     Private Sub ComboBoxD2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxD2.SelectedIndexChanged
-        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.units_Diameters, oldDiamValue)
+        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.DimensionUnits, oldDiamValue)
 
         If Not IsNumeric(TextBoxD1.Text) Then
             TextBoxD2.Text = ""

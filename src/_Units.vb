@@ -10,15 +10,15 @@ Public Class _Units
 
         ' The list starts empty and fills in order, so inserting at i keeps each item's position
         ' equal to its array index.
-        For i = LBound(QliquidFU) To UBound(QliquidFU)
-            Me.ComboBoxQliq.Items.Insert(i, QliquidFU(i).UnitName)
+        For i = LBound(LiquidFlowUnits) To UBound(LiquidFlowUnits)
+            Me.ComboBoxQliq.Items.Insert(i, LiquidFlowUnits(i).UnitName)
         Next i
         ' The stored text is matched exactly against item text; text not in the list leaves the
         ' box with no selection. The last argument is used only when nothing has been saved yet.
         Me.ComboBoxQliq.SelectedItem = GetSetting("Belvitia", "Unidades", "CaudalLiq", "m³/h")
 
-        For i = LBound(QgasFU) To UBound(QgasFU)
-            Me.ComboBoxQgas.Items.Insert(i, QgasFU(i).UnitName)
+        For i = LBound(GasFlowUnits) To UBound(GasFlowUnits)
+            Me.ComboBoxQgas.Items.Insert(i, GasFlowUnits(i).UnitName)
         Next i
         Me.ComboBoxQgas.SelectedItem = GetSetting("Belvitia", "Unidades", "CaudalGas", "MSm³/d")
 
@@ -28,36 +28,36 @@ Public Class _Units
         UnitConversionHelpers.PopulatePressureUnits(Me.ComboBoxP)
         Me.ComboBoxP.SelectedItem = GetSetting("Belvitia", "Unidades", "Presion", "kgf/cm²(g)")
 
-        For i = LBound(DeltaP) To UBound(DeltaP)
-            Me.ComboBoxDP.Items.Insert(i, DeltaP(i).UnitName)
+        For i = LBound(DiffPressureUnits) To UBound(DiffPressureUnits)
+            Me.ComboBoxDP.Items.Insert(i, DiffPressureUnits(i).UnitName)
         Next i
         Me.ComboBoxDP.SelectedItem = GetSetting("Belvitia", "Unidades", "PresionDif", "kgf/cm²")
 
         UnitConversionHelpers.PopulateDensityUnits(Me.ComboBoxRho)
         Me.ComboBoxRho.SelectedItem = GetSetting("Belvitia", "Unidades", "Densidad", "kg/m³")
 
-        For i = LBound(D_BELVITIA) To UBound(D_BELVITIA)
-            Me.ComboBoxD.Items.Insert(i, D_BELVITIA(i).UnitName)
+        For i = LBound(DiameterUnits) To UBound(DiameterUnits)
+            Me.ComboBoxD.Items.Insert(i, DiameterUnits(i).UnitName)
         Next i
         Me.ComboBoxD.SelectedItem = GetSetting("Belvitia", "Unidades", "Diametro", "in")
 
-        For i = LBound(H_BELVITIA) To UBound(H_BELVITIA)
-            Me.ComboBoxH.Items.Insert(i, H_BELVITIA(i).UnitName)
+        For i = LBound(DimensionUnits) To UBound(DimensionUnits)
+            Me.ComboBoxH.Items.Insert(i, DimensionUnits(i).UnitName)
         Next i
         Me.ComboBoxH.SelectedItem = GetSetting("Belvitia", "Unidades", "Altura", "ft")
 
-        For i = LBound(W_BELVITIA) To UBound(W_BELVITIA)
-            Me.ComboBoxW.Items.Insert(i, W_BELVITIA(i).UnitName)
+        For i = LBound(MassUnits) To UBound(MassUnits)
+            Me.ComboBoxW.Items.Insert(i, MassUnits(i).UnitName)
         Next i
         Me.ComboBoxW.SelectedItem = GetSetting("Belvitia", "Unidades", "Peso", "kg")
 
-        For i = LBound(A_BELVITIA) To UBound(A_BELVITIA)
-            Me.ComboBoxA.Items.Insert(i, A_BELVITIA(i).UnitName)
+        For i = LBound(AreaUnits) To UBound(AreaUnits)
+            Me.ComboBoxA.Items.Insert(i, AreaUnits(i).UnitName)
         Next i
         Me.ComboBoxA.SelectedItem = GetSetting("Belvitia", "Unidades", "Area", "m²")
 
-        For i = LBound(Epsilon) To UBound(Epsilon)
-            Me.ComboBoxEpsilon.Items.Insert(i, Epsilon(i).UnitName)
+        For i = LBound(ThicknessUnits) To UBound(ThicknessUnits)
+            Me.ComboBoxEpsilon.Items.Insert(i, ThicknessUnits(i).UnitName)
         Next i
         Me.ComboBoxEpsilon.SelectedItem = GetSetting("Belvitia", "Unidades", "Rugosidad", "mm")
 
