@@ -13,10 +13,10 @@ Public Class GasValve
     Dim sngCpCv2 As Double
 
     Private Sub GasValve_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' The form becomes an MDI child only when Form1 is an MDI container, and then stays off
+        ' The form becomes an MDI child only when MainForm is an MDI container, and then stays off
         ' the taskbar.
-        If Form1.IsMdiContainer = True Then
-            MdiParent = Form1
+        If MainForm.IsMdiContainer = True Then
+            MdiParent = MainForm
             ShowInTaskbar = False
         Else
             ShowInTaskbar = True

@@ -92,25 +92,25 @@ Partial Public Class SepRate
                     ' Rhog, because a negative base raised to ^ 0.5 gives NaN. Rhog = 0 gives
                     ' Infinity. Example: k = 0.1 m/s, Rhol = 800 and Rhog = 7.55 give about 1.02
                     ' m/s.
-                    vBD_1.StoredValue = vBD_1.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    SepRate_ME1.StoredValue = SepRate_ME1.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
                     ' 24 * 3600 turns a per-second flow into a per-day flow, and AlfaG turns
                     ' actual volume into standard volume. Example: 1.02 m/s over 0.5 m² with AlfaG
                     ' = 9.48 is about 420,000 standard m³/day.
-                    GasFlow = vBD_1.StoredValue * vBD_1.Area * 24 * 3600 * AlfaG
+                    GasFlow = SepRate_ME1.StoredValue * SepRate_ME1.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    vBD_2.ScratchValue = vBD_2.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = vBD_2.ScratchValue * vBD_2.Area * 24 * 3600 * AlfaG
+                    SepRate_ME2.ScratchValue = SepRate_ME2.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME2.ScratchValue * SepRate_ME2.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
 
-                    TerminalVelocity = Terminal_Velocity(vBD_5.Dd, Rhol, Rhog, GasViscosity, ListViewMsgs)
+                    TerminalVelocity = Terminal_Velocity(SepRate_ME5.Dd, Rhol, Rhog, GasViscosity, ListViewMsgs)
                     ' The scaled velocity, not the raw result, is the one logged and used for the
                     ' gas flow.
-                    TerminalVelocity *= vBD_5.Vtcoeff
+                    TerminalVelocity *= SepRate_ME5.Vtcoeff
 
                     ListViewMsgs.Items.Add(SepRateStrings.GetStringVtadop() & System.Math.Round(TerminalVelocity, 2) & " m/s.", 0)
                     ' In the GetIntNinguno case of a vertical vessel, the whole cross-section is
@@ -126,20 +126,20 @@ Partial Public Class SepRate
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    vBD_3.Reserve = vBD_3.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = vBD_3.Reserve * vBD_3.Area * 24 * 3600 * AlfaG
+                    SepRate_ME3.Reserve = SepRate_ME3.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME3.Reserve * SepRate_ME3.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntHorizontal()
 
-                    vBD_4.SpareValue = vBD_4.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = vBD_4.SpareValue * vBD_4.Area * 24 * 3600 * AlfaG
+                    SepRate_ME4.SpareValue = SepRate_ME4.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME4.SpareValue * SepRate_ME4.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
 
-                    TerminalVelocity = Terminal_Velocity(vBD_5.Dd, Rhol, Rhog, GasViscosity, ListViewMsgs)
-                    TerminalVelocity *= vBD_5.Vtcoeff
+                    TerminalVelocity = Terminal_Velocity(SepRate_ME5.Dd, Rhol, Rhog, GasViscosity, ListViewMsgs)
+                    TerminalVelocity *= SepRate_ME5.Vtcoeff
 
                     ListViewMsgs.Items.Add(SepRateStrings.GetStringVt() & System.Math.Round(TerminalVelocity, 2) & " m/s.", 0)
                     ' Settling limit for a horizontal vessel. A droplet falling at
@@ -210,7 +210,7 @@ Partial Public Class SepRate
     Private Sub NormalLevelChanged(sender As Object, e As EventArgs) Handles TextBoxNLL.TextChanged
         Call UnitConversionHelpers.ReadFactorInput(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.LengthUnits, NormalLiquidLevel)
         ' NLL is mirrored into the second level box, and the dependent default dimensions are
-        ' recomputed because the horizontal vBD_3 height uses NormalLiquidLevel.
+        ' recomputed because the horizontal SepRate_ME3 height uses NormalLiquidLevel.
         Call UnitConversionHelpers.ShowScaledValue(TextBoxNLL2, ComboBoxNLL2, UnitConversionHelpers.LengthUnits, NormalLiquidLevel)
         Call UpdateDesignDimensions(sender, e)
     End Sub
@@ -220,17 +220,17 @@ Partial Public Class SepRate
         Call UnitConversionHelpers.ReadFactorInput(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, VesselDiameter)
 
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_1.TextBoxD, vBD_1.ComboBoxD, UnitConversionHelpers.DiameterUnits, VesselDiameter, vBD_1.Diameter)
+            Call UnitConversionHelpers.ShowScaledOrZero(SepRate_ME1.TextBoxD, SepRate_ME1.ComboBoxD, UnitConversionHelpers.DiameterUnits, VesselDiameter, SepRate_ME1.Diameter)
             ' This default scales with the vessel diameter, so D = 1.2 gives 0.72.
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_2.TextBoxH, vBD_2.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.6, vBD_2.Height)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_2.TextBoxW, vBD_2.ComboBoxW, UnitConversionHelpers.DiameterUnits, VesselDiameter, vBD_2.Width)
+            Call UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxH, SepRate_ME2.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.6, SepRate_ME2.Height)
+            Call UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxW, SepRate_ME2.ComboBoxW, UnitConversionHelpers.DiameterUnits, VesselDiameter, SepRate_ME2.Width)
         Else
             ' This is the gas height above NLL less a fixed 0.1524 (the literal is 0.1524 up to
             ' floating-point rounding). Example: D = 1.5 and NLL = 0.6 give 0.7476.
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_3.TextBoxH, vBD_3.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter - NormalLiquidLevel - 0.15239999999999998, vBD_3.Height)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxX, vBD_4.ComboBoxX, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.25, vBD_4.Sagitta)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxW, vBD_4.ComboBoxW, UnitConversionHelpers.DiameterUnits, vBD_4.Chord * 0.5, vBD_4.Width)
-            Call UnitConversionHelpers.ShowScaledOrZero(vBD_4.TextBoxL, vBD_4.ComboBoxL, UnitConversionHelpers.DiameterUnits, vBD_4.Chord * 0.5, vBD_4.Length)
+            Call UnitConversionHelpers.ShowScaledOrZero(SepRate_ME3.TextBoxH, SepRate_ME3.ComboBoxH, UnitConversionHelpers.DiameterUnits, VesselDiameter - NormalLiquidLevel - 0.15239999999999998, SepRate_ME3.Height)
+            Call UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxX, SepRate_ME4.ComboBoxX, UnitConversionHelpers.DiameterUnits, VesselDiameter * 0.25, SepRate_ME4.Sagitta)
+            Call UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxW, SepRate_ME4.ComboBoxW, UnitConversionHelpers.DiameterUnits, SepRate_ME4.Chord * 0.5, SepRate_ME4.Width)
+            Call UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxL, SepRate_ME4.ComboBoxL, UnitConversionHelpers.DiameterUnits, SepRate_ME4.Chord * 0.5, SepRate_ME4.Length)
         End If
     End Sub
 
@@ -246,54 +246,54 @@ Partial Public Class SepRate
             PanelHeavyProps.Enabled = False
             PanelHeavyNLLTau.Enabled = False
             PanelHeavyNozzle.Enabled = False
-            prPanelHeavy.PanelHeavy.Enabled = False
-            prPanelHeavy.ListViewMsgs.Columns.Item(1).Text = "H"
-            prPanelHeavy.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
+            SepRate_DesignAssistant.PanelHeavy.Enabled = False
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(1).Text = "H"
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
             GroupBoxLLH.Enabled = False
             LabelH.Text = SepRateStrings.GetLabelH()
             LabelHe.Text = SepRateStrings.GetLabelHe()
-            prDimensionamiento.Label2.Text = SepRateStrings.GetLabelHft()
+            SepRate_StdSizes.Label2.Text = SepRateStrings.GetLabelHft()
             PanelHe.Enabled = False
-            prPanelHeavy.ListViewMsgs.Columns.Item(1).Text = "H"
-            prPanelHeavy.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(1).Text = "H"
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
             PanelHeavyProps.Enabled = True
             PanelHeavyNLLTau.Enabled = True
             PanelHeavyNozzle.Enabled = True
-            prPanelHeavy.PanelHeavy.Enabled = True
-            prPanelHeavy.ListViewMsgs.Columns.Item(1).Text = "H"
-            prPanelHeavy.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
+            SepRate_DesignAssistant.PanelHeavy.Enabled = True
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(1).Text = "H"
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
             GroupBoxLLH.Enabled = True
             LabelH.Text = SepRateStrings.GetLabelH()
             LabelHe.Text = SepRateStrings.GetLabelHe()
-            prDimensionamiento.Label2.Text = SepRateStrings.GetLabelHft()
-            prPanelHeavy.ListViewMsgs.Columns.Item(1).Text = "H"
-            prPanelHeavy.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
+            SepRate_StdSizes.Label2.Text = SepRateStrings.GetLabelHft()
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(1).Text = "H"
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(2).Text = "H / Ø"
             PanelHe.Enabled = False
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F() Then
             PanelHeavyProps.Enabled = False
             PanelHeavyNLLTau.Enabled = False
             PanelHeavyNozzle.Enabled = False
-            prPanelHeavy.PanelHeavy.Enabled = False
-            prPanelHeavy.ListViewMsgs.Columns.Item(1).Text = "L"
-            prPanelHeavy.ListViewMsgs.Columns.Item(2).Text = "L / Ø"
+            SepRate_DesignAssistant.PanelHeavy.Enabled = False
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(1).Text = "L"
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(2).Text = "L / Ø"
             GroupBoxLLH.Enabled = False
             LabelH.Text = SepRateStrings.GetLabelL()
             LabelHe.Text = SepRateStrings.GetLabelLe()
-            prDimensionamiento.Label2.Text = SepRateStrings.GetLabelLft()
+            SepRate_StdSizes.Label2.Text = SepRateStrings.GetLabelLft()
 
             PanelHe.Enabled = True
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
             PanelHeavyProps.Enabled = True
             PanelHeavyNLLTau.Enabled = True
             PanelHeavyNozzle.Enabled = True
-            prPanelHeavy.PanelHeavy.Enabled = True
-            prPanelHeavy.ListViewMsgs.Columns.Item(1).Text = "L"
-            prPanelHeavy.ListViewMsgs.Columns.Item(2).Text = "L / Ø"
+            SepRate_DesignAssistant.PanelHeavy.Enabled = True
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(1).Text = "L"
+            SepRate_DesignAssistant.ListViewMsgs.Columns.Item(2).Text = "L / Ø"
             GroupBoxLLH.Enabled = True
             LabelH.Text = SepRateStrings.GetLabelL()
             LabelHe.Text = SepRateStrings.GetLabelLe()
-            prDimensionamiento.Label2.Text = SepRateStrings.GetLabelLft()
+            SepRate_StdSizes.Label2.Text = SepRateStrings.GetLabelLft()
             PanelHe.Enabled = True
         End If
 
@@ -349,21 +349,21 @@ Partial Public Class SepRate
 
             Next
             'Dimensionamiento
-            For Each tbControl As Control In vBD_1.Controls
+            For Each tbControl As Control In SepRate_ME1.Controls
                 If TypeOf tbControl Is TextBox Then tbControl.Text = ""
             Next
-            For Each tbControl As Control In vBD_2.Controls
+            For Each tbControl As Control In SepRate_ME2.Controls
                 If TypeOf tbControl Is TextBox Then tbControl.Text = ""
             Next
-            For Each tbControl As Control In vBD_3.Controls
-                If TypeOf tbControl Is TextBox Then tbControl.Text = ""
-            Next
-
-            For Each tbControl As Control In vBD_4.Controls
+            For Each tbControl As Control In SepRate_ME3.Controls
                 If TypeOf tbControl Is TextBox Then tbControl.Text = ""
             Next
 
-            For Each tbControl As Control In vBD_5.Controls
+            For Each tbControl As Control In SepRate_ME4.Controls
+                If TypeOf tbControl Is TextBox Then tbControl.Text = ""
+            Next
+
+            For Each tbControl As Control In SepRate_ME5.Controls
                 If TypeOf tbControl Is TextBox Then tbControl.Text = ""
                 If TypeOf tbControl Is Panel Then
                     For Each gxb As Control In tbControl.Controls
@@ -372,7 +372,7 @@ Partial Public Class SepRate
                 End If
             Next
 
-            For Each tb As Control In prPanelHeavy.Controls
+            For Each tb As Control In SepRate_DesignAssistant.Controls
                 If TypeOf tb Is TextBox Then tb.Text = ""
             Next
 
@@ -429,19 +429,19 @@ Partial Public Class SepRate
                     binWriter.Write(LowLiquidLevel)
                     binWriter.Write(InterfaceHighLevel)
                     binWriter.Write(ILLL)
-                    binWriter.Write(vBD_1.Diameter)
-                    binWriter.Write(vBD_1.Length)
-                    binWriter.Write(vBD_2.Height)
-                    binWriter.Write(vBD_2.Width)
-                    binWriter.Write(vBD_2.Depth)
-                    binWriter.Write(vBD_3.Height)
-                    binWriter.Write(vBD_3.Length)
-                    binWriter.Write(vBD_4.Length)
-                    binWriter.Write(vBD_4.Width)
-                    binWriter.Write(vBD_4.Sagitta)
-                    binWriter.Write(vBD_4.Depth)
-                    binWriter.Write(vBD_5.Dd)
-                    binWriter.Write(vBD_5.Vtcoeff)
+                    binWriter.Write(SepRate_ME1.Diameter)
+                    binWriter.Write(SepRate_ME1.Length)
+                    binWriter.Write(SepRate_ME2.Height)
+                    binWriter.Write(SepRate_ME2.Width)
+                    binWriter.Write(SepRate_ME2.Depth)
+                    binWriter.Write(SepRate_ME3.Height)
+                    binWriter.Write(SepRate_ME3.Length)
+                    binWriter.Write(SepRate_ME4.Length)
+                    binWriter.Write(SepRate_ME4.Width)
+                    binWriter.Write(SepRate_ME4.Sagitta)
+                    binWriter.Write(SepRate_ME4.Depth)
+                    binWriter.Write(SepRate_ME5.Dd)
+                    binWriter.Write(SepRate_ME5.Vtcoeff)
                     ' BinaryWriter.Write(String) throws ArgumentNullException on Nothing, so every Rotulo_
                     ' field must hold a string, even an empty one, before saving.
                     binWriter.Write(Rotulo_Cliente)

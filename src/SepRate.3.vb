@@ -63,30 +63,30 @@ Partial Public Class SepRate
             UnitConversionHelpers.ShowScaledOrZero(TextBoxILLL, ComboBoxILLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, ILLL)
 
             'ME1H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxD, FormaS1.ComboBoxD, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS1.Diameter)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME1.TextBoxD, SepRate_ME1.ComboBoxD, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME1.Diameter)
             ' k is stored in m/s and shown in the unit of each internals dialog's k combo.
-            UnitConversionHelpers.ShowScaledOrZero(FormaS1.TextBoxk, FormaS1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS1.Length)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME1.TextBoxk, SepRate_ME1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME1.Length)
 
             'ME2H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxH, FormaS2.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS2.Height)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxW, FormaS2.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS2.Width)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS2.TextBoxk, FormaS2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS2.Depth)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxH, SepRate_ME2.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME2.Height)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxW, SepRate_ME2.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME2.Width)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxk, SepRate_ME2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME2.Depth)
 
 
             'ME3H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxH, FormaS3.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS3.Height)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS3.TextBoxk, FormaS3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS3.Length)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME3.TextBoxH, SepRate_ME3.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME3.Height)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME3.TextBoxk, SepRate_ME3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME3.Length)
 
             'ME4H
-            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxL, FormaS4.ComboBoxL, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS4.Length)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxW, FormaS4.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS4.Width)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxX, FormaS4.ComboBoxX, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, FormaS4.Sagitta)
-            UnitConversionHelpers.ShowScaledOrZero(FormaS4.TextBoxk, FormaS4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, FormaS4.Depth)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxL, SepRate_ME4.ComboBoxL, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Length)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxW, SepRate_ME4.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Width)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxX, SepRate_ME4.ComboBoxX, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Sagitta)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxk, SepRate_ME4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Depth)
 
             'Copio los datos del criterio de Souders
-            UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxDd, ob_LeerArchivo.ReadDouble * 1000000)
+            UnitConversionHelpers.ShowPlainOrZero(SepRate_ME5.TextBoxDd, ob_LeerArchivo.ReadDouble * 1000000)
             ' The box shows the stored value times 100, so 0.8 read shows 80.
-            UnitConversionHelpers.ShowPlainOrZero(FormaS5.TextBoxVcoeff, ob_LeerArchivo.ReadDouble * 100)
+            UnitConversionHelpers.ShowPlainOrZero(SepRate_ME5.TextBoxVcoeff, ob_LeerArchivo.ReadDouble * 100)
 
             ' The six label strings come last and in this order, with Tag before Fecha, which differs
             ' from their declaration order.
@@ -265,19 +265,19 @@ Partial Public Class SepRate
     End Sub
 
     Private Sub ShowAndCloseFirstDialog(sender As Object, e As EventArgs) Handles ImportFromHYSYSToolStripMenuItem.Click
-        FormaS0.ShowDialog() 'forma modal
-        FormaS0.Close()
+        SepRate_HYSYS.ShowDialog() 'forma modal
+        SepRate_HYSYS.Close()
     End Sub
 
     Private Sub OpenSecondDialog(sender As Object, e As EventArgs) Handles SelectStandardSizeToolStripMenuItem.Click
-        AlgoritmoL.ShowDialog()
+        SepRate_StdSizes.ShowDialog()
     End Sub
 
     Private Sub ConfirmMethodChange(sender As Object, e As EventArgs) Handles ComboBoxMethod.SelectedIndexChanged
 
         If ComboBoxMethod.SelectedItem = SepRateStrings.GetModoDiseno() Then
             If MsgBox(SepRateStrings.GetStringArrancoAsist(), MsgBoxStyle.Question + MsgBoxStyle.YesNo, CommonStrings.GetMsgBoxQuestion()) = vbYes Then
-                FormaAsistente.ShowDialog() 'forma modal
+                SepRate_DesignAssistant.ShowDialog() 'forma modal
             Else
                 ' Resetting the selection raises the change event again, but because the rating
                 ' item is not the design item, the prompt is not shown a second time.
@@ -289,26 +289,26 @@ Partial Public Class SepRate
 
     Private Sub OpenMethodDialog(sender As Object, e As EventArgs) Handles LabelME.Click
         ' The dialog depends on both vessel orientation and internals. For vertical vessels,
-        ' horizontal internals open FormaS1 and vertical internals open FormaS2. For horizontal
-        ' vessels the pairing switches to FormaS4 and FormaS3. FormaS5 serves the no-internals
+        ' horizontal internals open SepRate_ME1 and vertical internals open SepRate_ME2. For horizontal
+        ' vessels the pairing switches to SepRate_ME4 and SepRate_ME3. SepRate_ME5 serves the no-internals
         ' choice in both cases. CargoArchivo fills these same dialogs.
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
             If ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal() Then
-                FormaS1.ShowDialog() 'forma modal
+                SepRate_ME1.ShowDialog() 'forma modal
             ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntVertical() Then
-                FormaS2.ShowDialog() 'forma modal
+                SepRate_ME2.ShowDialog() 'forma modal
             ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntNinguno() Then
-                FormaS5.ShowDialog() 'forma modal
+                SepRate_ME5.ShowDialog() 'forma modal
             End If
 
 
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
             If ComboBoxME.SelectedItem = SepRateStrings.GetIntHorizontal() Then
-                FormaS4.ShowDialog() 'forma modal
+                SepRate_ME4.ShowDialog() 'forma modal
             ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntVertical() Then
-                FormaS3.ShowDialog() 'forma modal
+                SepRate_ME3.ShowDialog() 'forma modal
             ElseIf ComboBoxME.SelectedItem = SepRateStrings.GetIntNinguno() Then
-                FormaS5.ShowDialog() 'forma modal
+                SepRate_ME5.ShowDialog() 'forma modal
             End If
 
         End If

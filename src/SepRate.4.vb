@@ -122,11 +122,11 @@ Partial Public Class SepRate
         ' The internals data come from the dialog that OpenMethodDialog opens for this choice.
         Select Case ComboBoxME.SelectedItem
             Case SepRateStrings.GetIntHorizontal()
-                ListIfInvalid(If(horizontal, vBD_4.Depth, vBD_1.Length) <= 0, SepRateStrings.GetErrorK())
+                ListIfInvalid(If(horizontal, SepRate_ME4.Depth, SepRate_ME1.Length) <= 0, SepRateStrings.GetErrorK())
             Case SepRateStrings.GetIntVertical()
-                ListIfInvalid(If(horizontal, vBD_3.Length, vBD_2.Depth) <= 0, SepRateStrings.GetErrorK())
+                ListIfInvalid(If(horizontal, SepRate_ME3.Length, SepRate_ME2.Depth) <= 0, SepRateStrings.GetErrorK())
             Case SepRateStrings.GetIntNinguno()
-                ListIfInvalid(vBD_5.Dd <= 0, SepRateStrings.GetErrorDb())
+                ListIfInvalid(SepRate_ME5.Dd <= 0, SepRateStrings.GetErrorDb())
         End Select
         If flag = False Then Exit Sub
 

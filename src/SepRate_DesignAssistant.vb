@@ -1,6 +1,6 @@
 Public Class SepRate_DesignAssistant
     ''' <summary>
-    ''' Required flows entered in this dialog. They stay apart from Principal.GasFlow and Principal.LightLiquidFlow,
+    ''' Required flows entered in this dialog. They stay apart from SepRate.GasFlow and SepRate.LightLiquidFlow,
     ''' which hold the rated values after each run of the main calculation.
     ''' </summary>
     Dim Qg As Double
@@ -10,24 +10,24 @@ Public Class SepRate_DesignAssistant
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Clearing the list makes item indices start at 0, in step with LV_PositionCount.
         ListViewMsgs.Items.Clear()
-        Principal.ListViewMsgs.Items.Clear()
+        SepRate.ListViewMsgs.Items.Clear()
 
         'Inicio de cálculo adaptador
-        Principal.ListViewMsgs.Items.Add(SepRateStrings.GetMsgIniciando(), 0)
+        SepRate.ListViewMsgs.Items.Add(SepRateStrings.GetMsgIniciando(), 0)
 
         ' Only gas and light liquid must be positive. Qh may stay at zero.
         If Qg <= 0 Or Ql <= 0 Then   'This line implements restrictions that fluids must be definded
             ControlHelper.ShowErrorMessage(SepRateDesignAssistantStrings.GetErrorDatos())
-            Principal.ComboBoxMethod.SelectedIndex = 0
+            SepRate.ComboBoxMethod.SelectedIndex = 0
             Me.Close()
             Return
         End If
-        Principal.VerificacionDatos(False)
-        If Principal.SR_VariableVacia Then   'Se verifica si hay variables vacías (sin contar las de líquido pesado)
+        SepRate.VerificacionDatos(False)
+        If SepRate.SR_VariableVacia Then   'Se verifica si hay variables vacías (sin contar las de líquido pesado)
             ControlHelper.ShowErrorMessage(ErrorMessages.GetMissingData())
-            Principal.ListViewMsgs.Items.Add(SepRateStrings.GetMsgAlto(), 2)
-            Principal.TabControl1.SelectTab(2)
-            Principal.ComboBoxMethod.SelectedIndex = 0
+            SepRate.ListViewMsgs.Items.Add(SepRateStrings.GetMsgAlto(), 2)
+            SepRate.TabControl1.SelectTab(2)
+            SepRate.ComboBoxMethod.SelectedIndex = 0
             Me.Close()
             Return
         End If
@@ -50,40 +50,40 @@ Public Class SepRate_DesignAssistant
                     ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(ControlHelper.VesselLengths(j) * 12 / ControlHelper.VesselDiameters(i), 1)))
 
                     'Calcular o actualizar datos en la ventana principal
-                    If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
-                        Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
+                    If SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Or
+                        SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxDi, SepRate.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, SepRate.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, SepRate.Height)
                         'Actualizar NLL
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, Principal.Height * 0.3, Principal.NormalLiquidLevel)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, SepRate.Height * 0.3, SepRate.NormalLiquidLevel)
                         'Actualizar INLL
-                        If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then _
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, Principal.Height * 0.15, Principal.INLL)
+                        If SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then _
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxINLL, SepRate.ComboBoxINLL, ControlHelper.LengthUnits, SepRate.Height * 0.15, SepRate.INLL)
                     Else
                         'Actualizar Di
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, Principal.VesselDiameter)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxDi, SepRate.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, SepRate.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, Principal.Height)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, SepRate.Height)
                         'Actualizar He
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048 - 0.3048, Principal.HeavyHeight)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048 - 0.3048, SepRate.HeavyHeight)
                         'Actualizar NLL
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, Principal.VesselDiameter * 0.5, Principal.NormalLiquidLevel)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, SepRate.VesselDiameter * 0.5, SepRate.NormalLiquidLevel)
                         'Actualizar INLL
-                        If Principal.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then _
-                        ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, Principal.VesselDiameter * 0.25, Principal.INLL)
+                        If SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then _
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxINLL, SepRate.ComboBoxINLL, ControlHelper.LengthUnits, SepRate.VesselDiameter * 0.25, SepRate.INLL)
                     End If
                     ' This must run after D, H and the levels are written to the main window and
                     ' before the percentages, which read its results.
-                    Principal.ButtonGo_Click(sender, e)
+                    SepRate.ButtonGo_Click(sender, e)
 
                     'Calcular % de carga líquida y Gas
-                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(Principal.GasFlow / Qg * 100, 0)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round(SepRate.GasFlow / Qg * 100, 0)))
                     ' Rated over required flow, as a percent. For example, 150 rated against 100
                     ' required shows 150. Qg and Ql are above zero here because of the check at
                     ' the top, so the divisors are not zero.
-                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round((Principal.LightLiquidFlow + Principal.HeavyLiquidFlow) / (Ql + Qh) * 100, 0)))
+                    ListViewMsgs.Items(LV_PositionCount).SubItems.Add(CStr(Math.Round((SepRate.LightLiquidFlow + SepRate.HeavyLiquidFlow) / (Ql + Qh) * 100, 0)))
 
                     ' Columns are D, L, L/D, gas %, liquid %. The row gets "OK" only when both
                     ' loads are strictly above 100.
@@ -96,7 +96,7 @@ Public Class SepRate_DesignAssistant
         Next i
 
         'Calculo de adaptador terminado
-        Principal.ListViewMsgs.Items.Add(SepRateDesignAssistantStrings.GetStringIterOk(), 0)
+        SepRate.ListViewMsgs.Items.Add(SepRateDesignAssistantStrings.GetStringIterOk(), 0)
     End Sub
 
     Private Sub TextBoxQg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxQg.TextChanged
@@ -135,11 +135,11 @@ Public Class SepRate_DesignAssistant
         ' or not a size was applied.
         If Qg = 0 And Ql = 0 Then
             Me.Close()
-            Principal.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
+            SepRate.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
         Else
-            Principal.ButtonGo_Click(sender, e)
+            SepRate.ButtonGo_Click(sender, e)
             Me.Close()
-            Principal.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
+            SepRate.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoRating()
         End If
 
     End Sub
@@ -151,30 +151,30 @@ Public Class SepRate_DesignAssistant
     ''' </summary>
     Private Sub ListViewMsgs_SetVariables()
         'Actualizar Di
-        ControlHelper.ShowScaledOrZero(Principal.TextBoxDi, Principal.ComboBoxDi, ControlHelper.DiameterUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, Principal.VesselDiameter)
+        ControlHelper.ShowScaledOrZero(SepRate.TextBoxDi, SepRate.ComboBoxDi, ControlHelper.DiameterUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, SepRate.VesselDiameter)
         'Actualziar H
-        ControlHelper.ShowScaledOrZero(Principal.TextBoxH, Principal.ComboBoxH, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, Principal.Height)
-        Select Case Principal.ComboTipoSep.SelectedItem
+        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, SepRate.Height)
+        Select Case SepRate.ComboTipoSep.SelectedItem
             Case SepRateStrings.GetTipoVert2F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, SepRate.NormalLiquidLevel)
             Case SepRateStrings.GetTipoVert3F()
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.3, SepRate.NormalLiquidLevel)
                 'Actualizar INLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, Principal.INLL)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxINLL, SepRate.ComboBoxINLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, SepRate.INLL)
             Case SepRateStrings.GetTipoHor2F()
                 'Actualizar He (as in the loop: L less 1 ft)
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, SepRate.HeavyHeight)
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, SepRate.NormalLiquidLevel)
             Case SepRateStrings.GetTipoHor3F()
                 'Actualizar He (as in the loop: L less 1 ft)
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxHe, Principal.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, Principal.HeavyHeight)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, SepRate.HeavyHeight)
                 'Actualizar NLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxNLL, Principal.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, Principal.NormalLiquidLevel)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, SepRate.NormalLiquidLevel)
                 'Actualizar INLL
-                ControlHelper.ShowScaledOrZero(Principal.TextBoxINLL, Principal.ComboBoxINLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.25, Principal.INLL)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxINLL, SepRate.ComboBoxINLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.25, SepRate.INLL)
         End Select
     End Sub
 

@@ -7,15 +7,15 @@ Public Class SepRate_ME1
     Public StoredValue As Double
     Private Sub Labelk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Labelk.Click
 
-        Form_Material_Browser.ShowDialog()
+        SepRate_MEH.ShowDialog()
 
         ' Only a single selected material is used; closing the browser with no selection leaves
         ' the roughness unchanged.
-        If Form_Material_Browser.ListView.SelectedItems.Count = 1 Then
+        If SepRate_MEH.ListView.SelectedItems.Count = 1 Then
             ' The material list gives roughness in feet, so 0.3048 converts it to metres, e.g.
             ' 0.00015 ft becomes 0.00004572 m.
             Call ControlHelper.ShowScaledOrZero(TextBoxk, ComboBoxk, VelocityUnits, _
-                                                       Form_Material_Browser.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
+                                                       SepRate_MEH.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
         End If
     End Sub
 

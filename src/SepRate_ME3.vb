@@ -32,10 +32,10 @@ Public Class SepRate_ME3
     End Sub
 
     Private Sub Labelk_Click(sender As System.Object, e As System.EventArgs) Handles Labelk.Click
-        AtmosphereSelection.ShowDialog()
+        SepRate_MEV.ShowDialog()
         ' Only a single selected row updates k; closing the list without one leaves it unchanged.
-        If AtmosphereSelection.ListView.SelectedItems.Count = 1 Then
-            ShowScaledOrZero(TextBoxk, ComboBoxk, VelocityUnits, AtmosphereSelection.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
+        If SepRate_MEV.ListView.SelectedItems.Count = 1 Then
+            ShowScaledOrZero(TextBoxk, ComboBoxk, VelocityUnits, SepRate_MEV.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
         End If
     End Sub
 

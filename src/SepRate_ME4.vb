@@ -25,7 +25,7 @@ Public Class SepRate_ME4
 
         ' Chord needs both sagitta and vessel diameter; if either is zero, the chord box is left
         ' blank.
-        If (Sagitta = 0) Or (Separateur.VesselDiameter = 0) Then
+        If (Sagitta = 0) Or (SepRate.VesselDiameter = 0) Then
             TextBoxWA.Text = ""
             Exit Sub
         Else
@@ -33,8 +33,8 @@ Public Class SepRate_ME4
             ' chord is 2R·sin(Phi) = Di·sin(Phi). For example, Di = 2 and Sagitta = 0.5 give Phi =
             ' 60° and Chord ≈ 1.732. A Sagitta above Di pushes the Acos argument below -1, which
             ' gives NaN.
-            Phi = Math.Acos(((Separateur.VesselDiameter / 2) - Sagitta) / (Separateur.VesselDiameter / 2))
-            Chord = Math.Sin(Phi) * Separateur.VesselDiameter
+            Phi = Math.Acos(((SepRate.VesselDiameter / 2) - Sagitta) / (SepRate.VesselDiameter / 2))
+            Chord = Math.Sin(Phi) * SepRate.VesselDiameter
             UnitConversionHelpers.ShowScaledValue(TextBoxWA, ComboBoxWA, UnitConversionHelpers.DiameterUnits, Chord)
         End If
     End Sub
@@ -82,11 +82,11 @@ Public Class SepRate_ME4
     End Sub
 
     Private Sub Labelk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Labelk.Click
-        DB_Browse.ShowDialog()
+        SepRate_MEH.ShowDialog()
 
-        If DB_Browse.ListView.SelectedItems.Count = 1 Then
+        If SepRate_MEH.ListView.SelectedItems.Count = 1 Then
             ' Subitem 1 holds feet, and 0.3048 converts it to metres; 10 ft gives 3.048.
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(DB_Browse.ListView.SelectedItems.Item(0).SubItems(1).Text) * 0.3048, Depth)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(SepRate_MEH.ListView.SelectedItems.Item(0).SubItems(1).Text) * 0.3048, Depth)
         End If
 
     End Sub

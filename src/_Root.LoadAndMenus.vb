@@ -475,7 +475,7 @@ Partial Public Class _Root
         ' Show on a default form instance reuses that instance. A second click brings back the
         ' same window instead of opening a new one. The dialog handlers use ShowDialog, which
         ' blocks this form until they close.
-        ShowCalculator(TwoPhaseForm)
+        ShowCalculator(SepRate)
 
     End Sub
 
@@ -551,7 +551,7 @@ Partial Public Class _Root
     Private Sub OnOpenCalculatorPanelClick(sender As Object, e As EventArgs) Handles _
         VesselSizeToolStripMenuItem.Click, MetroButtonVesselSize.Click
 
-        ShowCalculator(DVForm)
+        ShowCalculator(VesselSize)
 
     End Sub
 
@@ -565,7 +565,7 @@ Partial Public Class _Root
     Private Sub OnOpenTablePanelClick(sender As Object, e As EventArgs) Handles _
         CompPowerToolStripMenuItem.Click, MetroButtonCompPower.Click
 
-        ShowCalculator(PResPowerForm)
+        ShowCalculator(CompPower)
 
     End Sub
 
@@ -636,7 +636,7 @@ Partial Public Class _Root
     Private Sub OnOpenGraphPanelClick(sender As Object, e As EventArgs) Handles _
         PumpNPSHToolStripMenuItem.Click, MetroButtonPumpNPSH.Click
 
-        ShowCalculator(PumpNPHSForm)
+        ShowCalculator(PumpNPSH)
 
     End Sub
 
@@ -718,7 +718,7 @@ Partial Public Class _Root
     Private Sub OnOpenUnitsDialogClick(sender As Object, e As EventArgs) Handles _
         TemplatesPathsToolStripMenuItem.Click, MetroButtonTemplLoc.Click
 
-        AddConfTempl.ShowDialog()
+        _Templates.ShowDialog()
 
     End Sub
 

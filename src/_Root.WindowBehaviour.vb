@@ -109,29 +109,29 @@ Partial Public Class _Root
             ' Strings.Right returns the whole argument when it is shorter than 4 characters. The
             ' comparison ignores case.
             If Strings.Right(argument, 4).ToLower = ".cpo" Then
-                ShowCalculator(IngresoProduccion)
-                IngresoProduccion.CargoArchivo(argument)
+                ShowCalculator(CompPower)
+                CompPower.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".sra" Then
-                ShowCalculator(EscogeProduccion)
-                EscogeProduccion.CargoArchivo(argument)
+                ShowCalculator(SepRate)
+                SepRate.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".dpg" Then
-                ShowCalculator(ProduccionPorDuchaG)
-                ProduccionPorDuchaG.CargoArchivo(argument)
+                ShowCalculator(GasDrop)
+                GasDrop.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".dpl" Then
-                ShowCalculator(ProduccionPorDuchaL)
-                ProduccionPorDuchaL.CargoArchivo(argument)
+                ShowCalculator(LiqDrop)
+                LiqDrop.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".nps" Then
-                ShowCalculator(NumeroPrimo)
-                NumeroPrimo.CargoArchivo(argument)
+                ShowCalculator(PumpNPSH)
+                PumpNPSH.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".psg" Then
-                ShowCalculator(ProduccionSegunGirada)
-                ProduccionSegunGirada.CargoArchivo(argument)
+                ShowCalculator(GasPSV)
+                GasPSV.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".psl" Then
-                ShowCalculator(ProduccionSegunLanzamiento)
-                ProduccionSegunLanzamiento.CargoArchivo(argument)
+                ShowCalculator(LiqPSV)
+                LiqPSV.CargoArchivo(argument)
             ElseIf Strings.Right(argument, 4).ToLower = ".pss" Then
-                ShowCalculator(ProduccionSegunSolapamiento)
-                ProduccionSegunSolapamiento.CargoArchivo(argument)
+                ShowCalculator(SteamPSV)
+                SteamPSV.CargoArchivo(argument)
             End If
         Next
     End Sub

@@ -92,7 +92,7 @@ Public Class EquipmentTests
                    Ui.FileAnswer = file
                    Forms.CompPower.ToolStripButtonSave.PerformClick()
                    Forms.CompPower.Close()
-                   ' What the main window does with a .cpo argument (IngresoProduccion is this form).
+                   ' What the main window does with a .cpo argument.
                    Forms.CompPower.Show()
                    Forms.CompPower.CargoArchivo(file)
                    Dim f = Forms.CompPower
