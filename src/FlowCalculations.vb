@@ -159,14 +159,14 @@ terminar:
                     ' ends the loop.
                     q += CDbl(GetSetting("Belvitia", "Iteracion", "CaudalGas", CStr(100)))
                     pm = (p1 + p2) / 2
-                    rho = pm / (8314.472 * t) * sg * 28.97
+                    rho = pm / (8314.472 * t) * sg * UnitConversionHelpers.AirMolarMass
                     re = q / 24 / 3600 * t / 288.15 * 101325 / pm * 4 / (PI * d ^ 2) * rho * d / mu
                     If re < 2100 Then
                         f = 64 / re
                     Else
                         f = 1.325 / Log(e / (d * 3.7) + 5.74 / re ^ 0.9) ^ 2
                     End If
-                    caudal = Sqrt((p1 ^ 2 - p2 ^ 2) / (8314.472 * t * z / (sg * 28.97) * (f * l / d + 2 * Log(p1 / p2)))) / (4.894964775148882E-07 * sg * 28.97) * (0.7853981633974483 * d ^ 2)
+                    caudal = Sqrt((p1 ^ 2 - p2 ^ 2) / (8314.472 * t * z / (sg * UnitConversionHelpers.AirMolarMass) * (f * l / d + 2 * Log(p1 / p2)))) / (4.894964775148882E-07 * sg * UnitConversionHelpers.AirMolarMass) * (0.7853981633974483 * d ^ 2)
                 Loop Until q > caudal
         End Select
         Return caudal

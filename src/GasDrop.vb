@@ -204,7 +204,7 @@ Public Class GasDrop
                 ' at P2 and Tf, and is compared with sqrt(R·T/M), using 8314.472 J/(kmol·K) and M
                 ' = SG·28.97. For example, Tf = 288.15 and SG = 0.6 give a limit of about 371 m/s.
                 ' Z and k do not enter this test.
-                If Q / 24 / 3600 * 101325 * Tf / P2 / 288.15 / (Math.PI / 4 * (D ^ 2)) > Math.Sqrt(8314.472 * Tf / (SG * 28.97)) Then
+                If Q / 24 / 3600 * 101325 * Tf / P2 / 288.15 / (Math.PI / 4 * (D ^ 2)) > Math.Sqrt(8314.472 * Tf / (SG * ControlHelper.AirMolarMass)) Then
                     MsgBox(GasDropStrings.GetErrorChoked(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
                     Me.Cursor = Cursors.Default
                     InputError()
@@ -326,7 +326,7 @@ Public Class GasDrop
         ControlHelper.ShowScaledValue(TextBoxv1, ComboBoxv1, ControlHelper.Velocidad, v1)
         ControlHelper.ShowScaledValue(TextBoxv2, ComboBoxv2, ControlHelper.Velocidad, v2)
 
-        ρ = 101325 / (8314.472 * Tf) * SG * 28.97
+        ρ = 101325 / (8314.472 * Tf) * SG * ControlHelper.AirMolarMass
         'Reynolds
         Re = Q / 24 / 3600 * Tf / 288.15 * 101325 / 101325 * 4 / (Math.PI * (D ^ 2)) * ρ * D / μ
         ' The 101325 / 101325 factor keeps the velocity at 101325 Pa and Tf, the same state as ρ

@@ -91,10 +91,10 @@ Public Class HeaderRate
 
         ' Sonic speed a = √(kRT/M) with R in J/(mol·K) and M = 28.97·SG g/mol; ×1000 turns g into
         ' kg. T must be absolute: k=1.4, T=288.15 K, SG=1 gives about 340 m/s.
-        velocitySound = Math.Sqrt(kp * 1000 * 8.314472 * _temperature / (28.97 * specifigGravity))
+        velocitySound = Math.Sqrt(kp * 1000 * ControlHelper.GasConstant * _temperature / (ControlHelper.AirMolarMass * specifigGravity))
         ' This is gas density ρ = P·M/(Z·R·T) in kg/m³ with P in Pa; 101325 Pa, 288.15 K, Z=1,
         ' SG=1 give about 1.225.
-        molecularWeight = _pressure / (8.314472 * _temperature * constant) * 0.02897 * specifigGravity
+        molecularWeight = _pressure / (ControlHelper.GasConstant * _temperature * constant) * 0.02897 * specifigGravity
 
         ' Each press rebuilds the list instead of appending to it.
         ListView1.Items.Clear()

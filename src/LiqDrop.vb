@@ -224,7 +224,7 @@ Public Class LiqDrop
           UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
-        ElseIf TextBoxP1Dbl <= TextBoxP2Dbl + TextBoxHDbl * TextBoxRhoDbl * 9.80665 Then
+        ElseIf TextBoxP1Dbl <= TextBoxP2Dbl + TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity Then
           UnitConversionHelpers.ShowErrorMessage(LiqDropStrings.GetErrorP1P2H)
           LiqDropReset()
           Exit Sub
@@ -253,7 +253,7 @@ Public Class LiqDrop
         ' The inlet pressure is outlet pressure plus friction loss plus static head. The same
         ' standard gravity, 9.80665, is used in every method and in the check above, and these
         ' must stay equal.
-        TextBoxP1Dbl = TextBoxP2Dbl + ComboBoxDPfDbl + TextBoxHDbl * TextBoxRhoDbl * 9.80665
+        TextBoxP1Dbl = TextBoxP2Dbl + ComboBoxDPfDbl + TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity
         ' Mean velocity is v = 4Q/(πD²), and Re = v·rho·D/mu. For Q = 0.01, D = 0.1, rho = 1000
         ' and mu = 0.001, v ≈ 1.273 and Re ≈ 127300.
         ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
@@ -305,7 +305,7 @@ Public Class LiqDrop
         ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
         ' The outlet pressure is inlet pressure minus friction loss minus static head, the inverse
         ' of the inlet-pressure case.
-        TextBoxP2Dbl = TextBoxP1Dbl - ComboBoxDPfDbl - TextBoxHDbl * TextBoxRhoDbl * 9.80665
+        TextBoxP2Dbl = TextBoxP1Dbl - ComboBoxDPfDbl - TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity
         ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
         TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 
@@ -349,7 +349,7 @@ Public Class LiqDrop
         Do
           TextBoxQDbl += CDbl(GetSetting("Belvitia", "Iteracion", "CaudalLiq", CStr(0.0001)))
           ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
-        Loop Until ComboBoxDPfDbl > TextBoxP1Dbl - TextBoxP2Dbl - TextBoxHDbl * TextBoxRhoDbl * 9.80665 'Final.
+        Loop Until ComboBoxDPfDbl > TextBoxP1Dbl - TextBoxP2Dbl - TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity 'Final.
         ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
         TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 

@@ -21,7 +21,7 @@ Partial Public Class SepRate
         ' = 0.02897 kg/mol × GasSpecificGravity. The result is in kg/m³ only when Pressure is in
         ' Pa and Temperature is in K. Example: P = 1,000,000 Pa, T = 300 K, Z = 1 and SG = 0.65
         ' give about 7.55 kg/m³.
-        Rhog = Pressure / (8.314472 * Temperature * CompressibilityFactor) * 0.02897 * GasSpecificGravity
+        Rhog = Pressure / (UnitConversionHelpers.GasConstant * Temperature * CompressibilityFactor) * 0.02897 * GasSpecificGravity
         ListViewMsgs.Items.Add(SepRateStrings.GetStringDensGas() & System.Math.Round(Rhog, 2) & " kg/m³.", 0)
 
         ' Ratio of standard to actual gas volume at 288.15 K and 101325 Pa, so actual m³ × AlfaG

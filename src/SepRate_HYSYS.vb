@@ -134,7 +134,7 @@ Public Class SepRate_HYSYS
 
                 ' Gas specific gravity relative to air, whose molar mass is 28.97: a vapour
                 ' molecular weight of 20.28 gives 0.700.
-                My.Forms.SepRate.TextBoxSG.Text = Math.Round(fluid.VapourPhase.MolecularWeightValue / 28.97, 3)
+                My.Forms.SepRate.TextBoxSG.Text = Math.Round(fluid.VapourPhase.MolecularWeightValue / UnitConversionHelpers.AirMolarMass, 3)
 
                 My.Forms.SepRate.TextBoxZ.Text = Math.Round(fluid.VapourPhase.CompressibilityValue, 3)
 
