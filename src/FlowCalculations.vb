@@ -88,7 +88,7 @@ terminar:
     ''' Returns Saybolt Universal Seconds from viscosity and density. It gives 0 when either input
     ''' is zero. mu / rho * 1e6 turns m²/s into centistokes.
     ''' </summary>
-    Public Function CalculateReynoldsNumber(ByVal mu As Double, ByVal rho As Double)
+    Public Function CalculateSayboltSeconds(ByVal mu As Double, ByVal rho As Double)
         Dim resultado As Object
         If mu = 0 Or rho = 0 Then
             resultado = 0

@@ -26,7 +26,7 @@ Public Class _NuToMu
             ' pass SSUact. They rise with inclin only for a positive Rho (with Rho 0 they stay 0),
             ' so without a density Mu is left 0, as in the cSt branch.
             Dim inclin As Double = 1.81 * Rho / 1000000
-            Do While Rho > 0 AndAlso SSUact >= CDbl(FlowCalculations.CalculateReynoldsNumber(inclin, Rho))
+            Do While Rho > 0 AndAlso SSUact >= CDbl(FlowCalculations.CalculateSayboltSeconds(inclin, Rho))
                 inclin += 0.00001
             Loop
             Mu = inclin
