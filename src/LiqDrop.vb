@@ -673,15 +673,15 @@ Public Class LiqDrop
     ' editable.
     If TextBoxv.ReadOnly = True Or TextBoxDPf.ReadOnly = True Then Exit Sub
 
-    My.Forms.EquCalcsForm.ShowDialog()
+    My.Forms.LiqDrop_DeltaP.ShowDialog()
 
-    If Not My.Forms.EquCalcsForm.ListView1.SelectedItems.Count = 0 Then
+    If Not My.Forms.LiqDrop_DeltaP.ListView1.SelectedItems.Count = 0 Then
       ' The length is fixed at 100, so the pressure-drop limit from the selected row applies to
       ' that length. Column 1 is scaled by 98065 before use, and column 2 is taken as the velocity
       ' as it stands.
       UnitConversionHelpers.ShowScaledOrZero(TextBoxL, ComboBoxL, UnitConversionHelpers.LongitudArray, 100, TextBoxLDbl)
-      UnitConversionHelpers.ShowScaledOrZero(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, CDbl(My.Forms.EquCalcsForm.ListView1.SelectedItems(0).SubItems(1).Text) * 98065, ComboBoxDPfDbl)
-      UnitConversionHelpers.ShowScaledOrZero(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, CDbl(My.Forms.EquCalcsForm.ListView1.SelectedItems(0).SubItems(2).Text), ComboBoxvDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, CDbl(My.Forms.LiqDrop_DeltaP.ListView1.SelectedItems(0).SubItems(1).Text) * 98065, ComboBoxDPfDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, CDbl(My.Forms.LiqDrop_DeltaP.ListView1.SelectedItems(0).SubItems(2).Text), ComboBoxvDbl)
     End If
 
   End Sub

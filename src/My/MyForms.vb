@@ -29,12 +29,6 @@ Namespace My
                 End Get
             End Property
 
-            Public ReadOnly Property EquCalcsForm As LiqDrop_DeltaP
-                Get
-                    Return LiqDrop_DeltaP
-                End Get
-            End Property
-
             Public ReadOnly Property DiaCalcsForm As _PipingClass
                 Get
                     Return _PipingClass
