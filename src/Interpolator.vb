@@ -17,8 +17,8 @@ Public Class Interpolator
     Private Sub Interpolator_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' When the main form hosts MDI children, this window opens inside it and is kept off the
         ' taskbar.
-        If CType(My.Forms.MainForm, Form).IsMdiContainer Then
-            Me.MdiParent = CType(My.Forms.MainForm, Form)
+        If My.Forms.MainForm.IsMdiContainer Then
+            Me.MdiParent = My.Forms.MainForm
             Me.ShowInTaskbar = False
         Else
             Me.ShowInTaskbar = True

@@ -4,8 +4,8 @@ Public Class LiqValve
     Private Sub LiqValve_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' Opens as an MDI child when the main form is a container; otherwise it needs its own
         ' taskbar button.
-        If CType(My.Forms.MainForm, Form).IsMdiContainer Then
-            MdiParent = CType(My.Forms.MainForm, Form)
+        If My.Forms.MainForm.IsMdiContainer Then
+            MdiParent = My.Forms.MainForm
             ShowInTaskbar = False
         Else
             ShowInTaskbar = True

@@ -10,8 +10,8 @@ Public Class PumpPower
 
         ' Inside an MDI main form, the window stays out of the taskbar; otherwise it gets its own
         ' entry.
-        If CType(My.Forms.MainForm, Form).IsMdiContainer = True Then
-            Me.MdiParent = CType(My.Forms.MainForm, Form)
+        If My.Forms.MainForm.IsMdiContainer = True Then
+            Me.MdiParent = My.Forms.MainForm
             Me.ShowInTaskbar = False
         Else
             Me.ShowInTaskbar = True

@@ -26,8 +26,8 @@ Public Class SteamTable
     Private Var1 As Double
 
     Private Sub SteamTable_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        If CType(My.Forms.MainForm, Form).IsMdiContainer = True Then
-            Me.MdiParent = CType(My.Forms.MainForm, Form)
+        If My.Forms.MainForm.IsMdiContainer = True Then
+            Me.MdiParent = My.Forms.MainForm
             Me.ShowInTaskbar = False
         Else
             Me.ShowInTaskbar = True

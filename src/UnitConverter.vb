@@ -49,8 +49,8 @@ Public Class UnitConverter
     Private Sub UnitConverter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' If the main window is an MDI container, the dialog becomes its MDI child and stays off
         ' the taskbar. Otherwise it floats as a top-level window with its own taskbar button.
-        If CType(My.Forms.MainForm, Form).IsMdiContainer Then
-            MdiParent = CType(My.Forms.MainForm, Form)
+        If My.Forms.MainForm.IsMdiContainer Then
+            MdiParent = My.Forms.MainForm
             ShowInTaskbar = False
         Else
             ShowInTaskbar = True
