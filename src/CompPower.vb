@@ -434,8 +434,8 @@ Public Class CompPower
             UnitConversionHelpers.ExcelApp.DisplayAlerts = False
             ' Each worksheet gets the text currently on the form, so results appear only if a
             ' calculation has filled the boxes.
-            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
-                With SkpObjWksht.Cells
+            For Each Sheet As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
+                With Sheet.Cells
                     .Replace("{AUTHOR}", auth)
                     .Replace("{CLIENT}", cli)
                     .Replace("{PROJ}", proy)

@@ -372,9 +372,9 @@ Public Class LiqPSV
                 {"AORIF-T", Me.LabelAorif.Text}, {"AORIF", Me.TextBoxAorif.Text},
                 {"AORIF-U", Me.ComboBoxAorif.Text}, {"ORIF-T", Me.LabelOrif.Text},
                 {"ORIF", Me.TextBoxOrif.Text}}
-            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
+            For Each Sheet As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
                 For i As Integer = 0 To Fields.GetUpperBound(0)
-                    SkpObjWksht.Cells.Replace("{" & Fields(i, 0) & "}", Fields(i, 1))
+                    Sheet.Cells.Replace("{" & Fields(i, 0) & "}", Fields(i, 1))
                 Next
             Next
             UnitConversionHelpers.ExcelApp.DisplayAlerts = True

@@ -369,8 +369,8 @@ Public Class PumpNPSH
             UnitConversionHelpers.ExcelApp.DisplayAlerts = False
             ' Each worksheet gets the text currently on the form: {X-T} caption, {X} value, {X-U}
             ' unit.
-            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
-                With SkpObjWksht.Cells
+            For Each Sheet As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
+                With Sheet.Cells
                     .Replace("{AUTHOR}", autor)
                     .Replace("{CLIENT}", cliente)
                     .Replace("{PROJ}", proyecto)

@@ -298,8 +298,8 @@ Partial Public Class SepRate
             ' Each worksheet gets the text now on the form: {X-T} caption, {X} value, {X-U} unit;
             ' a heading's {X} gets its text.
             Dim Rows As String(,) = ReportRows()
-            For Each SkpObjWksht As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
-                With SkpObjWksht.Cells
+            For Each Sheet As Object In UnitConversionHelpers.ExcelApp.ActiveWorkbook.Worksheets
+                With Sheet.Cells
                     .Replace("{AUTHOR}", Rotulo_Autor)
                     .Replace("{CLIENT}", Rotulo_Cliente)
                     .Replace("{PROJ}", Rotulo_Proyecto)
