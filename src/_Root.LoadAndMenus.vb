@@ -469,7 +469,7 @@ Partial Public Class _Root
 
     End Sub
 
-    Private Sub OnOpenPrimaryPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenSepRateClick(sender As Object, e As EventArgs) Handles _
         SepSizeToolStripMenuItem.Click, MetroButtonSepRate.Click
 
         ' Show on a default form instance reuses that instance. A second click brings back the
@@ -483,7 +483,7 @@ Partial Public Class _Root
         Close()
     End Sub
 
-    Private Sub OnOpenConfigDialogClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenDefaultUnitsClick(sender As Object, e As EventArgs) Handles _
         UnidadesToolStripMenuItem.Click, MetroButtonDefUnits.Click
 
         DefUnits.ShowDialog()
@@ -491,21 +491,21 @@ Partial Public Class _Root
 
     End Sub
 
-    Private Sub OnOpenSecondaryPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenUnitConverterClick(sender As Object, e As EventArgs) Handles _
         ConverseToolStripMenuItem.Click, MetroButtonUnitConv.Click
 
         ShowCalculator(UnitconvForm)
 
     End Sub
 
-    Private Sub OnOpenTertiaryPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenInterpolatorClick(sender As Object, e As EventArgs) Handles _
         InterpolToolStripMenuItem.Click, MetroButtonInterpol.Click
 
         ShowCalculator(InterpolForm)
 
     End Sub
 
-    Private Sub OnOpenSettingsDialogClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenIterationToleranceClick(sender As Object, e As EventArgs) Handles _
         IterationToleranceToolStripMenuItem.Click, MetroButtonIterTol.Click
 
         ItTolForm.ShowDialog()
@@ -513,14 +513,14 @@ Partial Public Class _Root
 
     End Sub
 
-    Private Sub OnOpenPreferencesDialogClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenGasDropClick(sender As Object, e As EventArgs) Handles _
         GasDropToolStripMenuItem.Click, MetroButtonGasDrop.Click
 
         ShowCalculator(GasdpForm)
 
     End Sub
 
-    Private Sub OnOpenReportPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenLiqDropClick(sender As Object, e As EventArgs) Handles _
         LiqDropToolStripMenuItem.Click, MetroButtonLiqDrop.Click
 
         ShowCalculator(LiqdpForm)
@@ -541,28 +541,28 @@ Partial Public Class _Root
         End Try
     End Sub
 
-    Private Sub OnOpenChartPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenPumpPowerClick(sender As Object, e As EventArgs) Handles _
         PumpPowerToolStripMenuItem.Click, MetroButtonPumpPower.Click
 
         ShowCalculator(PumpPowerForm)
 
     End Sub
 
-    Private Sub OnOpenCalculatorPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenVesselSizeClick(sender As Object, e As EventArgs) Handles _
         VesselSizeToolStripMenuItem.Click, MetroButtonVesselSize.Click
 
         ShowCalculator(VesselSize)
 
     End Sub
 
-    Private Sub OnOpenOptionsDialogClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenPipingClassClick(sender As Object, e As EventArgs) Handles _
         ScheduleToolStripMenuItem.Click, MetroButtonTypicalPiping.Click
 
         PipingDetailF.ShowDialog()
 
     End Sub
 
-    Private Sub OnOpenTablePanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenCompPowerClick(sender As Object, e As EventArgs) Handles _
         CompPowerToolStripMenuItem.Click, MetroButtonCompPower.Click
 
         ShowCalculator(CompPower)
@@ -633,62 +633,62 @@ Partial Public Class _Root
 
     End Sub
 
-    Private Sub OnOpenGraphPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenPumpNpshClick(sender As Object, e As EventArgs) Handles _
         PumpNPSHToolStripMenuItem.Click, MetroButtonPumpNPSH.Click
 
         ShowCalculator(PumpNPSH)
 
     End Sub
 
-    Private Sub OnOpenDiagramPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenTwoSizeClick(sender As Object, e As EventArgs) Handles _
         TwoSizeToolStripMenuItem.Click, MetroButtonTwoSize.Click
 
         ShowCalculator(TwoSizeForm)
 
     End Sub
 
-    Private Sub OnOpenLogPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenExpSizeClick(sender As Object, e As EventArgs) Handles _
         ExpSizeToolStripMenuItem.Click, MetroButtonExpSize.Click
 
         ShowCalculator(ExpSizeForm)
 
     End Sub
 
-    Private Sub OnOpenNotesPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenGasPsvClick(sender As Object, e As EventArgs) Handles _
         GasPSVToolStripMenuItem.Click, MetroButtonGasPSV.Click
 
         ShowCalculator(GasPSVForm)
 
     End Sub
 
-    Private Sub OnOpenSummaryPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenLiqPsvClick(sender As Object, e As EventArgs) Handles _
         LiqPSVToolStripMenuItem.Click, MetroButtonLiqPSV.Click
 
         ShowCalculator(LiqPSVForm)
 
     End Sub
 
-    Private Sub OnShowAboutMessageClick(sender As Object, e As EventArgs)
+    Private Sub OnShowModuleUnderConstructionClick(sender As Object, e As EventArgs)
 
         MsgBox(CommonStrings.GetStringBcModule(), MsgBoxStyle.Information, CommonStrings.GetMsgBoxInfo())
 
     End Sub
 
-    Private Sub OnOpenReferencePanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenHeaderRateClick(sender As Object, e As EventArgs) Handles _
         HeaderRateToolStripMenuItem.Click, MetroButtonHeaderRate.Click
 
         ShowCalculator(HeaderRateForm)
 
     End Sub
 
-    Private Sub OnOpenHistoryPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenSteamTableClick(sender As Object, e As EventArgs) Handles _
         SteamPropertiesToolStripMenuItem.Click, MetroButtonSteamTable.Click
 
         ShowCalculator(SteamTableForm)
 
     End Sub
 
-    Private Sub OnOpenIndexPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenSteamPsvClick(sender As Object, e As EventArgs) Handles _
         SteamPSVToolStripMenuItem.Click, MetroButtonSteamPSV.Click
 
         ShowCalculator(SteamPSVForm)
@@ -715,14 +715,14 @@ Partial Public Class _Root
 
     End Sub
 
-    Private Sub OnOpenUnitsDialogClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenTemplateFoldersClick(sender As Object, e As EventArgs) Handles _
         TemplatesPathsToolStripMenuItem.Click, MetroButtonTemplLoc.Click
 
         _Templates.ShowDialog()
 
     End Sub
 
-    Private Sub OnOpenAnalysisPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenLiqValveClick(sender As Object, e As EventArgs) Handles _
         LiqValveToolStripMenuItem.Click, MetroButtonLiqValve.Click
 
         ShowCalculator(LiqCtrlValvForm)
@@ -740,7 +740,7 @@ Partial Public Class _Root
 
     End Sub
 
-    Private Sub OnOpenModelPanelClick(sender As Object, e As EventArgs) Handles _
+    Private Sub OnOpenGasValveClick(sender As Object, e As EventArgs) Handles _
         GasValveToolStripMenuItem.Click, MetroButtonGasValve.Click
 
         ShowCalculator(GasCtrlValvForm)

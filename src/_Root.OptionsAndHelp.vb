@@ -46,7 +46,7 @@ Partial Public Class _Root
     ''' is modal: this handler does not return, and this window takes no input, until the about
     ''' dialog closes.
     ''' </summary>
-    Private Sub ShowSecondaryDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeToolStripMenuItem.Click
+    Private Sub OnAboutClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeToolStripMenuItem.Click
         AboutBox1.ShowDialog()
     End Sub
 

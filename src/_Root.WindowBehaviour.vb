@@ -5,7 +5,7 @@ Partial Public Class _Root
     Inherits MetroFramework.Forms.MetroForm
 
 #Region "Forms"
-    Private Sub TrayIconMouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
+    Private Sub TrayIconDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
         ' Double-clicking the tray icon does nothing unless the tray option is on, so the window
         ' can only be hidden and restored this way while that option is checked.
         If MinimizeToSystemTrayToolStripMenuItem.Checked = True Then
@@ -80,7 +80,7 @@ Partial Public Class _Root
             Process.Start(target)
         End If
     End Sub
-    Private Sub ShowAboutMessage(sender As Object, e As EventArgs) Handles LabelSG.Click
+    Private Sub OnLabelSgClick(sender As Object, e As EventArgs) Handles LabelSG.Click
         UnitConversionHelpers.ShowInfoMessage("Voilà!")
     End Sub
 #End Region
