@@ -54,8 +54,8 @@ Partial Class _Root
         Me.TemplatesPathsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LanguageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EnglishToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.LanguageOption1MenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.LanguageOption2MenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EspanolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PortuguesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.ShowIndependentWindowsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MinimizeToSystemTrayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -327,7 +327,7 @@ Partial Class _Root
         '
         'LanguageToolStripMenuItem
         '
-        Me.LanguageToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EnglishToolStripMenuItem, Me.LanguageOption1MenuItem, Me.LanguageOption2MenuItem})
+        Me.LanguageToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EnglishToolStripMenuItem, Me.EspanolToolStripMenuItem, Me.PortuguesToolStripMenuItem})
         Me.LanguageToolStripMenuItem.Name = "LanguageToolStripMenuItem"
         resources.ApplyResources(Me.LanguageToolStripMenuItem, "LanguageToolStripMenuItem")
         '
@@ -337,17 +337,17 @@ Partial Class _Root
         Me.EnglishToolStripMenuItem.Tag = "en"
         Me.EnglishToolStripMenuItem.Text = "English"
         '
-        'LanguageOption1MenuItem
+        'EspanolToolStripMenuItem
         '
-        Me.LanguageOption1MenuItem.Name = "LanguageOption1MenuItem"
-        Me.LanguageOption1MenuItem.Tag = "es"
-        Me.LanguageOption1MenuItem.Text = "Español"
+        Me.EspanolToolStripMenuItem.Name = "EspanolToolStripMenuItem"
+        Me.EspanolToolStripMenuItem.Tag = "es"
+        Me.EspanolToolStripMenuItem.Text = "Español"
         '
-        'LanguageOption2MenuItem
+        'PortuguesToolStripMenuItem
         '
-        Me.LanguageOption2MenuItem.Name = "LanguageOption2MenuItem"
-        Me.LanguageOption2MenuItem.Tag = "pt"
-        Me.LanguageOption2MenuItem.Text = "Português (Brasil)"
+        Me.PortuguesToolStripMenuItem.Name = "PortuguesToolStripMenuItem"
+        Me.PortuguesToolStripMenuItem.Tag = "pt"
+        Me.PortuguesToolStripMenuItem.Text = "Português (Brasil)"
         '
         'ToolStripSeparator4
         '

@@ -72,10 +72,10 @@ Partial Public Class _Root
                 ' OnLanguageSelected relies on the same indexes.
                 MetroListViewLang.Items.Item(0).Selected = True
             Case "es"
-                LanguageOption1MenuItem.Checked = True
+                EspanolToolStripMenuItem.Checked = True
                 MetroListViewLang.Items.Item(1).Selected = True
             Case "pt"
-                LanguageOption2MenuItem.Checked = True
+                PortuguesToolStripMenuItem.Checked = True
                 MetroListViewLang.Items.Item(2).Selected = True
         End Select
 
@@ -570,7 +570,7 @@ Partial Public Class _Root
     End Sub
 
     Private Sub OnLanguageSelected(sender As Object, e As EventArgs) Handles _
-        EnglishToolStripMenuItem.Click, LanguageOption1MenuItem.Click, LanguageOption2MenuItem.Click, MetroListViewLang.Click
+        EnglishToolStripMenuItem.Click, EspanolToolStripMenuItem.Click, PortuguesToolStripMenuItem.Click, MetroListViewLang.Click
 
         Dim Langue As String = "en"
         If TypeOf sender Is ToolStripMenuItem Then
@@ -592,8 +592,8 @@ Partial Public Class _Root
         My.Application.ChangeUICulture(Langue.ToString)
         SaveSetting("Belvitia", "General", "Idioma", Langue)
         EnglishToolStripMenuItem.Checked = False
-        LanguageOption1MenuItem.Checked = False
-        LanguageOption2MenuItem.Checked = False
+        EspanolToolStripMenuItem.Checked = False
+        PortuguesToolStripMenuItem.Checked = False
         If TypeOf sender Is ToolStripMenuItem Then
             ' sender is late-bound here. TriState.True converts to the Boolean True.
             sender.Checked = TriState.True
@@ -602,9 +602,9 @@ Partial Public Class _Root
                 Case "en"
                     EnglishToolStripMenuItem.Checked = True
                 Case "es"
-                    LanguageOption1MenuItem.Checked = True
+                    EspanolToolStripMenuItem.Checked = True
                 Case "pt"
-                    LanguageOption2MenuItem.Checked = True
+                    PortuguesToolStripMenuItem.Checked = True
             End Select
         End If
 

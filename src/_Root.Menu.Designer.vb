@@ -26,8 +26,6 @@ Partial Class _Root
     Friend WithEvents ScheduleToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents LanguageToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents EnglishToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents LanguageOption1MenuItem As ToolStripMenuItem
-    Friend WithEvents LanguageOption2MenuItem As ToolStripMenuItem
     Friend WithEvents PumpNPSHToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents TwoSizeToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents PrintDialog1 As PrintDialog

@@ -145,7 +145,7 @@ Public Class OptionsTests
                        main.MetroListViewLang.Items(1).Selected = True
                        Raise(main.MetroListViewLang, "OnClick", EventArgs.Empty)
                        Assert.Equal("es", GetSetting("Belvitia", "General", "Idioma", ""))
-                       Assert.True(main.LanguageOption1MenuItem.Checked)
+                       Assert.True(main.EspanolToolStripMenuItem.Checked)
                        Assert.False(main.EnglishToolStripMenuItem.Checked)
                        Assert.Equal({"El idioma cambiará la próxima vez que inicie Belvitia."}, Ui.Messages)
                        ' The start of the program sets the saved language before the main window is built.
@@ -154,7 +154,7 @@ Public Class OptionsTests
                                    Assert.Equal("Opciones", root.TabPageOptions.Text)
                                    Assert.Equal("&Unidades por defecto", root.UnidadesToolStripMenuItem.Text)
                                    Assert.True(root.MetroListViewLang.Items(1).Selected)
-                                   Assert.True(root.LanguageOption1MenuItem.Checked)
+                                   Assert.True(root.EspanolToolStripMenuItem.Checked)
                                End Sub)
                        Assert.Equal("Ingrese una presión (P) válida.", ErrorStrings.GetSymbolP())
                        main.EnglishToolStripMenuItem.PerformClick()
