@@ -28,8 +28,7 @@ Partial Public Class _Root
 
                 Dim WC_Browser As New WebBrowser
                 WC_Browser.ScriptErrorsSuppressed = True
-                Dim URLA As String = "http://www.calcsuite.example/latestversion.html"
-                WC_Browser.Navigate(URLA)
+                WC_Browser.Navigate("http://www.calcsuite.example/latestversion.html")
                 WC_Browser.Refresh(WebBrowserRefreshOption.Completely)
 
                 ' Waits at most 10 × 500 ms = 5 s for the page. DoEvents lets the browser process
@@ -46,13 +45,13 @@ Partial Public Class _Root
                     ' Only a body of exactly 28 characters, the 7-character version followed by the
                     ' 21-character marker text, counts as a valid answer. Any other page, shorter
                     ' ones included, leaves the version check silent.
-                    If WC_Browser.Document.Body.InnerText.ToString().Length = 28 AndAlso WC_Browser.Document.Body.InnerText.ToString().Substring(7, 21) = "BelvitiaLatestVersion" Then   'Si lo cargó correctamente
-                        _currentIndex = CInt(Replace(Application.ProductVersion, ".", ""))
-                        _pendingText = WC_Browser.Document.Body.InnerText.ToString().Substring(0, 7)
-                        _selectedIndex = CInt(Replace(_pendingText, ".", ""))
+                    If WC_Browser.Document.Body.InnerText.Length = 28 AndAlso WC_Browser.Document.Body.InnerText.Substring(7, 21) = "BelvitiaLatestVersion" Then   'Si lo cargó correctamente
+                        _currentVersion = CInt(Replace(Application.ProductVersion, ".", ""))
+                        _latestVersionText = WC_Browser.Document.Body.InnerText.Substring(0, 7)
+                        _latestVersion = CInt(Replace(_latestVersionText, ".", ""))
                         ' A newer version only produces a notice. Startup always continues.
-                        If _selectedIndex > _currentIndex Then
-                            UnitConversionHelpers.ShowInfoMessage(RootStrings.GetOldVersion().ToString & Environment.NewLine & Environment.NewLine & "Current version: " & Application.ProductVersion & Environment.NewLine & Environment.NewLine & "Latest version: " & _pendingText)
+                        If _latestVersion > _currentVersion Then
+                            UnitConversionHelpers.ShowInfoMessage(RootStrings.GetOldVersion() & Environment.NewLine & Environment.NewLine & "Current version: " & Application.ProductVersion & Environment.NewLine & Environment.NewLine & "Latest version: " & _latestVersionText)
                         End If
                     End If
                 End If

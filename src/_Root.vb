@@ -75,18 +75,15 @@ Partial Public Class _Root
     Public FlowRate As Double
     Public SpecificGravity As Double
     ''' <summary>
-    ''' An Integer field starts at 0, which is also a valid first index. Until it is assigned, a
-    ''' reader cannot tell "nothing chosen" from "first item chosen".
+    ''' The latest version that the version check reads from the web page, as a number.
     ''' </summary>
-    Private _selectedIndex As Integer
+    Private _latestVersion As Integer
     ''' <summary>
-    ''' This field starts as Nothing, not an empty string. String.IsNullOrEmpty treats both cases as
-    ''' having no pending text.
+    ''' The latest version as the web page gives it.
     ''' </summary>
-    Private _pendingText As String
+    Private _latestVersionText As String
     ''' <summary>
-    ''' This field also starts at 0, so the same point applies: before assignment it looks the same
-    ''' as the first index.
+    ''' This program's version, as a number.
     ''' </summary>
-    Private _currentIndex As Integer
+    Private _currentVersion As Integer
 End Class
