@@ -438,8 +438,8 @@ Partial Public Class _Root
 
         '###################################### BLOQUE DE CONFIGURACION GENERAL
         'Toma la configuración del checkbox del tray (MetroToggleMinSysTray) y la del Tooltray (MinimizeToSystemTrayToolStripMenuItem), y las iguala.
-        MinimizeToSystemTrayToolStripMenuItem.Checked = CBool(GetSetting("Belvitia", "General", "MinimizarBarraTareas", CStr(0)))
-        MetroToggleMinSysTray.Checked = CBool(GetSetting("Belvitia", "General", "MinimizarBarraTareas", CStr(0)))
+        MinimizeToSystemTrayToolStripMenuItem.Checked = CBool(GetSetting("Belvitia", "General", "MinimizarBarraTareas", "0"))
+        MetroToggleMinSysTray.Checked = CBool(GetSetting("Belvitia", "General", "MinimizarBarraTareas", "0"))
 
         '##### Color de Metro Personalizado.
         UsarMetroUI()
@@ -577,7 +577,7 @@ Partial Public Class _Root
             ' list that matches none of the three literals leaves the default "en".
             Langue = sender.tag.ToString()
         Else
-            Select Case MetroListViewLang.SelectedItems(0).Text.ToString()
+            Select Case MetroListViewLang.SelectedItems(0).Text
                 Case "English"
                     Langue = "en"
                 Case "Español"
@@ -588,14 +588,13 @@ Partial Public Class _Root
         End If
         ' The new UI culture applies to resources loaded after this point. Controls that already
         ' exist keep their current text.
-        My.Application.ChangeUICulture(Langue.ToString)
+        My.Application.ChangeUICulture(Langue)
         SaveSetting("Belvitia", "General", "Idioma", Langue)
         EnglishToolStripMenuItem.Checked = False
         EspanolToolStripMenuItem.Checked = False
         PortuguesToolStripMenuItem.Checked = False
         If TypeOf sender Is ToolStripMenuItem Then
-            ' sender is late-bound here. TriState.True converts to the Boolean True.
-            sender.Checked = TriState.True
+            sender.Checked = True
         Else
             Select Case Langue
                 Case "en"
