@@ -4,7 +4,7 @@ Module FlowCalculations
     ''' Permite hallar el diámetro nominal adecuado de una tubería.
     ''' </summary>
     ''' <returns>Diámetro requerido </returns>
-    Public Function GetNominalDiameter(ByVal t As Double)
+    Public Function GetNominalDiameter(ByVal diameter As Double)
         Dim diametros(14, 1) As String
         Dim dPC As String = ""
         diametros(0, 0) = 1
@@ -38,9 +38,9 @@ Module FlowCalculations
         diametros(13, 1) = "24"
         diametros(14, 1) = "30"
         Dim c = 0
-        ' The match is strict, so t = 0.0508 m gives "3", not "2". When nothing exceeds 30 in,
+        ' The match is strict, so 0.0508 m gives "3", not "2". When nothing exceeds 30 in,
         ' ">30!" is returned.
-        Do Until diametros(c, 0) * 0.0254 > t
+        Do Until diametros(c, 0) * 0.0254 > diameter
             dPC = ">30!"
             c = c + 1
             ' Stops before indexing past row 14.
