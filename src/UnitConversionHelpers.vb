@@ -733,7 +733,7 @@ Friend Module UnitConversionHelpers
     ''' Procedure for adding all materials inside a combobox.
     ''' </summary>
     ''' <param name="listCombo">Defines the combobox to add the materials.</param>
-    Public Sub PopulateCompoundList(listCombo As ComboBox)
+    Public Sub PopulateMaterialList(listCombo As ComboBox)
 
         listCombo.Items.Add(CommonStrings.GetMaterialAc())
         listCombo.Items.Add(CommonStrings.GetMaterialAcc())
