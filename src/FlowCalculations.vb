@@ -157,7 +157,7 @@ terminar:
                 Do
                     ' The step comes from the registry on every pass. A step of zero or less never
                     ' ends the loop.
-                    q += CDbl(GetSetting("Belvitia", "Iteracion", "CaudalGas", CStr(100)))
+                    q += CDbl(GetSetting("Belvitia", "Iteracion", "CaudalGas", "100"))
                     pm = (p1 + p2) / 2
                     rho = pm / (8314.472 * t) * sg * UnitConversionHelpers.AirMolarMass
                     re = q / 24 / 3600 * t / 288.15 * 101325 / pm * 4 / (PI * d ^ 2) * rho * d / mu

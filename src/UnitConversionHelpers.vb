@@ -819,8 +819,7 @@ Friend Module UnitConversionHelpers
     ''' <param name="text">Defines the question</param>
     Public Function ConfirmYesNo(text As String) As MsgBoxResult
         ' The result is MsgBoxResult.Yes or MsgBoxResult.No.
-        Dim result As MsgBoxResult = MsgBox(text, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, CommonStrings.GetMsgBoxQuestion())
-        Return result
+        Return MsgBox(text, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, CommonStrings.GetMsgBoxQuestion())
     End Function
 
     ''' <summary>
@@ -847,7 +846,7 @@ Friend Module UnitConversionHelpers
                 content = reader.ReadToEnd()
             End Using
         Catch ex As Exception
-            content = CStr(1)
+            content = "1"
         Finally
             If client IsNot Nothing Then client.Dispose()
         End Try
