@@ -1,17 +1,17 @@
 Public Class ExpSize
-    Private relationFluidRhoF As Double
-    Private relationCoreRhoC As Double
-    Private distanceToTopOfSolutionGusLevel As Double
-    Private distanceToBottomOfSolutionGusLevel As Double
+    Private coldDensity As Double
+    Private hotDensity As Double
+    Private highLevelFraction As Double
+    Private lowLevelFraction As Double
 
-    Private scaledReleventHD As Double
+    Private maxLengthToDiameter As Double
     Private volumeDisplacedPipe As Double
     Private extraAddedVolume As Double
     Private totalVolume As Double
-    Private velocity As Double
+    Private levelVolume As Double
 
-    Private newHeigth As Double
-    Private newRadius As Double
+    Private vesselDiameter As Double
+    Private vesselLength As Double
 
 
     Private Sub ExpSize_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -34,23 +34,23 @@ Public Class ExpSize
 
 
     Private Sub TextBoxRhoF_TextChanged(sender As Object, e As EventArgs) Handles ComboBoxRhoF.SelectedIndexChanged, TextBoxRhoF.TextChanged
-        ControlHelper.SyncDensityField(Me.TextBoxRhoF, Me.ComboBoxRhoF, sender, relationFluidRhoF)
+        ControlHelper.SyncDensityField(Me.TextBoxRhoF, Me.ComboBoxRhoF, sender, coldDensity)
     End Sub
 
     Private Sub ComboBoxRhoC_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxRhoC.SelectedIndexChanged, TextBoxRhoC.TextChanged
-        ControlHelper.SyncDensityField(Me.TextBoxRhoC, Me.ComboBoxRhoC, sender, relationCoreRhoC)
+        ControlHelper.SyncDensityField(Me.TextBoxRhoC, Me.ComboBoxRhoC, sender, hotDensity)
     End Sub
 
     Private Sub TextBoxLLL_TextChanged(sender As Object, e As EventArgs) Handles TextBoxLLL.TextChanged
-        ControlHelper.ReadPercentInput(Me.TextBoxLLL, distanceToBottomOfSolutionGusLevel)
+        ControlHelper.ReadPercentInput(Me.TextBoxLLL, lowLevelFraction)
     End Sub
 
     Private Sub TextBoxHLL_TextChanged(sender As Object, e As EventArgs) Handles TextBoxHLL.TextChanged
-        ControlHelper.ReadPercentInput(Me.TextBoxHLL, distanceToTopOfSolutionGusLevel)
+        ControlHelper.ReadPercentInput(Me.TextBoxHLL, highLevelFraction)
     End Sub
 
     Private Sub TextBoxRelHD_TextChanged(sender As Object, e As EventArgs) Handles TextBoxRelHD.TextChanged
-        ControlHelper.ReadNumericInput(Me.TextBoxRelHD, scaledReleventHD)
+        ControlHelper.ReadNumericInput(Me.TextBoxRelHD, maxLengthToDiameter)
     End Sub
 
     Private Sub ComboBoxVolPip_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxVolPip.SelectedIndexChanged, TextBoxVolPip.TextChanged
@@ -83,17 +83,17 @@ Public Class ExpSize
         ' reordering either table changes the result.
         For i As Integer = LBound(ControlHelper.VesselDiameters) To UBound(ControlHelper.VesselDiameters)
             ' 0.0254 m per inch, e.g. 24 in gives 0.6096 m.
-            newHeigth = ControlHelper.VesselDiameters(i) * 0.0254 'inches to meters
+            vesselDiameter = ControlHelper.VesselDiameters(i) * 0.0254 'inches to meters
             For j As Integer = LBound(ControlHelper.VesselLengths) To UBound(ControlHelper.VesselLengths)
                 ' 0.3048 m per foot, e.g. 10 ft gives 3.048 m.
-                newRadius = ControlHelper.VesselLengths(j) * 0.3048 'feet to meters
-                partialSolution()
+                vesselLength = ControlHelper.VesselLengths(j) * 0.3048 'feet to meters
+                ComputeLevelVolume()
 
-                ' A pair is taken only if length/diameter (newRadius/newHeigth) is strictly below
-                ' scaledReleventHD and the computed volume strictly exceeds totalVolume, so a ratio
-                ' of zero matches nothing.
-                If newRadius / newHeigth < scaledReleventHD And velocity > totalVolume Then
-                    ' The jump leaves both loops with newHeigth and newRadius still holding the
+                ' A pair is taken only if length/diameter is strictly below maxLengthToDiameter
+                ' and the computed volume strictly exceeds totalVolume, so a ratio of zero matches
+                ' nothing.
+                If vesselLength / vesselDiameter < maxLengthToDiameter And levelVolume > totalVolume Then
+                    ' The jump leaves both loops with vesselDiameter and vesselLength still holding the
                     ' matching pair.
                     GoTo ShowResult
                 End If
@@ -104,36 +104,35 @@ Public Class ExpSize
         ControlHelper.ShowErrorMessage(ExpSizeStrings.StringNingunoEncontrado())
         Exit Sub
 ShowResult:
-        ' newHeigth goes to the diameter box and newRadius to the height/length box.
-        ControlHelper.ShowScaledValue(Me.TextBoxD, Me.ComboBoxD, ControlHelper.tablaDiameter, newHeigth)
-        ControlHelper.ShowScaledValue(Me.TextBoxH, Me.ComboBoxH, ControlHelper.tablaAltura, newRadius)
+        ControlHelper.ShowScaledValue(Me.TextBoxD, Me.ComboBoxD, ControlHelper.tablaDiameter, vesselDiameter)
+        ControlHelper.ShowScaledValue(Me.TextBoxH, Me.ComboBoxH, ControlHelper.tablaAltura, vesselLength)
 
     End Sub
 
-    Private Sub partialSolution()
+    Private Sub ComputeLevelVolume()
         If RadioButtonVert.Checked = True Then
-            ' Vertical case is π/4 · newHeigth² · newRadius · (top − bottom). With 0.6096, 3.048,
+            ' Vertical case is π/4 · vesselDiameter² · vesselLength · (top − bottom). With 0.6096, 3.048,
             ' 0.8 and 0.2 this gives about 0.5338 m³.
-            velocity = 0.25 * Math.PI * (newHeigth ^ 2) * newRadius * (distanceToTopOfSolutionGusLevel - distanceToBottomOfSolutionGusLevel)
+            levelVolume = 0.25 * Math.PI * (vesselDiameter ^ 2) * vesselLength * (highLevelFraction - lowLevelFraction)
         Else
-            ' Horizontal case scales both levels by newHeigth and takes the segment area between
-            ' them times newRadius.
-            velocity = (FrictionCalculator.CalculateSegmentArea(newHeigth, distanceToTopOfSolutionGusLevel * newHeigth) - FrictionCalculator.CalculateSegmentArea(newHeigth, distanceToBottomOfSolutionGusLevel * newHeigth)) * newRadius
+            ' Horizontal case scales both levels by vesselDiameter and takes the segment area between
+            ' them times vesselLength.
+            levelVolume = (FrictionCalculator.CalculateSegmentArea(vesselDiameter, highLevelFraction * vesselDiameter) - FrictionCalculator.CalculateSegmentArea(vesselDiameter, lowLevelFraction * vesselDiameter)) * vesselLength
         End If
     End Sub
     Private Sub ComboBoxD_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxD.SelectedIndexChanged
-        ControlHelper.SyncFactorField(Me.TextBoxD, Me.ComboBoxD, sender, ControlHelper.tablaDiameter, newHeigth)
+        ControlHelper.SyncFactorField(Me.TextBoxD, Me.ComboBoxD, sender, ControlHelper.tablaDiameter, vesselDiameter)
     End Sub
 
     Private Sub ComboBoxH_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxH.SelectedIndexChanged
-        ControlHelper.SyncFactorField(Me.TextBoxH, Me.ComboBoxH, sender, ControlHelper.tablaAltura, newRadius)
+        ControlHelper.SyncFactorField(Me.TextBoxH, Me.ComboBoxH, sender, ControlHelper.tablaAltura, vesselLength)
     End Sub
 
-    Private Sub RadioButtonHorizontal_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButtonHor.CheckedChanged
+    Private Sub RadioButtonHor_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButtonHor.CheckedChanged
         LabelH.Text = MessageTexts.GetLengthLabel()
         LabelRelHD.Text = MessageTexts.GetRelLdMaxLabel()
     End Sub
-    Private Sub RadioButtonVertica_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButtonVert.CheckedChanged
+    Private Sub RadioButtonVert_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButtonVert.CheckedChanged
         LabelH.Text = MessageTexts.GetHeightLabel()
         LabelRelHD.Text = MessageTexts.GetRelHdMaxLabel()
 
