@@ -7,10 +7,10 @@ Public Class GasValve
     Dim sngCpCv As Double
     Dim sngZ As Double
     Dim sngCv As Double
+    Dim sngXt As Double
     Dim sngX As Double
     Dim sngY As Double
-    Dim sngXc As Double
-    Dim sngCpCv2 As Double
+    Dim sngFk As Double
 
     Private Sub GasValve_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The form becomes an MDI child only when MainForm is an MDI container, and then stays off
@@ -50,12 +50,11 @@ Public Class GasValve
     Private Sub ButtonCalc_Click(sender As Object, e As EventArgs) Handles ButtonCalc.Click
         ' With Doubles, a zero P1 or DP shows NaN or Infinity in TextBoxCv rather than raising an
         ' exception.
-        sngY = sngDP / sngP1
-        sngCpCv2 = sngCpCv / 1.4
-        ' sngX comes from TextBoxXc, while sngXc holds this computed factor. For example, DP 2, P1
-        ' 10, CpCv 1.4 and X 0.7 give Y 0.2 and sngXc = 1 - 0.2/2.1 ≈ 0.905.
-        sngXc = 1 - sngY / (3 * sngCpCv2 * sngX)
-        sngCv = sngQ / 24 / (417 * sngP1 / 100000 * sngXc) * Math.Sqrt((sngSG * sngT * sngZ) / sngY)
+        sngX = sngDP / sngP1
+        sngFk = sngCpCv / 1.4
+        ' For example, DP 2, P1 10, CpCv 1.4 and xT 0.7 give x 0.2 and Y = 1 - 0.2/2.1 ≈ 0.905.
+        sngY = 1 - sngX / (3 * sngFk * sngXt)
+        sngCv = sngQ / 24 / (417 * sngP1 / 100000 * sngY) * Math.Sqrt((sngSG * sngT * sngZ) / sngX)
         TextBoxCv.Text = Math.Round(sngCv, 1)
     End Sub
 
@@ -64,7 +63,7 @@ Public Class GasValve
     End Sub
 
     Private Sub TextBoxXc_TextChanged(sender As Object, e As EventArgs) Handles TextBoxXc.TextChanged
-        ControlHelper.ReadNumericInput(TextBoxXc, sngX)
+        ControlHelper.ReadNumericInput(TextBoxXc, sngXt)
     End Sub
 
     Private Sub TextBoxZ_TextChanged(sender As Object, e As EventArgs) Handles TextBoxZ.TextChanged
