@@ -5,8 +5,8 @@ Public Class UnitConverter
     ''' re-expresses a quantity instead of re-reading text. Gas and liquid flow each have their own
     ''' field, so those rows never share a value.
     ''' </summary>
-    Private oldPressValue, oldTempValue, oldVolFlowValue1, oldVolFlowValue2 As Double
-    Private oldDiamValue, oldDensValue As Double
+    Private oldPressValue, oldTempValue, oldGasFlowValue, oldLiquidFlowValue As Double
+    Private oldLengthValue, oldDensValue As Double
 
     ''' <summary>
     ''' Setting SelectedIndex raises SelectedIndexChanged, so each combo's handler runs in turn.
@@ -176,8 +176,8 @@ Public Class UnitConverter
     ''' table and stored value.
     ''' </summary>
     Private Sub TextBoxG1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxG1.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxG1, ComboBoxG1, UnitConversionHelpers.units_VolFlowGas, oldVolFlowValue1)
-        UnitConversionHelpers.ShowScaledValue(TextBoxG2, ComboBoxG2, UnitConversionHelpers.units_VolFlowGas, oldVolFlowValue1)
+        UnitConversionHelpers.ReadFactorInput(TextBoxG1, ComboBoxG1, UnitConversionHelpers.units_VolFlowGas, oldGasFlowValue)
+        UnitConversionHelpers.ShowScaledValue(TextBoxG2, ComboBoxG2, UnitConversionHelpers.units_VolFlowGas, oldGasFlowValue)
 
         If Not IsNumeric(TextBoxG1.Text) Then
             TextBoxG2.Text = ""
@@ -185,11 +185,11 @@ Public Class UnitConverter
     End Sub
 
     Private Sub ComboBoxG1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxG1.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxG1, ComboBoxG1, UnitConversionHelpers.units_VolFlowGas, oldVolFlowValue1)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxG1, ComboBoxG1, UnitConversionHelpers.units_VolFlowGas, oldGasFlowValue)
     End Sub
 
     Private Sub ComboBoxG2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxG2.SelectedIndexChanged
-        UnitConversionHelpers.ShowScaledValue(TextBoxG2, ComboBoxG2, UnitConversionHelpers.units_VolFlowGas, oldVolFlowValue1)
+        UnitConversionHelpers.ShowScaledValue(TextBoxG2, ComboBoxG2, UnitConversionHelpers.units_VolFlowGas, oldGasFlowValue)
 
         If Not IsNumeric(TextBoxG1.Text) Then
             TextBoxG2.Text = ""
@@ -201,8 +201,8 @@ Public Class UnitConverter
 #Region "Volumetric Liquid Flow Converse"
 
     Private Sub TextBoxL1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxL1.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxL1, ComboBoxL1, UnitConversionHelpers.units_VolFlowLiq, oldVolFlowValue2)
-        UnitConversionHelpers.ShowScaledValue(TextBoxL2, ComboBoxL2, UnitConversionHelpers.units_VolFlowLiq, oldVolFlowValue2)
+        UnitConversionHelpers.ReadFactorInput(TextBoxL1, ComboBoxL1, UnitConversionHelpers.units_VolFlowLiq, oldLiquidFlowValue)
+        UnitConversionHelpers.ShowScaledValue(TextBoxL2, ComboBoxL2, UnitConversionHelpers.units_VolFlowLiq, oldLiquidFlowValue)
 
         If Not IsNumeric(TextBoxL1.Text) Then
             TextBoxL2.Text = ""
@@ -210,11 +210,11 @@ Public Class UnitConverter
     End Sub
 
     Private Sub ComboBoxL1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxL1.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxL1, ComboBoxL1, UnitConversionHelpers.units_VolFlowLiq, oldVolFlowValue2)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxL1, ComboBoxL1, UnitConversionHelpers.units_VolFlowLiq, oldLiquidFlowValue)
     End Sub
 
     Private Sub ComboBoxL2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxL2.SelectedIndexChanged
-        UnitConversionHelpers.ShowScaledValue(TextBoxL2, ComboBoxL2, UnitConversionHelpers.units_VolFlowLiq, oldVolFlowValue2)
+        UnitConversionHelpers.ShowScaledValue(TextBoxL2, ComboBoxL2, UnitConversionHelpers.units_VolFlowLiq, oldLiquidFlowValue)
 
         If Not IsNumeric(TextBoxL1.Text) Then
             TextBoxL2.Text = ""
@@ -242,11 +242,11 @@ Public Class UnitConverter
     End Sub
 
     ''' <summary>
-    ''' The height row uses the same pattern, with its own unit table and stored value.
+    ''' The length row uses the same pattern, with its own unit table and stored value.
     ''' </summary>
     Private Sub TextBoxD1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxD1.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.DimensionUnits, oldDiamValue)
-        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.DimensionUnits, oldDiamValue)
+        UnitConversionHelpers.ReadFactorInput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.DimensionUnits, oldLengthValue)
+        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.DimensionUnits, oldLengthValue)
 
         If Not IsNumeric(TextBoxD1.Text) Then
             TextBoxD2.Text = ""
@@ -254,7 +254,7 @@ Public Class UnitConverter
     End Sub
 
     Private Sub ComboBoxD1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxD1.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.DimensionUnits, oldDiamValue)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxD1, ComboBoxD1, UnitConversionHelpers.DimensionUnits, oldLengthValue)
     End Sub
 
     Private Sub PictureBoxD_Click(sender As Object, e As EventArgs) Handles PictureBoxD.Click
@@ -262,7 +262,7 @@ Public Class UnitConverter
     End Sub
 
     Private Sub ComboBoxD2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxD2.SelectedIndexChanged
-        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.DimensionUnits, oldDiamValue)
+        UnitConversionHelpers.ShowScaledValue(TextBoxD2, ComboBoxD2, UnitConversionHelpers.DimensionUnits, oldLengthValue)
 
         If Not IsNumeric(TextBoxD1.Text) Then
             TextBoxD2.Text = ""
