@@ -131,7 +131,7 @@ Public Class _Units
     ''' Same as the metric preset except that diameter and height stay in in and ft and area is in
     ''' mm².
     ''' </summary>
-    Private Sub ButtonMetricMS_Click(sender As Object, e As EventArgs) Handles ButtonMetricOG.Click
+    Private Sub ButtonMetricOG_Click(sender As Object, e As EventArgs) Handles ButtonMetricOG.Click
 
         Me.ComboBoxQliq.SelectedItem = "m³/h"
         Me.ComboBoxQgas.SelectedItem = "MSm³/d"
