@@ -55,8 +55,8 @@ Partial Public Class _Root
         End If
     End Sub
     ''' <summary>
-    ''' Each tile's Tag names its colour style. The same text is applied and saved, so the stored
-    ''' value must stay a valid style name.
+    ''' Each tile's Tag holds the number of its colour style. The same text is applied and saved,
+    ''' so the stored value must stay a valid style number.
     ''' </summary>
     Private Sub MetroColorChanged(sender As Object, e As System.EventArgs) Handles MetroTileLime.Click, MetroTileGreen.Click, MetroTileBlue.Click, MetroTileYellow.Click, MetroTileRed.Click, MetroTilePurple.Click, MetroTileBrown.Click, MetroTileOrange.Click, MetroTileTeal.Click
         MetroStyleManager1.Style = sender.tag.ToString
