@@ -1,8 +1,8 @@
 Public Class HeaderRate
     Dim _pressure As Double, _temperature As Double, _
-        specifigGravity As Double, constant As Double, kp As Double, _
-        rateVolume As Double, velocitySound As Double, kFactor As Double, _
-        molecularWeight As Double
+        specificGravity As Double, zFactor As Double, specificHeatRatio As Double, _
+        gasVelocity As Double, velocitySound As Double, machNumber As Double, _
+        gasDensity As Double
 
     Private Sub HeaderRate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -43,16 +43,16 @@ Public Class HeaderRate
 
 
     Private Sub TextBoxSG_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSG.TextChanged
-        ControlHelper.ReadNumericInput(TextBoxSG, specifigGravity)
+        ControlHelper.ReadNumericInput(TextBoxSG, specificGravity)
     End Sub
 
 
     Private Sub TextBoxK_TextChanged(sender As Object, e As EventArgs) Handles TextBoxk.TextChanged
-        ControlHelper.ReadNumericInput(TextBoxk, kp)
+        ControlHelper.ReadNumericInput(TextBoxk, specificHeatRatio)
     End Sub
 
     Private Sub TextBoxMa_TextChanged(sender As Object, e As EventArgs) Handles TextBoxMa.TextChanged
-        ControlHelper.ReadNumericInput(TextBoxMa, kFactor)
+        ControlHelper.ReadNumericInput(TextBoxMa, machNumber)
     End Sub
 
 
@@ -68,37 +68,37 @@ Public Class HeaderRate
             Exit Sub
         End If
 
-        If specifigGravity <= 0 Then
+        If specificGravity <= 0 Then
             ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolSg())
             Exit Sub
         End If
 
-        If kp <= 1 Then
+        If specificHeatRatio <= 1 Then
             ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolCpCv())
             Exit Sub
         End If
 
         ' The Mach fraction must lie strictly between 0 and 1.
-        If kFactor <= 0 Or kFactor >= 1 Then
+        If machNumber <= 0 Or machNumber >= 1 Then
             ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolMa())
             Exit Sub
         End If
 
-        If constant <= 0 Then
+        If zFactor <= 0 Then
             ControlHelper.ShowErrorMessage(ErrorMessages.GetSymbolZ())
             Exit Sub
         End If
 
         ' Sonic speed a = √(kRT/M) with R in J/(mol·K) and M = 28.97·SG g/mol; ×1000 turns g into
         ' kg. T must be absolute: k=1.4, T=288.15 K, SG=1 gives about 340 m/s.
-        velocitySound = Math.Sqrt(kp * 1000 * ControlHelper.GasConstant * _temperature / (ControlHelper.AirMolarMass * specifigGravity))
+        velocitySound = Math.Sqrt(specificHeatRatio * 1000 * ControlHelper.GasConstant * _temperature / (ControlHelper.AirMolarMass * specificGravity))
         ' This is gas density ρ = P·M/(Z·R·T) in kg/m³ with P in Pa; 101325 Pa, 288.15 K, Z=1,
         ' SG=1 give about 1.225.
-        molecularWeight = _pressure / (ControlHelper.GasConstant * _temperature * constant) * 0.02897 * specifigGravity
+        gasDensity = _pressure / (ControlHelper.GasConstant * _temperature * zFactor) * 0.02897 * specificGravity
 
         ' Each press rebuilds the list instead of appending to it.
         ListView1.Items.Clear()
-        rateVolume = kFactor * velocitySound
+        gasVelocity = machNumber * velocitySound
 
         For i = LBound(ControlHelper.PipeSizes, 1) To UBound(ControlHelper.PipeSizes, 1)
 
@@ -107,11 +107,11 @@ Public Class HeaderRate
             ' Each table size is taken as an inside diameter in inches and turned into metres
             ' before the circle area.
             area = (Math.PI / 4) * ((ControlHelper.PipeSizes(i, 0) * 0.0254) ^ 2)
-            caudalAbierto = (area * rateVolume)
+            caudalAbierto = (area * gasVelocity)
 
             ' Actual m³/s to standard m³/day: ×86400, then corrected to 101325 Pa and 288.15 K and
             ' divided by Z.
-            caudalAbierto = caudalAbierto * 3600 * 24 * (_pressure / 101325) * (288.15 / _temperature) * (1 / constant)
+            caudalAbierto = caudalAbierto * 3600 * 24 * (_pressure / 101325) * (288.15 / _temperature) * (1 / zFactor)
 
             ListView1.Items.Add(CStr(ControlHelper.PipeSizes(i, 0)))
             ListView1.Items(ListView1.Items.Count - 1).SubItems().Add(CStr(Math.Round((caudalAbierto) / ControlHelper.CaudalGas(ComboBoxUnidades.SelectedIndex).Factor, 1)))
@@ -119,15 +119,15 @@ Public Class HeaderRate
         Next
 
         ControlHelper.ShowScaledValue(TextBoxVs, ComboBoxVs, ControlHelper.Velocidad, velocitySound)
-        ControlHelper.ShowScaledValue(TextBoxV, ComboBoxV, ControlHelper.Velocidad, rateVolume)
+        ControlHelper.ShowScaledValue(TextBoxV, ComboBoxV, ControlHelper.Velocidad, gasVelocity)
 
         ' ρv² comes out in Pa and is rounded to whole units.
-        TextBoxPV2.Text = CStr(Math.Round(molecularWeight * (rateVolume ^ 2), 0))
+        TextBoxPV2.Text = CStr(Math.Round(gasDensity * (gasVelocity ^ 2), 0))
 
     End Sub
 
     Private Sub TextBoxZ_TextChanged(sender As Object, e As EventArgs) Handles TextBoxZ.TextChanged, TextBoxPV2.TextChanged
-        ControlHelper.ReadNumericInput(TextBoxZ, constant)
+        ControlHelper.ReadNumericInput(TextBoxZ, zFactor)
     End Sub
 
 End Class
