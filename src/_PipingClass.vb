@@ -7,10 +7,10 @@ Public Class _PipingClass
     ''' inches and column 1 is the suggested schedule. The array is typed String, so the numbers
     ''' assigned below become text and are turned back into numbers when multiplied by 0.0254.
     ''' </summary>
-    Dim DnSc5(13, 1) As String
-    Dim Ope1483A(13, 1) As String
-    Dim Ope1483B(13, 1) As String
-    Dim DnSc40(13, 1) As String
+    Dim Rating150Schedules(13, 1) As String
+    Dim Rating300Schedules(13, 1) As String
+    Dim Rating600Schedules(13, 1) As String
+    Dim Rating900Schedules(13, 1) As String
     ''' <summary>
     ''' Row is the ListBoxDn index and column is the schedule slot. The schedule list shows one
     ''' entry per filled slot, so ListBoxSchedule.SelectedIndex is used directly as the column here.
@@ -337,125 +337,125 @@ Public Class _PipingClass
         PipeData(13, 11).Factor = 19.312
 
         'Fill pipe diameter and schedule database
-        DnSc5(0, 0) = 0.957
-        DnSc5(1, 0) = 1.5
-        DnSc5(2, 0) = 1.939
-        DnSc5(3, 0) = 3.068
-        DnSc5(4, 0) = 4.026
-        DnSc5(5, 0) = 6.065
-        DnSc5(6, 0) = 8.125
-        DnSc5(7, 0) = 10.25
-        DnSc5(8, 0) = 12.25
-        DnSc5(9, 0) = 13.5
-        DnSc5(10, 0) = 15.5
-        DnSc5(11, 0) = 17.5
-        DnSc5(12, 0) = 19.5
-        DnSc5(13, 0) = 23.25
+        Rating150Schedules(0, 0) = 0.957
+        Rating150Schedules(1, 0) = 1.5
+        Rating150Schedules(2, 0) = 1.939
+        Rating150Schedules(3, 0) = 3.068
+        Rating150Schedules(4, 0) = 4.026
+        Rating150Schedules(5, 0) = 6.065
+        Rating150Schedules(6, 0) = 8.125
+        Rating150Schedules(7, 0) = 10.25
+        Rating150Schedules(8, 0) = 12.25
+        Rating150Schedules(9, 0) = 13.5
+        Rating150Schedules(10, 0) = 15.5
+        Rating150Schedules(11, 0) = 17.5
+        Rating150Schedules(12, 0) = 19.5
+        Rating150Schedules(13, 0) = 23.25
 
-        DnSc5(0, 1) = 80
-        DnSc5(1, 1) = 80
-        DnSc5(2, 1) = 80
-        DnSc5(3, 1) = 40
-        DnSc5(4, 1) = 40
-        DnSc5(5, 1) = 40
-        DnSc5(6, 1) = 20
-        DnSc5(7, 1) = 20
-        DnSc5(8, 1) = 20
-        DnSc5(9, 1) = 10
-        DnSc5(10, 1) = 10
-        DnSc5(11, 1) = 10
-        DnSc5(12, 1) = 10
-        DnSc5(13, 1) = 20
+        Rating150Schedules(0, 1) = 80
+        Rating150Schedules(1, 1) = 80
+        Rating150Schedules(2, 1) = 80
+        Rating150Schedules(3, 1) = 40
+        Rating150Schedules(4, 1) = 40
+        Rating150Schedules(5, 1) = 40
+        Rating150Schedules(6, 1) = 20
+        Rating150Schedules(7, 1) = 20
+        Rating150Schedules(8, 1) = 20
+        Rating150Schedules(9, 1) = 10
+        Rating150Schedules(10, 1) = 10
+        Rating150Schedules(11, 1) = 10
+        Rating150Schedules(12, 1) = 10
+        Rating150Schedules(13, 1) = 20
 
-        Ope1483A(0, 0) = 0.957
-        Ope1483A(1, 0) = 1.5
-        Ope1483A(2, 0) = 1.939
-        Ope1483A(3, 0) = 3.068
-        Ope1483A(4, 0) = 4.026
-        Ope1483A(5, 0) = 6.065
-        Ope1483A(6, 0) = 8.125
-        Ope1483A(7, 0) = 10.136
-        Ope1483A(8, 0) = 12.09
-        Ope1483A(9, 0) = 13.25
-        Ope1483A(10, 0) = 15
-        Ope1483A(11, 0) = 17.124
-        Ope1483A(12, 0) = 19
-        Ope1483A(13, 0) = 22.876
+        Rating300Schedules(0, 0) = 0.957
+        Rating300Schedules(1, 0) = 1.5
+        Rating300Schedules(2, 0) = 1.939
+        Rating300Schedules(3, 0) = 3.068
+        Rating300Schedules(4, 0) = 4.026
+        Rating300Schedules(5, 0) = 6.065
+        Rating300Schedules(6, 0) = 8.125
+        Rating300Schedules(7, 0) = 10.136
+        Rating300Schedules(8, 0) = 12.09
+        Rating300Schedules(9, 0) = 13.25
+        Rating300Schedules(10, 0) = 15
+        Rating300Schedules(11, 0) = 17.124
+        Rating300Schedules(12, 0) = 19
+        Rating300Schedules(13, 0) = 22.876
 
-        Ope1483A(0, 1) = 80
-        Ope1483A(1, 1) = 80
-        Ope1483A(2, 1) = 80
-        Ope1483A(3, 1) = 40
-        Ope1483A(4, 1) = 40
-        Ope1483A(5, 1) = 40
-        Ope1483A(6, 1) = 20
-        Ope1483A(7, 1) = 30
-        Ope1483A(8, 1) = 30
-        Ope1483A(9, 1) = 30
-        Ope1483A(10, 1) = 40
-        Ope1483A(11, 1) = 30
-        Ope1483A(12, 1) = 30
-        Ope1483A(13, 1) = 30
+        Rating300Schedules(0, 1) = 80
+        Rating300Schedules(1, 1) = 80
+        Rating300Schedules(2, 1) = 80
+        Rating300Schedules(3, 1) = 40
+        Rating300Schedules(4, 1) = 40
+        Rating300Schedules(5, 1) = 40
+        Rating300Schedules(6, 1) = 20
+        Rating300Schedules(7, 1) = 30
+        Rating300Schedules(8, 1) = 30
+        Rating300Schedules(9, 1) = 30
+        Rating300Schedules(10, 1) = 40
+        Rating300Schedules(11, 1) = 30
+        Rating300Schedules(12, 1) = 30
+        Rating300Schedules(13, 1) = 30
 
-        Ope1483B(0, 0) = 0.957
-        Ope1483B(1, 0) = 1.5
-        Ope1483B(2, 0) = 1.939
-        Ope1483B(3, 0) = 3.068
-        Ope1483B(4, 0) = 3.826
-        Ope1483B(5, 0) = 5.761
-        Ope1483B(6, 0) = 7.625
-        Ope1483B(7, 0) = 9.75
-        Ope1483B(8, 0) = 11.75
-        Ope1483B(9, 0) = 12.5
-        Ope1483B(10, 0) = 14.312
-        Ope1483B(11, 0) = 16.124
-        Ope1483B(12, 0) = 17.938
-        Ope1483B(13, 0) = 21.562
+        Rating600Schedules(0, 0) = 0.957
+        Rating600Schedules(1, 0) = 1.5
+        Rating600Schedules(2, 0) = 1.939
+        Rating600Schedules(3, 0) = 3.068
+        Rating600Schedules(4, 0) = 3.826
+        Rating600Schedules(5, 0) = 5.761
+        Rating600Schedules(6, 0) = 7.625
+        Rating600Schedules(7, 0) = 9.75
+        Rating600Schedules(8, 0) = 11.75
+        Rating600Schedules(9, 0) = 12.5
+        Rating600Schedules(10, 0) = 14.312
+        Rating600Schedules(11, 0) = 16.124
+        Rating600Schedules(12, 0) = 17.938
+        Rating600Schedules(13, 0) = 21.562
 
-        Ope1483B(0, 1) = 80
-        Ope1483B(1, 1) = 80
-        Ope1483B(2, 1) = 80
-        Ope1483B(3, 1) = 40
-        Ope1483B(4, 1) = 80
-        Ope1483B(5, 1) = 80
-        Ope1483B(6, 1) = 80
-        Ope1483B(7, 1) = 60
-        Ope1483B(8, 1) = 80
-        Ope1483B(9, 1) = 80
-        Ope1483B(10, 1) = 80
-        Ope1483B(11, 1) = 80
-        Ope1483B(12, 1) = 80
-        Ope1483B(13, 1) = 80
+        Rating600Schedules(0, 1) = 80
+        Rating600Schedules(1, 1) = 80
+        Rating600Schedules(2, 1) = 80
+        Rating600Schedules(3, 1) = 40
+        Rating600Schedules(4, 1) = 80
+        Rating600Schedules(5, 1) = 80
+        Rating600Schedules(6, 1) = 80
+        Rating600Schedules(7, 1) = 60
+        Rating600Schedules(8, 1) = 80
+        Rating600Schedules(9, 1) = 80
+        Rating600Schedules(10, 1) = 80
+        Rating600Schedules(11, 1) = 80
+        Rating600Schedules(12, 1) = 80
+        Rating600Schedules(13, 1) = 80
 
-        DnSc40(0, 0) = 0.957
-        DnSc40(1, 0) = 1.5
-        DnSc40(2, 0) = 1.939
-        DnSc40(3, 0) = 2.9
-        DnSc40(4, 0) = 3.826
-        DnSc40(5, 0) = 5.501
-        DnSc40(6, 0) = 7.187
-        DnSc40(7, 0) = 9.062
-        DnSc40(8, 0) = 10.75
-        DnSc40(9, 0) = 11.812
-        DnSc40(10, 0) = 13.562
-        DnSc40(11, 0) = 16.124
-        DnSc40(12, 0) = 17.938
-        DnSc40(13, 0) = 21.562
+        Rating900Schedules(0, 0) = 0.957
+        Rating900Schedules(1, 0) = 1.5
+        Rating900Schedules(2, 0) = 1.939
+        Rating900Schedules(3, 0) = 2.9
+        Rating900Schedules(4, 0) = 3.826
+        Rating900Schedules(5, 0) = 5.501
+        Rating900Schedules(6, 0) = 7.187
+        Rating900Schedules(7, 0) = 9.062
+        Rating900Schedules(8, 0) = 10.75
+        Rating900Schedules(9, 0) = 11.812
+        Rating900Schedules(10, 0) = 13.562
+        Rating900Schedules(11, 0) = 16.124
+        Rating900Schedules(12, 0) = 17.938
+        Rating900Schedules(13, 0) = 21.562
 
-        DnSc40(0, 1) = 80
-        DnSc40(1, 1) = 80
-        DnSc40(2, 1) = 80
-        DnSc40(3, 1) = 80
-        DnSc40(4, 1) = 80
-        DnSc40(5, 1) = 120
-        DnSc40(6, 1) = 100
-        DnSc40(7, 1) = 100
-        DnSc40(8, 1) = 100
-        DnSc40(9, 1) = 100
-        DnSc40(10, 1) = 100
-        DnSc40(11, 1) = 80
-        DnSc40(12, 1) = 80
-        DnSc40(13, 1) = 80
+        Rating900Schedules(0, 1) = 80
+        Rating900Schedules(1, 1) = 80
+        Rating900Schedules(2, 1) = 80
+        Rating900Schedules(3, 1) = 80
+        Rating900Schedules(4, 1) = 80
+        Rating900Schedules(5, 1) = 120
+        Rating900Schedules(6, 1) = 100
+        Rating900Schedules(7, 1) = 100
+        Rating900Schedules(8, 1) = 100
+        Rating900Schedules(9, 1) = 100
+        Rating900Schedules(10, 1) = 100
+        Rating900Schedules(11, 1) = 80
+        Rating900Schedules(12, 1) = 80
+        Rating900Schedules(13, 1) = 80
 
         ' Chr(34) is the double quote, used as the inch mark.
         DString(0) = "1" & Chr(34)
@@ -595,17 +595,17 @@ Public Class _PipingClass
             ' With no rating selected none of these branches runs, and the inner diameter stays
             ' unset (0) until a schedule is picked.
             If ListBoxRating.SelectedItem = "150#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, DnSc5(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
-                TextBoxSch.Text = DnSc5(ListBoxDn.SelectedIndex, 1)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Rating150Schedules(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                TextBoxSch.Text = Rating150Schedules(ListBoxDn.SelectedIndex, 1)
             ElseIf ListBoxRating.SelectedItem = "300#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Ope1483A(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
-                TextBoxSch.Text = Ope1483A(ListBoxDn.SelectedIndex, 1)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Rating300Schedules(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                TextBoxSch.Text = Rating300Schedules(ListBoxDn.SelectedIndex, 1)
             ElseIf ListBoxRating.SelectedItem = "600#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Ope1483B(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
-                TextBoxSch.Text = Ope1483B(ListBoxDn.SelectedIndex, 1)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Rating600Schedules(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                TextBoxSch.Text = Rating600Schedules(ListBoxDn.SelectedIndex, 1)
             ElseIf ListBoxRating.SelectedItem = "900#" Then
-                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, DnSc40(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
-                TextBoxSch.Text = DnSc40(ListBoxDn.SelectedIndex, 1)
+                UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, Rating900Schedules(ListBoxDn.SelectedIndex, 0) * 0.0254, InnerDiameter)
+                TextBoxSch.Text = Rating900Schedules(ListBoxDn.SelectedIndex, 1)
             End If
 
             ' PipeSizes is read by the same size row, so its row order has to follow DString.
