@@ -22,14 +22,14 @@ Public Class _NuToMu
             ' Example: 10 cSt with Rho 850 gives 10 × 0.85 / 1000 = 0.0085.
             Mu = Cstact * (Rho / 1000) / 1000
         Else
-            ' Climbs from 0.00181 at Rho 1000 in 0.00001 steps until the Saybolt seconds of inclin
-            ' pass SSUact. They rise with inclin only for a positive Rho (with Rho 0 they stay 0),
+            ' Climbs from 0.00181 at Rho 1000 in 0.00001 steps until the Saybolt seconds of trialMu
+            ' pass SSUact. They rise with trialMu only for a positive Rho (with Rho 0 they stay 0),
             ' so without a density Mu is left 0, as in the cSt branch.
-            Dim inclin As Double = 1.81 * Rho / 1000000
-            Do While Rho > 0 AndAlso SSUact >= CDbl(FlowCalculations.CalculateSayboltSeconds(inclin, Rho))
-                inclin += 0.00001
+            Dim trialMu As Double = 1.81 * Rho / 1000000
+            Do While Rho > 0 AndAlso SSUact >= CDbl(FlowCalculations.CalculateSayboltSeconds(trialMu, Rho))
+                trialMu += 0.00001
             Loop
-            Mu = inclin
+            Mu = trialMu
         End If
         ' Closing a modal form keeps the instance, so the caller can still read Mu and Rho. Hide
         ' would end ShowDialog under Mono but leave the other windows disabled.
