@@ -5,15 +5,15 @@ Public Class _NuToMu
     Private Sub _NuToMu_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         UnitConversionHelpers.PopulateDensityUnits(ComboBoxRho)
     End Sub
-    Private Sub TextBoxRho_TextChanged_(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxRho.TextChanged, ComboBoxRho.SelectedIndexChanged
+    Private Sub TextBoxRho_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxRho.TextChanged, ComboBoxRho.SelectedIndexChanged
         UnitConversionHelpers.SyncDensityField(TextBoxRho, ComboBoxRho, sender, Rho)
     End Sub
 
-    Private Sub TextBoxcSt_TextChanged_(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxcSt.TextChanged
+    Private Sub TextBoxcSt_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxcSt.TextChanged
         UnitConversionHelpers.ReadNumericInput(TextBoxcSt, Cstact)
     End Sub
 
-    Private Sub TextBoxSSU_TextChanged_(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxSSU.TextChanged
+    Private Sub TextBoxSSU_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxSSU.TextChanged
         UnitConversionHelpers.ReadNumericInput(TextBoxSSU, SSUact)
     End Sub
 
@@ -37,7 +37,7 @@ Public Class _NuToMu
 
     End Sub
 
-    Private Sub RadioButtonSSU_CheckedChanged_(ByVal sender As Object, ByVal e As EventArgs) Handles RadioButtoncSt.CheckedChanged, RadioButtonSSU.CheckedChanged
+    Private Sub RadioButtons_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RadioButtoncSt.CheckedChanged, RadioButtonSSU.CheckedChanged
         TextBoxcSt.Enabled = RadioButtoncSt.Checked
         TextBoxSSU.Enabled = RadioButtonSSU.Checked
     End Sub
