@@ -361,11 +361,11 @@ Public Class GasDrop
         ControlHelper.ReadNumericInput(TextBoxSG, SG)
     End Sub
 
-    Private Sub TextBoxdyn_visc_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxMu.TextChanged
+    Private Sub TextBoxMu_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxMu.TextChanged
         ControlHelper.ReadFactorInput(TextBoxMu, ComboBoxMu, ControlHelper.Viscosidad, μ)
     End Sub
 
-    Private Sub ComboBoxdyn_visc_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxMu.SelectedIndexChanged
+    Private Sub ComboBoxMu_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxMu.SelectedIndexChanged
         ControlHelper.WriteScaledOutput(TextBoxMu, ComboBoxMu, ControlHelper.Viscosidad, μ)
     End Sub
 
@@ -518,7 +518,7 @@ Public Class GasDrop
         ControlHelper.WriteScaledOutput(TextBoxv2, ComboBoxv2, ControlHelper.Velocidad, v2)
     End Sub
 
-    Private Sub TextBoxK_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxCpCv.TextChanged
+    Private Sub TextBoxCpCv_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxCpCv.TextChanged
         ControlHelper.ReadNumericInput(TextBoxCpCv, k)
     End Sub
 
