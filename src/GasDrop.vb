@@ -76,7 +76,7 @@ Public Class GasDrop
     ''' This blanks the textbox of the current mode's unknown, so a rejected or failed run never
     ''' leaves an old result on screen.
     ''' </summary>
-    Private Sub InputError()
+    Private Sub ClearUnknown()
 
         If ComboBoxMet.SelectedItem = GasDropStrings.GetStringFlow() Then
 
@@ -106,7 +106,7 @@ Public Class GasDrop
         If SG <= 0 Or μ <= 0 Or L <= 0 Or Tf <= 0 Or ε <= 0 Or Z <= 0 And CheckBoxAutoZ.Checked = False Then
             MsgBox(ErrorMessages.GetMissingData(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
             Me.Cursor = Cursors.Default
-            InputError()
+            ClearUnknown()
             Exit Sub
         End If
 
@@ -114,7 +114,7 @@ Public Class GasDrop
         If k <= 1 Then
             MsgBox(ErrorMessages.GetSymbolCpCv(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
             Me.Cursor = Cursors.Default
-            InputError()
+            ClearUnknown()
             Exit Sub
         End If
 
@@ -125,27 +125,27 @@ Public Class GasDrop
                 If P2 <= 0 Or Q <= 0 Or D <= 0 Then
                     MsgBox(ErrorMessages.GetMissingData(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
                     Me.Cursor = Cursors.Default
-                    InputError()
+                    ClearUnknown()
                     Exit Sub
                 End If
             Case GasDropStrings.GetStringPout()
                 If P1 <= 0 Or Q <= 0 Or D <= 0 Then
                     MsgBox(ErrorMessages.GetMissingData(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
                     Me.Cursor = Cursors.Default
-                    InputError()
+                    ClearUnknown()
                     Exit Sub
                 End If
             Case GasDropStrings.GetStringFlow()
                 If P1 <= 0 Or P2 <= 0 Or D <= 0 Then
                     MsgBox(ErrorMessages.GetMissingData(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
                     Me.Cursor = Cursors.Default
-                    InputError()
+                    ClearUnknown()
                     Exit Sub
                 Else
                     If P1 < P2 Then
                         MsgBox(ErrorMessages.GetSymbolP1LessP2(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
                         Me.Cursor = Cursors.Default
-                        InputError()
+                        ClearUnknown()
                         Exit Sub
                     End If
                 End If
@@ -156,7 +156,7 @@ Public Class GasDrop
         If (ComboBoxEq.SelectedItem = "Panhandle A" Or ComboBoxEq.SelectedItem = "Panhandle B") And (Ereal > 1 Or Ereal <= 0) Then
             MsgBox(ErrorMessages.GetEfficiency(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
             Me.Cursor = Cursors.Default
-            InputError()
+            ClearUnknown()
             Exit Sub
         End If
 
@@ -173,7 +173,7 @@ Public Class GasDrop
 
             MsgBox(GasDropStrings.GetErrorOliphant(), MsgBoxStyle.Exclamation, MessageTexts.GetMsgBoxAttention())
             Me.Cursor = Cursors.Default
-            InputError()
+            ClearUnknown()
             Exit Sub
 
         End If
@@ -182,7 +182,7 @@ Public Class GasDrop
 
             MsgBox(GasDropStrings.GetErrorSpitzglass(), MsgBoxStyle.Exclamation, MessageTexts.GetMsgBoxAttention())
             Me.Cursor = Cursors.Default
-            InputError()
+            ClearUnknown()
             Exit Sub
 
         End If
@@ -207,7 +207,7 @@ Public Class GasDrop
                 If Q / 24 / 3600 * 101325 * Tf / P2 / 288.15 / (Math.PI / 4 * (D ^ 2)) > Math.Sqrt(8314.472 * Tf / (SG * ControlHelper.AirMolarMass)) Then
                     MsgBox(GasDropStrings.GetErrorChoked(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
                     Me.Cursor = Cursors.Default
-                    InputError()
+                    ClearUnknown()
                     Exit Sub
                 End If
 
@@ -234,7 +234,7 @@ Public Class GasDrop
                     If Qcalc <= 0 Then
                         ControlHelper.ShowErrorMessage(ErrorMessages.GetMissingData())
                         Me.Cursor = Cursors.Default
-                        InputError()
+                        ClearUnknown()
                         Exit Sub
                     End If
 
@@ -264,7 +264,7 @@ Public Class GasDrop
                     If P2 <= 0 Then
                         MsgBox(GasDropStrings.GetErrorVacuum(), MsgBoxStyle.Critical, MessageTexts.GetMsgBoxError())
                         Me.Cursor = Cursors.Default
-                        InputError()
+                        ClearUnknown()
                         Exit Sub
                     End If
 
@@ -275,11 +275,11 @@ Public Class GasDrop
 
                     Qcalc = FrictionCalculator.CalculateGasFlowRate(P1, P2, D, L + Lacc * D, SG, μ, ε, Tf, Ereal, Z, ComboBoxEq.SelectedItem)
 
-                    ' A -1 from the calculator ends the run with no message here; InputError
+                    ' A -1 from the calculator ends the run with no message here; ClearUnknown
                     ' blanks the unknown.
                     If Qcalc = -1 Then
                         Me.Cursor = Cursors.Default
-                        InputError()
+                        ClearUnknown()
                         Exit Sub
                     End If
 
@@ -305,7 +305,7 @@ Public Class GasDrop
                 If Q <= 0 Then
                     ControlHelper.ShowErrorMessage(ErrorMessages.GetMissingData())
                     Me.Cursor = Cursors.Default
-                    InputError()
+                    ClearUnknown()
                     Exit Sub
                 End If
 
