@@ -27,9 +27,9 @@ Public Class LiqDrop
   ''' These hold results. In diameter mode the drop and velocity also serve as the upper limits read
   ''' from their boxes.
   ''' </summary>
-  Private ComboBoxDPfDbl As Double       'Perdida de carga
-  Private ComboBoxvDbl As Double         'Velocidad
-  Private ComboBoxfDbl As Double         'Factor de rozamiento
+  Private TextBoxDPfDbl As Double        'Perdida de carga
+  Private TextBoxvDbl As Double          'Velocidad
+  Private TextBoxfDbl As Double          'Factor de rozamiento
   Private TextBoxReDbl As Double         'Reynolds
 
 #End Region
@@ -232,11 +232,11 @@ Public Class LiqDrop
 
       Case LiqDropStrings.GetMetodoDiametro
 
-        If ComboBoxDPfDbl > 0 And TextBoxLDbl <= 0 Then
+        If TextBoxDPfDbl > 0 And TextBoxLDbl <= 0 Then
           UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolL)
           LiqDropReset()
           Exit Sub
-        ElseIf ComboBoxDPfDbl = 0 And ComboBoxvDbl = 0 Or TextBoxQDbl <= 0 Then
+        ElseIf TextBoxDPfDbl = 0 And TextBoxvDbl = 0 Or TextBoxQDbl <= 0 Then
           UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetMissingData)
           LiqDropReset()
           Exit Sub
@@ -249,15 +249,15 @@ Public Class LiqDrop
 
       Case LiqDropStrings.GetMetodoPin
 
-        ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
+        TextBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
         ' The inlet pressure is outlet pressure plus friction loss plus static head. The same
         ' standard gravity, 9.80665, is used in every method and in the check above, and these
         ' must stay equal.
-        TextBoxP1Dbl = TextBoxP2Dbl + ComboBoxDPfDbl + TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity
+        TextBoxP1Dbl = TextBoxP2Dbl + TextBoxDPfDbl + TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity
         ' Mean velocity is v = 4Q/(πD²), and Re = v·rho·D/mu. For Q = 0.01, D = 0.1, rho = 1000
         ' and mu = 0.001, v ≈ 1.273 and Re ≈ 127300.
-        ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
-        TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
+        TextBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
+        TextBoxReDbl = TextBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 
         ' A correction factor k is accepted only from Reynolds 5000 up. Below that, every result
         ' box is cleared. The drop and P1 fields were already overwritten above.
@@ -272,9 +272,9 @@ Public Class LiqDrop
         Else
           UnitConversionHelpers.ShowPressureValue(TextBoxP1, ComboBoxP1, TextBoxP1Dbl)
           ' This is called with the same arguments as above, so the shown drop equals
-          ' ComboBoxDPfDbl.
+          ' TextBoxDPfDbl.
           UnitConversionHelpers.ShowScaledValue(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl))
-          UnitConversionHelpers.ShowScaledValue(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, ComboBoxvDbl)
+          UnitConversionHelpers.ShowScaledValue(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, TextBoxvDbl)
 
           ' Bands are laminar below 2100, transition from 2100 up to 5000, and turbulent from
           ' 5000. The same limits are used for the friction factor and the k check.
@@ -288,26 +288,26 @@ Public Class LiqDrop
 
           If TextBoxReDbl < 2100 Then
             ' Laminar flow uses f = 64/Re. At Re = 1000 that gives 0.064.
-            ComboBoxfDbl = 64 / TextBoxReDbl
+            TextBoxfDbl = 64 / TextBoxReDbl
           Else
             ' This is the explicit Swamee–Jain form for the Darcy factor, using the natural log.
             ' For a smooth pipe at Re = 127300, Re^0.9 ≈ 39300, ln(5.74/39300) ≈ -8.83, so f =
             ' 1.325/77.99 ≈ 0.0170.
-            ComboBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
+            TextBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
           End If
 
-          TextBoxf.Text = Math.Round(ComboBoxfDbl, 4)
+          TextBoxf.Text = Math.Round(TextBoxfDbl, 4)
 
         End If
 
       Case LiqDropStrings.GetMetodoPout
 
-        ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
+        TextBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
         ' The outlet pressure is inlet pressure minus friction loss minus static head, the inverse
         ' of the inlet-pressure case.
-        TextBoxP2Dbl = TextBoxP1Dbl - ComboBoxDPfDbl - TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity
-        ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
-        TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
+        TextBoxP2Dbl = TextBoxP1Dbl - TextBoxDPfDbl - TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity
+        TextBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
+        TextBoxReDbl = TextBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 
         If TextBoxReDbl < 5000 And TextBoxkDbl > 0 Then
           MsgBox(LiqDropStrings.GetErrorTransicion, MsgBoxStyle.Exclamation, CommonStrings.GetMsgBoxError)
@@ -320,7 +320,7 @@ Public Class LiqDrop
         Else
           UnitConversionHelpers.ShowPressureValue(TextBoxP2, ComboBoxP2, TextBoxP2Dbl)
           UnitConversionHelpers.ShowScaledValue(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl))
-          UnitConversionHelpers.ShowScaledValue(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, ComboBoxvDbl)
+          UnitConversionHelpers.ShowScaledValue(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, TextBoxvDbl)
 
           If TextBoxReDbl < 2100 Then
             TextBoxRe.Text = Math.Round(TextBoxReDbl, 0) & " - " & LiqDropStrings.GetStringLaminar
@@ -331,12 +331,12 @@ Public Class LiqDrop
           End If
 
           If TextBoxReDbl < 2100 Then
-            ComboBoxfDbl = 64 / TextBoxReDbl
+            TextBoxfDbl = 64 / TextBoxReDbl
           Else
-            ComboBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
+            TextBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
           End If
 
-          TextBoxf.Text = Math.Round(ComboBoxfDbl, 4)
+          TextBoxf.Text = Math.Round(TextBoxfDbl, 4)
 
         End If
 
@@ -348,10 +348,10 @@ Public Class LiqDrop
         ' step past the balance, so it overshoots by up to one step.
         Do
           TextBoxQDbl += CDbl(GetSetting("Belvitia", "Iteracion", "CaudalLiq", CStr(0.0001)))
-          ComboBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
-        Loop Until ComboBoxDPfDbl > TextBoxP1Dbl - TextBoxP2Dbl - TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity 'Final.
-        ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
-        TextBoxReDbl = ComboBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
+          TextBoxDPfDbl = FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl)
+        Loop Until TextBoxDPfDbl > TextBoxP1Dbl - TextBoxP2Dbl - TextBoxHDbl * TextBoxRhoDbl * UnitConversionHelpers.Gravity 'Final.
+        TextBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
+        TextBoxReDbl = TextBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 
         If TextBoxReDbl < 5000 And TextBoxkDbl > 0 Then
           MsgBox(LiqDropStrings.GetErrorTransicion, MsgBoxStyle.Exclamation, CommonStrings.GetMsgBoxError)
@@ -363,8 +363,8 @@ Public Class LiqDrop
           Exit Sub
         Else
           UnitConversionHelpers.ShowScaledValue(TextBoxQ, ComboBoxQ, UnitConversionHelpers.CaudalArray, TextBoxQDbl)
-          UnitConversionHelpers.ShowScaledValue(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, ComboBoxDPfDbl)
-          UnitConversionHelpers.ShowScaledValue(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, ComboBoxvDbl)
+          UnitConversionHelpers.ShowScaledValue(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, TextBoxDPfDbl)
+          UnitConversionHelpers.ShowScaledValue(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, TextBoxvDbl)
 
           If TextBoxReDbl < 2100 Then
             TextBoxRe.Text = Math.Round(TextBoxReDbl, 0) & " - " & LiqDropStrings.GetStringLaminar
@@ -375,12 +375,12 @@ Public Class LiqDrop
           End If
 
           If TextBoxReDbl < 2100 Then
-            ComboBoxfDbl = 64 / TextBoxReDbl
+            TextBoxfDbl = 64 / TextBoxReDbl
           Else
-            ComboBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
+            TextBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
           End If
 
-          TextBoxf.Text = Math.Round(ComboBoxfDbl, 4)
+          TextBoxf.Text = Math.Round(TextBoxfDbl, 4)
 
         End If
 
@@ -394,21 +394,21 @@ Public Class LiqDrop
           ' Both limits given means both must hold. With only the pressure-drop limit, the loop
           ' stops on pressure. With only the velocity limit, it stops on velocity. A limit counts
           ' only when its box has text and its value is positive.
-          If ComboBoxDPfDbl > 0 And TextBoxDPf.Text <> "" And ComboBoxvDbl > 0 And TextBoxv.Text <> "" Then
-            If ComboBoxDPfDbl > FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl) And _
-              4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2) < ComboBoxvDbl Then Exit Do
-          ElseIf ComboBoxDPfDbl > 0 And TextBoxDPf.Text <> "" Then
-            If ComboBoxDPfDbl > FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl) Then Exit Do
-          ElseIf ComboBoxvDbl > 0 And TextBoxv.Text <> "" Then
-            If 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2) < ComboBoxvDbl Then Exit Do
+          If TextBoxDPfDbl > 0 And TextBoxDPf.Text <> "" And TextBoxvDbl > 0 And TextBoxv.Text <> "" Then
+            If TextBoxDPfDbl > FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl) And _
+              4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2) < TextBoxvDbl Then Exit Do
+          ElseIf TextBoxDPfDbl > 0 And TextBoxDPf.Text <> "" Then
+            If TextBoxDPfDbl > FlowCalculations.CalculatePressureDrop(TextBoxQDbl, TextBoxDDbl, TextBoxRhoDbl, TextBoxMuDbl, TextBoxLDbl, TextBoxEpsilonDbl, TextBoxkDbl) Then Exit Do
+          ElseIf TextBoxvDbl > 0 And TextBoxv.Text <> "" Then
+            If 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2) < TextBoxvDbl Then Exit Do
           End If
         Loop
 
         ' This computes the velocity from the found diameter only when no velocity limit was
         ' entered, so an entered limit is kept. The Reynolds number below is taken at the found
         ' diameter.
-        If ComboBoxvDbl = 0 Then
-          ComboBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
+        If TextBoxvDbl = 0 Then
+          TextBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
         End If
         TextBoxReDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2) * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
         UnitConversionHelpers.ShowScaledValue(TextBoxD, ComboBoxD, UnitConversionHelpers.DiametroArray, TextBoxDDbl)
@@ -422,21 +422,21 @@ Public Class LiqDrop
         End If
 
         If TextBoxReDbl < 2100 Then
-          ComboBoxfDbl = 64 / TextBoxReDbl
+          TextBoxfDbl = 64 / TextBoxReDbl
         Else
-          ComboBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
+          TextBoxfDbl = 1.325 / Math.Log(TextBoxEpsilonDbl / (TextBoxDDbl * 3.7) + (5.74 / (TextBoxReDbl ^ 0.9))) ^ 2
         End If
 
-        TextBoxf.Text = Math.Round(ComboBoxfDbl, 4)
+        TextBoxf.Text = Math.Round(TextBoxfDbl, 4)
 
         ' An empty box must not leave a value behind. The velocity worked out at the found
         ' diameter would otherwise be taken as a velocity limit on the next run.
         If TextBoxDPf.Text = "" Then
-          ComboBoxDPfDbl = 0
+          TextBoxDPfDbl = 0
         End If
 
         If TextBoxv.Text = "" Then
-          ComboBoxvDbl = 0
+          TextBoxvDbl = 0
         End If
 
     End Select
@@ -648,19 +648,19 @@ Public Class LiqDrop
 #Region "'TextBoxes' - O entrada aleatoria de datos"
 
   Private Sub TextBoxDPf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxDPf.TextChanged
-    UnitConversionHelpers.ReadFactorInput(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, ComboBoxDPfDbl)
+    UnitConversionHelpers.ReadFactorInput(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, TextBoxDPfDbl)
   End Sub
 
   Private Sub ComboBoxDPf_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxDPf.SelectedIndexChanged
-    UnitConversionHelpers.WriteScaledOutput(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, ComboBoxDPfDbl)
+    UnitConversionHelpers.WriteScaledOutput(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, TextBoxDPfDbl)
   End Sub
 
   Private Sub TextBoxv_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxv.TextChanged
-    UnitConversionHelpers.ReadFactorInput(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, ComboBoxvDbl)
+    UnitConversionHelpers.ReadFactorInput(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, TextBoxvDbl)
   End Sub
 
   Private Sub ComboBoxv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxv.SelectedIndexChanged
-    UnitConversionHelpers.WriteScaledOutput(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, ComboBoxvDbl)
+    UnitConversionHelpers.WriteScaledOutput(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, TextBoxvDbl)
   End Sub
 
 #End Region
@@ -680,8 +680,8 @@ Public Class LiqDrop
       ' that length. Column 1 is scaled by 98065 before use, and column 2 is taken as the velocity
       ' as it stands.
       UnitConversionHelpers.ShowScaledOrZero(TextBoxL, ComboBoxL, UnitConversionHelpers.LongitudArray, 100, TextBoxLDbl)
-      UnitConversionHelpers.ShowScaledOrZero(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, CDbl(My.Forms.LiqDrop_DeltaP.ListView1.SelectedItems(0).SubItems(1).Text) * 98065, ComboBoxDPfDbl)
-      UnitConversionHelpers.ShowScaledOrZero(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, CDbl(My.Forms.LiqDrop_DeltaP.ListView1.SelectedItems(0).SubItems(2).Text), ComboBoxvDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxDPf, ComboBoxDPf, UnitConversionHelpers.PresionDifArray, CDbl(My.Forms.LiqDrop_DeltaP.ListView1.SelectedItems(0).SubItems(1).Text) * 98065, TextBoxDPfDbl)
+      UnitConversionHelpers.ShowScaledOrZero(TextBoxv, ComboBoxv, UnitConversionHelpers.VelocidadArray, CDbl(My.Forms.LiqDrop_DeltaP.ListView1.SelectedItems(0).SubItems(2).Text), TextBoxvDbl)
     End If
 
   End Sub
