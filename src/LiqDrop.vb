@@ -17,7 +17,7 @@ Public Class LiqDrop
   Private TextBoxP2Dbl As Double         'Presion P2
   Private TextBoxHDbl As Double          'Diferencia Niveles
   Private TextBoxEpsilonDbl As Double    'Rugosidad
-  Private TextBoxkDbl As Double          'Factor de Correccion
+  Private TextBoxkDbl As Double          'ΣK de accesorios
 
 #End Region
 
@@ -259,7 +259,7 @@ Public Class LiqDrop
         TextBoxvDbl = 4 * TextBoxQDbl / (Math.PI * TextBoxDDbl ^ 2)
         TextBoxReDbl = TextBoxvDbl * TextBoxRhoDbl * TextBoxDDbl / TextBoxMuDbl
 
-        ' A correction factor k is accepted only from Reynolds 5000 up. Below that, every result
+        ' Fittings (k = ΣK) are accepted only from Reynolds 5000 up. Below that, every result
         ' box is cleared. The drop and P1 fields were already overwritten above.
         If TextBoxReDbl < 5000 And TextBoxkDbl > 0 Then
           MsgBox(LiqDropStrings.GetErrorTransicion, MsgBoxStyle.Exclamation, CommonStrings.GetMsgBoxError)
@@ -554,7 +554,7 @@ Public Class LiqDrop
 
   Private Sub TextBoxk_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxk.TextChanged
 
-    ' Empty or non-numeric text gives k = 0, which means no correction. Clearing the box in
+    ' Empty or non-numeric text gives k = 0, which means no fittings. Clearing the box in
     ' diameter mode therefore runs the search with k = 0.
     If Not IsNumeric(TextBoxk.Text) Then
       TextBoxkDbl = 0
