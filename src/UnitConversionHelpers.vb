@@ -1124,9 +1124,9 @@ Friend Module UnitConversionHelpers
     Public PipeSizes As Double(,) = New Double(14, 1) {}
 
     ''' <summary>
-    ''' Defines the long table of double values.
+    ''' Plate thicknesses, in inches.
     ''' </summary>
-    Public LongTable As Double() = New Double(46) {}
+    Public PlateThicknesses As Double() = New Double(46) {}
 
 #End Region
 
