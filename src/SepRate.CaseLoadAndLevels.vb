@@ -65,23 +65,23 @@ Partial Public Class SepRate
             'ME1H
             UnitConversionHelpers.ShowScaledOrZero(SepRate_ME1.TextBoxD, SepRate_ME1.ComboBoxD, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME1.Diameter)
             ' k is stored in m/s and shown in the unit of each internals dialog's k combo.
-            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME1.TextBoxk, SepRate_ME1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME1.Length)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME1.TextBoxk, SepRate_ME1.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME1.KFactor)
 
             'ME2H
             UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxH, SepRate_ME2.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME2.Height)
             UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxW, SepRate_ME2.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME2.Width)
-            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxk, SepRate_ME2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME2.Depth)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME2.TextBoxk, SepRate_ME2.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME2.KFactor)
 
 
             'ME3H
             UnitConversionHelpers.ShowScaledOrZero(SepRate_ME3.TextBoxH, SepRate_ME3.ComboBoxH, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME3.Height)
-            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME3.TextBoxk, SepRate_ME3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME3.Length)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME3.TextBoxk, SepRate_ME3.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME3.KFactor)
 
             'ME4H
             UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxL, SepRate_ME4.ComboBoxL, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Length)
             UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxW, SepRate_ME4.ComboBoxW, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Width)
             UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxX, SepRate_ME4.ComboBoxX, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Sagitta)
-            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxk, SepRate_ME4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.Depth)
+            UnitConversionHelpers.ShowScaledOrZero(SepRate_ME4.TextBoxk, SepRate_ME4.ComboBoxk, UnitConversionHelpers.VelocityUnits, ob_LeerArchivo.ReadDouble, SepRate_ME4.KFactor)
 
             'Copio los datos del criterio de Souders
             UnitConversionHelpers.ShowPlainOrZero(SepRate_ME5.TextBoxDd, ob_LeerArchivo.ReadDouble * 1000000)

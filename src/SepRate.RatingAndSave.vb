@@ -92,17 +92,17 @@ Partial Public Class SepRate
                     ' Rhog, because a negative base raised to ^ 0.5 gives NaN. Rhog = 0 gives
                     ' Infinity. Example: k = 0.1 m/s, Rhol = 800 and Rhog = 7.55 give about 1.02
                     ' m/s.
-                    SepRate_ME1.StoredValue = SepRate_ME1.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    SepRate_ME1.MaxGasVelocity = SepRate_ME1.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
                     ' 24 * 3600 turns a per-second flow into a per-day flow, and AlfaG turns
                     ' actual volume into standard volume. Example: 1.02 m/s over 0.5 m² with AlfaG
                     ' = 9.48 is about 420,000 standard m³/day.
-                    GasFlow = SepRate_ME1.StoredValue * SepRate_ME1.Area * 24 * 3600 * AlfaG
+                    GasFlow = SepRate_ME1.MaxGasVelocity * SepRate_ME1.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    SepRate_ME2.ScratchValue = SepRate_ME2.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = SepRate_ME2.ScratchValue * SepRate_ME2.Area * 24 * 3600 * AlfaG
+                    SepRate_ME2.MaxGasVelocity = SepRate_ME2.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME2.MaxGasVelocity * SepRate_ME2.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
@@ -126,14 +126,14 @@ Partial Public Class SepRate
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    SepRate_ME3.Reserve = SepRate_ME3.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = SepRate_ME3.Reserve * SepRate_ME3.Area * 24 * 3600 * AlfaG
+                    SepRate_ME3.MaxGasVelocity = SepRate_ME3.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME3.MaxGasVelocity * SepRate_ME3.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntHorizontal()
 
-                    SepRate_ME4.SpareValue = SepRate_ME4.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = SepRate_ME4.SpareValue * SepRate_ME4.Area * 24 * 3600 * AlfaG
+                    SepRate_ME4.MaxGasVelocity = SepRate_ME4.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME4.MaxGasVelocity * SepRate_ME4.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
@@ -430,16 +430,16 @@ Partial Public Class SepRate
                     binWriter.Write(InterfaceHighLevel)
                     binWriter.Write(ILLL)
                     binWriter.Write(SepRate_ME1.Diameter)
-                    binWriter.Write(SepRate_ME1.Length)
+                    binWriter.Write(SepRate_ME1.KFactor)
                     binWriter.Write(SepRate_ME2.Height)
                     binWriter.Write(SepRate_ME2.Width)
-                    binWriter.Write(SepRate_ME2.Depth)
+                    binWriter.Write(SepRate_ME2.KFactor)
                     binWriter.Write(SepRate_ME3.Height)
-                    binWriter.Write(SepRate_ME3.Length)
+                    binWriter.Write(SepRate_ME3.KFactor)
                     binWriter.Write(SepRate_ME4.Length)
                     binWriter.Write(SepRate_ME4.Width)
                     binWriter.Write(SepRate_ME4.Sagitta)
-                    binWriter.Write(SepRate_ME4.Depth)
+                    binWriter.Write(SepRate_ME4.KFactor)
                     binWriter.Write(SepRate_ME5.Dd)
                     binWriter.Write(SepRate_ME5.Vtcoeff)
                     ' BinaryWriter.Write(String) throws ArgumentNullException on Nothing, so every Rotulo_

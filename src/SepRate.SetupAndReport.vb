@@ -122,9 +122,9 @@ Partial Public Class SepRate
         ' The internals data come from the dialog that OpenMethodDialog opens for this choice.
         Select Case ComboBoxME.SelectedItem
             Case SepRateStrings.GetIntHorizontal()
-                ListIfInvalid(If(horizontal, SepRate_ME4.Depth, SepRate_ME1.Length) <= 0, SepRateStrings.GetErrorK())
+                ListIfInvalid(If(horizontal, SepRate_ME4.KFactor, SepRate_ME1.KFactor) <= 0, SepRateStrings.GetErrorK())
             Case SepRateStrings.GetIntVertical()
-                ListIfInvalid(If(horizontal, SepRate_ME3.Length, SepRate_ME2.Depth) <= 0, SepRateStrings.GetErrorK())
+                ListIfInvalid(If(horizontal, SepRate_ME3.KFactor, SepRate_ME2.KFactor) <= 0, SepRateStrings.GetErrorK())
             Case SepRateStrings.GetIntNinguno()
                 ListIfInvalid(SepRate_ME5.Dd <= 0, SepRateStrings.GetErrorDb())
         End Select

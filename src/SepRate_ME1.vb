@@ -2,25 +2,25 @@ Public Class SepRate_ME1
 
 
     Public Diameter As Double
-    Public Length As Double
+    Public KFactor As Double
     Public Area As Double
-    Public StoredValue As Double
+    Public MaxGasVelocity As Double
     Private Sub Labelk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Labelk.Click
 
         SepRate_MEH.ShowDialog()
 
-        ' Only a single selected material is used; closing the browser with no selection leaves
-        ' the roughness unchanged.
+        ' Only a single selected row is used; closing the list with no selection leaves
+        ' the K factor unchanged.
         If SepRate_MEH.ListView.SelectedItems.Count = 1 Then
-            ' The material list gives roughness in feet, so 0.3048 converts it to metres, e.g.
-            ' 0.00015 ft becomes 0.00004572 m.
+            ' The list gives K in ft/s, so 0.3048 converts it to m/s, e.g.
+            ' 0.35 ft/s becomes 0.10668 m/s.
             Call ControlHelper.ShowScaledOrZero(TextBoxk, ComboBoxk, VelocityUnits, _
-                                                       SepRate_MEH.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
+                                                       SepRate_MEH.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, KFactor)
         End If
     End Sub
 
     Private Sub TextBoxk_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
-        Call ControlHelper.SyncFactorField(TextBoxk, ComboBoxk, sender, VelocityUnits, Length)
+        Call ControlHelper.SyncFactorField(TextBoxk, ComboBoxk, sender, VelocityUnits, KFactor)
     End Sub
 
     Private Sub TextBoxD_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxD.TextChanged

@@ -9,10 +9,10 @@ Public Class SepRate_ME2
     ''' </summary>
     Public Shadows Height As Double
     Public Shadows Width As Double
-    Public Depth As Double
+    Public KFactor As Double
     Public Area As Double
 
-    Public ScratchValue As Double
+    Public MaxGasVelocity As Double
 
     Private Sub TextBoxH_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxH.TextChanged
         '* Read the height entry in the selected unit and keep it in base units.
@@ -28,7 +28,7 @@ Public Class SepRate_ME2
         '** If the first 2 conditions are false (in other words, User inserted non-0 values to the text boxes,
         '** calculate Area and send it to respective text boxes.
 
-        Area = (Height * Width)   ' if weldament profile is a triangle, Area = Height * Width / 2
+        Area = (Height * Width)
 
         '* Show the area in the selected area unit.
         Call UnitConversionHelpers.ShowScaledValue(TextBoxA, ComboBoxA, UnitConversionHelpers.AreaUnits, Area)
@@ -52,7 +52,7 @@ Public Class SepRate_ME2
         '** If the first 2 conditions are false (in other words, User inserted non-0 values to the text boxes,
         '** calculate Area and send it to respective text boxes.
 
-        Area = (Height * Width)   ' if weldament profile is a tri angle, Area = Height * Width / 2
+        Area = (Height * Width)
 
         '* Show the area in the selected area unit.
         Call UnitConversionHelpers.ShowScaledValue(TextBoxA, ComboBoxA, UnitConversionHelpers.AreaUnits, Area)
@@ -76,7 +76,7 @@ Public Class SepRate_ME2
     ''' </summary>
     Private Sub TextBoxk_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
         '* Keeps the entry and its unit selection in step, depending on which control raised the change.
-        Call UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, CType(sender, Control), UnitConversionHelpers.VelocityUnits, Depth)
+        Call UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, CType(sender, Control), UnitConversionHelpers.VelocityUnits, KFactor)
     End Sub
 
     Private Sub ComboBoxA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxA.SelectedIndexChanged
@@ -93,7 +93,7 @@ Public Class SepRate_ME2
         If (My.Forms.SepRate_MEV.ListView.SelectedItems.Count = 1) Then
             ' Needs exactly one selected row with a numeric second column, or CDbl throws; the
             ' value is scaled by 0.3048 before it is stored.
-            Call UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(My.Forms.SepRate_MEV.ListView.SelectedItems(0).SubItems(1).Text) * 0.3048, Depth)
+            Call UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(My.Forms.SepRate_MEV.ListView.SelectedItems(0).SubItems(1).Text) * 0.3048, KFactor)
         End If
 
     End Sub

@@ -1,11 +1,11 @@
 Public Class SepRate_ME3
     ''' <summary>
-    ''' Shadows Form.Height, so here Height is the fill height, not the window height.
+    ''' Shadows Form.Height, so here Height is the height of the vane segment, not the window height.
     ''' </summary>
     Public Shadows Height As Double
-    Public Length As Double
+    Public KFactor As Double
     Public Area As Double
-    Public Reserve As Double
+    Public MaxGasVelocity As Double
 
     Private Sub TextBoxH_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxH.TextChanged
         ReadFactorInput(TextBoxH, ComboBoxH, DiameterUnits, Height)
@@ -24,7 +24,7 @@ Public Class SepRate_ME3
     End Sub
 
     Private Sub TextBoxk_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
-        SyncFactorField(TextBoxk, ComboBoxk, sender, VelocityUnits, Length)
+        SyncFactorField(TextBoxk, ComboBoxk, sender, VelocityUnits, KFactor)
     End Sub
 
     Private Sub ComboBoxA_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxA.SelectedIndexChanged
@@ -35,7 +35,7 @@ Public Class SepRate_ME3
         SepRate_MEV.ShowDialog()
         ' Only a single selected row updates k; closing the list without one leaves it unchanged.
         If SepRate_MEV.ListView.SelectedItems.Count = 1 Then
-            ShowScaledOrZero(TextBoxk, ComboBoxk, VelocityUnits, SepRate_MEV.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, Length)
+            ShowScaledOrZero(TextBoxk, ComboBoxk, VelocityUnits, SepRate_MEV.ListView.SelectedItems.Item(0).SubItems.Item(1).Text * 0.3048, KFactor)
         End If
     End Sub
 

@@ -8,16 +8,16 @@ Public Class SepRate_ME4
     Public Shadows Width As Double
     Public Length As Double
     Public Chord As Double
-    Public Depth As Double
+    Public KFactor As Double
     Public Area As Double
     Public Phi As Double
-    Public SpareValue As Double
+    Public MaxGasVelocity As Double
 
     ''' <summary>
     ''' One handler serves both the text box and its unit list.
     ''' </summary>
     Private Sub TextBoxk_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxk.TextChanged, ComboBoxk.SelectedIndexChanged
-        UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, sender, UnitConversionHelpers.VelocityUnits, Depth)
+        UnitConversionHelpers.SyncFactorField(TextBoxk, ComboBoxk, sender, UnitConversionHelpers.VelocityUnits, KFactor)
     End Sub
 
     Private Sub TextBoxX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxX.TextChanged
@@ -85,8 +85,8 @@ Public Class SepRate_ME4
         SepRate_MEH.ShowDialog()
 
         If SepRate_MEH.ListView.SelectedItems.Count = 1 Then
-            ' Subitem 1 holds feet, and 0.3048 converts it to metres; 10 ft gives 3.048.
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(SepRate_MEH.ListView.SelectedItems.Item(0).SubItems(1).Text) * 0.3048, Depth)
+            ' Subitem 1 holds K in ft/s, and 0.3048 converts it to m/s.
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxk, ComboBoxk, UnitConversionHelpers.VelocityUnits, CDbl(SepRate_MEH.ListView.SelectedItems.Item(0).SubItems(1).Text) * 0.3048, KFactor)
         End If
 
     End Sub

@@ -142,7 +142,7 @@ Public Class SepRateTests
                                                 End Sub)
                    Ui.Click(f.LabelME)
                    Assert.Equal(10, rows)
-                   Assert.Equal(0.10668, Forms.SepRate_ME1.Length, 6)
+                   Assert.Equal(0.10668, Forms.SepRate_ME1.KFactor, 6)
 
                    ' Horizontal vessel, vertical vanes → ME3 → vane list; row 2 K 0.65 ft/s = 0.19812 m/s.
                    f.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F()
@@ -158,7 +158,7 @@ Public Class SepRateTests
                                                 End Sub)
                    Ui.Click(f.LabelME)
                    Assert.Equal(4, rows)
-                   Assert.Equal(0.19812, Forms.SepRate_ME3.Length, 6)
+                   Assert.Equal(0.19812, Forms.SepRate_ME3.KFactor, 6)
 
                    ' Horizontal vessel, horizontal pad (ME4), D 60 in = 1.524 m: X = D/4 = 0.381 m,
                    ' chord = 1.524·sin(acos(0.381/0.762)) = 1.3198 m, W = L = chord/2 = 0.6599 m,
