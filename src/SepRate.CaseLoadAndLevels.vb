@@ -38,9 +38,9 @@ Partial Public Class SepRate
             ' resulting index must be within the combo's item count, or setting SelectedIndex throws.
             Me.ComboTipoSep.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
             UnitConversionHelpers.ShowScaledOrZero(TextBoxDi, ComboBoxDi, UnitConversionHelpers.DiameterUnits, ob_LeerArchivo.ReadDouble, VesselDiameter)
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, Height)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, VesselHeight)
 
-            UnitConversionHelpers.ShowScaledOrZero(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, HeavyHeight)
+            UnitConversionHelpers.ShowScaledOrZero(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, EffectiveLength)
 
             ComboBoxME.SelectedIndex = CInt(ob_LeerArchivo.ReadDouble)
 
@@ -106,7 +106,7 @@ Partial Public Class SepRate
 
 
     Private Sub ParseH(sender As Object, e As EventArgs) Handles TextBoxH.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, Height)
+        UnitConversionHelpers.ReadFactorInput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, VesselHeight)
     End Sub
 
     Private Sub ParseHLL(sender As Object, e As EventArgs) Handles TextBoxHLL.TextChanged
@@ -225,8 +225,8 @@ Partial Public Class SepRate
             Dim AreaLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - LowLiquidLevel) / ri)) -
                                         ((ri - LowLiquidLevel) * Math.Sqrt((2 * ri * LowLiquidLevel) - Math.Pow(LowLiquidLevel, 2)))
 
-            longitud_mojada = HeavyHeight * (AreaHLL - AreaNLL)
-            Volumen_min = HeavyHeight * (AreaNLL - AreaLLL)
+            longitud_mojada = EffectiveLength * (AreaHLL - AreaNLL)
+            Volumen_min = EffectiveLength * (AreaNLL - AreaLLL)
             TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
             TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
 
@@ -240,8 +240,8 @@ Partial Public Class SepRate
             Dim AreaLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - LowLiquidLevel) / ri)) -
                                         ((ri - LowLiquidLevel) * Math.Sqrt((2 * ri * LowLiquidLevel) - Math.Pow(LowLiquidLevel, 2)))
 
-            longitud_mojada = HeavyHeight * (AreaHLL - AreaNLL)
-            Volumen_min = HeavyHeight * (AreaNLL - AreaLLL)
+            longitud_mojada = EffectiveLength * (AreaHLL - AreaNLL)
+            Volumen_min = EffectiveLength * (AreaNLL - AreaLLL)
             TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
             TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
 
@@ -254,8 +254,8 @@ Partial Public Class SepRate
             Dim AreaiLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - ILLL) / ri)) -
                                       ((ri - ILLL) * Math.Sqrt((2 * ri * ILLL) - Math.Pow(ILLL, 2)))
 
-            Dim longitud_mojadaH As Double = HeavyHeight * (AreaiHHL - AreaiNLL)
-            Dim Volumen_minH As Double = HeavyHeight * (AreaiNLL - AreaiLLL)
+            Dim longitud_mojadaH As Double = EffectiveLength * (AreaiHHL - AreaiNLL)
+            Dim Volumen_minH As Double = EffectiveLength * (AreaiNLL - AreaiLLL)
             TextBoxSurgeH.Text = Math.Round(longitud_mojadaH / HeavyLiquidFlow / 60, 1)  'min 
             TextBoxHoldupH.Text = Math.Round(Volumen_minH / HeavyLiquidFlow / 60, 1)    'min 
 

@@ -57,7 +57,7 @@ Partial Public Class SepRate
             ' AreaGas is set only in the two horizontal branches, and the horizontal GetIntNinguno
             ' gas case below depends on it.
             AreaGas = Math.PI / 4 * VesselDiameter ^ 2 - Area
-            LightLiquidVolume = Area * Height
+            LightLiquidVolume = Area * VesselHeight
             LightLiquidFlow = LightLiquidVolume / Taul
             TextBoxQl.Text = System.Math.Round(LightLiquidFlow / UnitConversionHelpers.LiquidFlowUnits(ComboBoxQl.SelectedIndex).Factor, 2)
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
@@ -68,10 +68,10 @@ Partial Public Class SepRate
             ' This equals the full circle minus the segment up to NLL, which is the gas space
             ' above NLL.
             AreaGas = Math.PI / 4 * VesselDiameter ^ 2 - Area - AreaH
-            ' Both liquid volumes in this branch use HeavyHeight as the length, while the
-            ' two-phase horizontal branch uses Height.
-            LightLiquidVolume = Area * HeavyHeight
-            HeavyLiquidVolume = AreaH * HeavyHeight
+            ' Both liquid volumes in this branch use EffectiveLength as the length, while the
+            ' two-phase horizontal branch uses VesselHeight.
+            LightLiquidVolume = Area * EffectiveLength
+            HeavyLiquidVolume = AreaH * EffectiveLength
             LightLiquidFlow = LightLiquidVolume / Taul
             TextBoxQl.Text = System.Math.Round(LightLiquidFlow / UnitConversionHelpers.LiquidFlowUnits(ComboBoxQl.SelectedIndex).Factor, 2)
             HeavyLiquidFlow = HeavyLiquidVolume / HeavyResidenceTime
@@ -144,11 +144,11 @@ Partial Public Class SepRate
                     ListViewMsgs.Items.Add(SepRateStrings.GetStringVt() & System.Math.Round(TerminalVelocity, 2) & " m/s.", 0)
                     ' Settling limit for a horizontal vessel. A droplet falling at
                     ' TerminalVelocity has to cross the gas height (VesselDiameter -
-                    ' NormalLiquidLevel) while the gas travels the length HeavyHeight. The allowed
+                    ' NormalLiquidLevel) while the gas travels the length EffectiveLength. The allowed
                     ' gas velocity is therefore Vt·L/h, and it is multiplied by AreaGas. Example:
                     ' Vt = 0.2 m/s, L = 3 m and h = 0.5 m give 1.2 m/s. A NormalLiquidLevel equal
                     ' to VesselDiameter divides by zero.
-                    GasFlow = TerminalVelocity * HeavyHeight * AreaGas / (VesselDiameter - NormalLiquidLevel) * 24 * 3600 * AlfaG
+                    GasFlow = TerminalVelocity * EffectiveLength * AreaGas / (VesselDiameter - NormalLiquidLevel) * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
             End Select
@@ -188,7 +188,7 @@ Partial Public Class SepRate
     End Sub
 
     Private Sub HeightChanged(sender As Object, e As EventArgs) Handles ComboBoxH.SelectedIndexChanged
-        Call UnitConversionHelpers.WriteScaledOutput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, Height)
+        Call UnitConversionHelpers.WriteScaledOutput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, VesselHeight)
     End Sub
 
     Private Sub LightTauChanged(sender As Object, e As EventArgs) Handles TextBoxTauL.TextChanged
@@ -380,12 +380,12 @@ Partial Public Class SepRate
     End Sub
 
     Private Sub HeavyHeightChanged(sender As Object, e As EventArgs) Handles TextBoxHe.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, HeavyHeight)
+        UnitConversionHelpers.ReadFactorInput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, EffectiveLength)
 
     End Sub
 
     Private Sub RefreshHeavyHeight(sender As Object, e As EventArgs) Handles ComboBoxHe.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, HeavyHeight)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, EffectiveLength)
     End Sub
 
     Private Sub SaveFile(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
@@ -414,8 +414,8 @@ Partial Public Class SepRate
                     ' Selection indices are stored as Double, and -1 is written when nothing is selected.
                     binWriter.Write(CDbl(ComboTipoSep.SelectedIndex))
                     binWriter.Write(VesselDiameter)
-                    binWriter.Write(Height)
-                    binWriter.Write(HeavyHeight)
+                    binWriter.Write(VesselHeight)
+                    binWriter.Write(EffectiveLength)
                     binWriter.Write(CDbl(ComboBoxME.SelectedIndex))
                     binWriter.Write(Pressure)
                     binWriter.Write(Temperature)

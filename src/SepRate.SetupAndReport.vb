@@ -131,13 +131,13 @@ Partial Public Class SepRate
         If flag = False Then Exit Sub
 
         ListIfInvalid(VesselDiameter <= 0, ErrorStrings.GetSymbolD())
-        ListIfInvalid(Height <= 0, ErrorStrings.GetSymbolH())
+        ListIfInvalid(VesselHeight <= 0, ErrorStrings.GetSymbolH())
         ListIfInvalid(NormalLiquidLevel <= 0, SepRateStrings.GetErrorNll())
         If horizontal Then
-            ListIfInvalid(HeavyHeight <= 0, SepRateStrings.GetErrorHe())
+            ListIfInvalid(EffectiveLength <= 0, SepRateStrings.GetErrorHe())
             ListIfInvalid(NormalLiquidLevel >= VesselDiameter, SepRateStrings.GetErrorNllMajD())
         Else
-            ListIfInvalid(NormalLiquidLevel >= Height, SepRateStrings.GetErrorNllMajH())
+            ListIfInvalid(NormalLiquidLevel >= VesselHeight, SepRateStrings.GetErrorNllMajH())
         End If
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
             ListIfInvalid(HeavyLiquidDensity <= 0, SepRateStrings.GetErrorRhoH())

@@ -230,8 +230,8 @@ Partial Public Class SepRate
     Public LightOutletDiameter As Double
     Public HeavyOutletDiameter As Double
     Public VesselDiameter As Double
-    Public Height As Double
-    Public HeavyHeight As Double
+    Public VesselHeight As Double
+    Public EffectiveLength As Double
     Public NormalLiquidLevel As Double
     Public INLL As Double
 

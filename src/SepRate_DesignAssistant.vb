@@ -55,19 +55,19 @@ Public Class SepRate_DesignAssistant
                         'Actualizar Di
                         ControlHelper.ShowScaledOrZero(SepRate.TextBoxDi, SepRate.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, SepRate.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, SepRate.Height)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, SepRate.VesselHeight)
                         'Actualizar NLL
-                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, SepRate.Height * 0.3, SepRate.NormalLiquidLevel)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, SepRate.VesselHeight * 0.3, SepRate.NormalLiquidLevel)
                         'Actualizar INLL
                         If SepRate.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then _
-                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxINLL, SepRate.ComboBoxINLL, ControlHelper.LengthUnits, SepRate.Height * 0.15, SepRate.INLL)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxINLL, SepRate.ComboBoxINLL, ControlHelper.LengthUnits, SepRate.VesselHeight * 0.15, SepRate.INLL)
                     Else
                         'Actualizar Di
                         ControlHelper.ShowScaledOrZero(SepRate.TextBoxDi, SepRate.ComboBoxDi, ControlHelper.DiameterUnits, ControlHelper.VesselDiameters(i) * 0.0254, SepRate.VesselDiameter)
                         'Actualziar H
-                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, SepRate.Height)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048, SepRate.VesselHeight)
                         'Actualizar He
-                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048 - 0.3048, SepRate.HeavyHeight)
+                        ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ControlHelper.VesselLengths(j) * 0.3048 - 0.3048, SepRate.EffectiveLength)
                         'Actualizar NLL
                         ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, SepRate.VesselDiameter * 0.5, SepRate.NormalLiquidLevel)
                         'Actualizar INLL
@@ -153,7 +153,7 @@ Public Class SepRate_DesignAssistant
         'Actualizar Di
         ControlHelper.ShowScaledOrZero(SepRate.TextBoxDi, SepRate.ComboBoxDi, ControlHelper.DiameterUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, SepRate.VesselDiameter)
         'Actualziar H
-        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, SepRate.Height)
+        ControlHelper.ShowScaledOrZero(SepRate.TextBoxH, SepRate.ComboBoxH, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048, SepRate.VesselHeight)
         Select Case SepRate.ComboTipoSep.SelectedItem
             Case SepRateStrings.GetTipoVert2F()
                 'Actualizar NLL
@@ -165,12 +165,12 @@ Public Class SepRate_DesignAssistant
                 ControlHelper.ShowScaledOrZero(SepRate.TextBoxINLL, SepRate.ComboBoxINLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 * 0.15, SepRate.INLL)
             Case SepRateStrings.GetTipoHor2F()
                 'Actualizar He (as in the loop: L less 1 ft)
-                ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, SepRate.HeavyHeight)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, SepRate.EffectiveLength)
                 'Actualizar NLL
                 ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, SepRate.NormalLiquidLevel)
             Case SepRateStrings.GetTipoHor3F()
                 'Actualizar He (as in the loop: L less 1 ft)
-                ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, SepRate.HeavyHeight)
+                ControlHelper.ShowScaledOrZero(SepRate.TextBoxHe, SepRate.ComboBoxHe, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(1).Text * 0.3048 - 0.3048, SepRate.EffectiveLength)
                 'Actualizar NLL
                 ControlHelper.ShowScaledOrZero(SepRate.TextBoxNLL, SepRate.ComboBoxNLL, ControlHelper.LengthUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254 * 0.5, SepRate.NormalLiquidLevel)
                 'Actualizar INLL

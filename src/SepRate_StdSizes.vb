@@ -59,7 +59,7 @@ Public Class SepRate_StdSizes
                            My.Forms.SepRate.ComboBoxH,
                            UnitConversionHelpers.LengthUnits,
                            ListBoxH.SelectedItem * 0.3048,
-                           My.Forms.SepRate.Height)
+                           My.Forms.SepRate.VesselHeight)
 
       ' The levels below are taken from the main form's H and Di, so they must stay after the two
       ' calls above that are given those fields.
@@ -70,7 +70,7 @@ Public Class SepRate_StdSizes
         Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxNLL,
                              My.Forms.SepRate.ComboBoxNLL,
                              UnitConversionHelpers.LengthUnits,
-                             My.Forms.SepRate.Height * 0.3,
+                             My.Forms.SepRate.VesselHeight * 0.3,
                              My.Forms.SepRate.NormalLiquidLevel)
 
         ' The interface level is written only for the three-phase types. (The heavy-phase panel
@@ -79,7 +79,7 @@ Public Class SepRate_StdSizes
           Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxINLL,
                                My.Forms.SepRate.ComboBoxINLL,
                                UnitConversionHelpers.LengthUnits,
-                               My.Forms.SepRate.Height * 0.15,
+                               My.Forms.SepRate.VesselHeight * 0.15,
                                My.Forms.SepRate.INLL)
         End If
       Else
@@ -88,8 +88,8 @@ Public Class SepRate_StdSizes
         Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxHe,
                              My.Forms.SepRate.ComboBoxHe,
                              UnitConversionHelpers.LengthUnits,
-                             My.Forms.SepRate.Height - ((My.Forms.SepRate.VesselDiameter / 2)),
-                             My.Forms.SepRate.HeavyHeight)
+                             My.Forms.SepRate.VesselHeight - ((My.Forms.SepRate.VesselDiameter / 2)),
+                             My.Forms.SepRate.EffectiveLength)
 
         Call UnitConversionHelpers.ShowScaledOrZero(My.Forms.SepRate.TextBoxNLL,
                              My.Forms.SepRate.ComboBoxNLL,

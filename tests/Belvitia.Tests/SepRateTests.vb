@@ -220,7 +220,7 @@ Public Class SepRateTests
                                                             End Sub)
                    f.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoDiseno()
                    Assert.Equal({"36", "3.05", "2.74", "0.46"}, {f.TextBoxDi.Text, f.TextBoxH.Text, f.TextBoxHe.Text, f.TextBoxNLL.Text})
-                   Assert.Equal(2.7432, f.HeavyHeight, 6)
+                   Assert.Equal(2.7432, f.EffectiveLength, 6)
                    f.Close()
                End Sub)
     End Sub
