@@ -1,8 +1,8 @@
 Public Class SepRate_HYSYS
 
     Dim Hysys As Object
-    Dim Flowsheet As Object
-    Dim OneSep As Object
+    Dim SelectedCase As Object
+    Dim SelectedFlowsheet As Object
     Dim Stream As Object
     Dim fluid As Object
 
@@ -48,8 +48,8 @@ Public Class SepRate_HYSYS
     ''' </summary>
     Private Sub SepRate_HYSYS_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         Hysys = Nothing
-        Flowsheet = Nothing
-        OneSep = Nothing
+        SelectedCase = Nothing
+        SelectedFlowsheet = Nothing
         Stream = Nothing
         fluid = Nothing
     End Sub
@@ -60,16 +60,16 @@ Public Class SepRate_HYSYS
             ' Cases are matched by title, so with equal titles the last match wins.
             For Each g In Hysys.SimulationCases
                 If g.Title.Value = ListBoxCases.Text Then
-                    Flowsheet = g
-                    Flowsheet.Activate()
+                    SelectedCase = g
+                    SelectedCase.Activate()
                 End If
 
             Next
 
-            ListBoxSheets.Items.Add(Flowsheet.Flowsheet.name)
+            ListBoxSheets.Items.Add(SelectedCase.Flowsheet.name)
 
-            If Flowsheet.Flowsheet.Flowsheets.Count > 0 Then
-                For Each j In Flowsheet.Flowsheet.Flowsheets
+            If SelectedCase.Flowsheet.Flowsheets.Count > 0 Then
+                For Each j In SelectedCase.Flowsheet.Flowsheets
                     ListBoxSheets.Items.Add(j.name)
                 Next
             End If
@@ -85,17 +85,17 @@ Public Class SepRate_HYSYS
             Dim j
 
             ' The main flowsheet is listed by its own name, and sub-flowsheets follow it.
-            If ListBoxSheets.Text = Flowsheet.Flowsheet.name Then
-                OneSep = Flowsheet.Flowsheet
+            If ListBoxSheets.Text = SelectedCase.Flowsheet.name Then
+                SelectedFlowsheet = SelectedCase.Flowsheet
             Else
-                For Each j In Flowsheet.Flowsheet.Flowsheets
+                For Each j In SelectedCase.Flowsheet.Flowsheets
                     If j.name = ListBoxSheets.Text Then
-                        OneSep = j
+                        SelectedFlowsheet = j
                     End If
                 Next
             End If
 
-            For Each jj In OneSep.MaterialStreams
+            For Each jj In SelectedFlowsheet.MaterialStreams
                 ListBoxStreams.Items.Add(jj.Name)
             Next
             GroupBox3.Enabled = False
@@ -115,7 +115,7 @@ Public Class SepRate_HYSYS
 
         ' Streams are matched by name. If none matches, the form still closes and the input form
         ' is left unchanged.
-        For Each i In OneSep.Streams
+        For Each i In SelectedFlowsheet.Streams
             If i.name = ListBoxStreams.SelectedItem Then
                 Stream = i
 
@@ -164,8 +164,8 @@ Public Class SepRate_HYSYS
         Next
 
         Hysys = Nothing
-        Flowsheet = Nothing
-        OneSep = Nothing
+        SelectedCase = Nothing
+        SelectedFlowsheet = Nothing
         Stream = Nothing
         fluid = Nothing
 
@@ -176,8 +176,8 @@ Problem:
         MsgBox(SepRateHysysStrings.GetErrorCorriente(), MsgBoxStyle.Critical, CommonStrings.GetMsgBoxError())
 
         Hysys = Nothing
-        Flowsheet = Nothing
-        OneSep = Nothing
+        SelectedCase = Nothing
+        SelectedFlowsheet = Nothing
         Stream = Nothing
         fluid = Nothing
 
