@@ -50,10 +50,10 @@ Partial Public Class SepRate
 
             UnitConversionHelpers.ShowScaledOrZero(TextBoxNLL, ComboBoxNLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, NormalLiquidLevel)
             ' The stored value is 60 times what the box shows, so 300 read shows 5.
-            UnitConversionHelpers.ShowPlainOrZero(TextBoxTauL, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxTauL, ob_LeerArchivo.ReadDouble / 60)
 
             UnitConversionHelpers.ShowScaledOrZero(TextBoxINLL, ComboBoxINLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, INLL)
-            UnitConversionHelpers.ShowPlainOrZero(TextBoxTauH, ob_LeerArchivo.ReadDouble / 60) 'se divide porque internamente en sep rate se guarda en minutos
+            UnitConversionHelpers.ShowPlainOrZero(TextBoxTauH, ob_LeerArchivo.ReadDouble / 60)
 
 
             UnitConversionHelpers.ShowScaledOrZero(TextBoxHLL, ComboBoxHLL, UnitConversionHelpers.LengthUnits, ob_LeerArchivo.ReadDouble, HighLiquidLevel)
@@ -181,7 +181,7 @@ Partial Public Class SepRate
             End If
         End If
 
-        Dim longitud_mojada, Volumen_min As Double
+        Dim surgeVolume, holdupVolume As Double
 
 
         ' This radius is used by the horizontal segment-area formulas below.
@@ -192,24 +192,24 @@ Partial Public Class SepRate
         ' leaves every result box unchanged. The two-phase branches write only the light-phase
         ' boxes, so TextBoxSurgeH and TextBoxHoldupH keep whatever they last showed.
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert2F() Then
-            longitud_mojada = Math.PI / 4 * VesselDiameter ^ 2 * (HighLiquidLevel - NormalLiquidLevel)
-            Volumen_min = Math.PI / 4 * VesselDiameter ^ 2 * (NormalLiquidLevel - LowLiquidLevel)
+            surgeVolume = Math.PI / 4 * VesselDiameter ^ 2 * (HighLiquidLevel - NormalLiquidLevel)
+            holdupVolume = Math.PI / 4 * VesselDiameter ^ 2 * (NormalLiquidLevel - LowLiquidLevel)
             ' Each result is the quantity divided by the flow and by 60, rounded to one decimal: 3
             ' / 0.01 / 60 = 5.0. A zero flow gives Infinity or NaN rather than an exception, since
             ' every operand is a Double.
-            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
-            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+            TextBoxSurgeL.Text = Math.Round(surgeVolume / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(holdupVolume / LightLiquidFlow / 60, 1)    'min 
 
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Then
-            longitud_mojada = Math.PI / 4 * VesselDiameter ^ 2 * (HighLiquidLevel - NormalLiquidLevel)
-            Volumen_min = Math.PI / 4 * VesselDiameter ^ 2 * (NormalLiquidLevel - LowLiquidLevel)
-            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
-            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+            surgeVolume = Math.PI / 4 * VesselDiameter ^ 2 * (HighLiquidLevel - NormalLiquidLevel)
+            holdupVolume = Math.PI / 4 * VesselDiameter ^ 2 * (NormalLiquidLevel - LowLiquidLevel)
+            TextBoxSurgeL.Text = Math.Round(surgeVolume / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(holdupVolume / LightLiquidFlow / 60, 1)    'min 
 
-            Dim longitud_mojadaH As Double = Math.PI / 4 * VesselDiameter ^ 2 * (InterfaceHighLevel - INLL)
-            Dim Volumen_minH As Double = Math.PI / 4 * VesselDiameter ^ 2 * (INLL - ILLL)
-            TextBoxSurgeH.Text = Math.Round(longitud_mojadaH / HeavyLiquidFlow / 60, 1)  'min 
-            TextBoxHoldupH.Text = Math.Round(Volumen_minH / HeavyLiquidFlow / 60, 1)    'min 
+            Dim surgeVolumeH As Double = Math.PI / 4 * VesselDiameter ^ 2 * (InterfaceHighLevel - INLL)
+            Dim holdupVolumeH As Double = Math.PI / 4 * VesselDiameter ^ 2 * (INLL - ILLL)
+            TextBoxSurgeH.Text = Math.Round(surgeVolumeH / HeavyLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupH.Text = Math.Round(holdupVolumeH / HeavyLiquidFlow / 60, 1)    'min 
 
 
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F() Then
@@ -225,10 +225,10 @@ Partial Public Class SepRate
             Dim AreaLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - LowLiquidLevel) / ri)) -
                                         ((ri - LowLiquidLevel) * Math.Sqrt((2 * ri * LowLiquidLevel) - Math.Pow(LowLiquidLevel, 2)))
 
-            longitud_mojada = EffectiveLength * (AreaHLL - AreaNLL)
-            Volumen_min = EffectiveLength * (AreaNLL - AreaLLL)
-            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
-            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+            surgeVolume = EffectiveLength * (AreaHLL - AreaNLL)
+            holdupVolume = EffectiveLength * (AreaNLL - AreaLLL)
+            TextBoxSurgeL.Text = Math.Round(surgeVolume / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(holdupVolume / LightLiquidFlow / 60, 1)    'min 
 
 
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
@@ -240,24 +240,24 @@ Partial Public Class SepRate
             Dim AreaLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - LowLiquidLevel) / ri)) -
                                         ((ri - LowLiquidLevel) * Math.Sqrt((2 * ri * LowLiquidLevel) - Math.Pow(LowLiquidLevel, 2)))
 
-            longitud_mojada = EffectiveLength * (AreaHLL - AreaNLL)
-            Volumen_min = EffectiveLength * (AreaNLL - AreaLLL)
-            TextBoxSurgeL.Text = Math.Round(longitud_mojada / LightLiquidFlow / 60, 1)  'min 
-            TextBoxHoldupL.Text = Math.Round(Volumen_min / LightLiquidFlow / 60, 1)    'min 
+            surgeVolume = EffectiveLength * (AreaHLL - AreaNLL)
+            holdupVolume = EffectiveLength * (AreaNLL - AreaLLL)
+            TextBoxSurgeL.Text = Math.Round(surgeVolume / LightLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupL.Text = Math.Round(holdupVolume / LightLiquidFlow / 60, 1)    'min 
 
             'calculo para la Fase Pesada
 
-            Dim AreaiHHL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - InterfaceHighLevel) / ri)) -
+            Dim AreaiHLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - InterfaceHighLevel) / ri)) -
                                          ((ri - InterfaceHighLevel) * Math.Sqrt((2 * ri * InterfaceHighLevel) - Math.Pow(InterfaceHighLevel, 2)))
             Dim AreaiNLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - INLL) / ri)) -
                                          ((ri - INLL) * Math.Sqrt((2 * ri * INLL) - Math.Pow(INLL, 2)))
             Dim AreaiLLL As Double = (Math.Pow(ri, 2) * Math.Acos((ri - ILLL) / ri)) -
                                       ((ri - ILLL) * Math.Sqrt((2 * ri * ILLL) - Math.Pow(ILLL, 2)))
 
-            Dim longitud_mojadaH As Double = EffectiveLength * (AreaiHHL - AreaiNLL)
-            Dim Volumen_minH As Double = EffectiveLength * (AreaiNLL - AreaiLLL)
-            TextBoxSurgeH.Text = Math.Round(longitud_mojadaH / HeavyLiquidFlow / 60, 1)  'min 
-            TextBoxHoldupH.Text = Math.Round(Volumen_minH / HeavyLiquidFlow / 60, 1)    'min 
+            Dim surgeVolumeH As Double = EffectiveLength * (AreaiHLL - AreaiNLL)
+            Dim holdupVolumeH As Double = EffectiveLength * (AreaiNLL - AreaiLLL)
+            TextBoxSurgeH.Text = Math.Round(surgeVolumeH / HeavyLiquidFlow / 60, 1)  'min 
+            TextBoxHoldupH.Text = Math.Round(holdupVolumeH / HeavyLiquidFlow / 60, 1)    'min 
 
 
         End If
