@@ -264,12 +264,12 @@ Partial Public Class SepRate
 
     End Sub
 
-    Private Sub ShowAndCloseFirstDialog(sender As Object, e As EventArgs) Handles ImportFromHYSYSToolStripMenuItem.Click
+    Private Sub ImportFromHysys(sender As Object, e As EventArgs) Handles ImportFromHYSYSToolStripMenuItem.Click
         SepRate_HYSYS.ShowDialog() 'forma modal
         SepRate_HYSYS.Close()
     End Sub
 
-    Private Sub OpenSecondDialog(sender As Object, e As EventArgs) Handles SelectStandardSizeToolStripMenuItem.Click
+    Private Sub SelectStandardSize(sender As Object, e As EventArgs) Handles SelectStandardSizeToolStripMenuItem.Click
         SepRate_StdSizes.ShowDialog()
     End Sub
 

@@ -125,9 +125,9 @@ Public Class SepRate_DesignAssistant
 
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
         ' AndAlso means the question is asked only when exactly one row is selected, and
-        ' ListViewMsgs_SetVariables depends on that.
+        ' ApplySelectedSize depends on that.
         If ListViewMsgs.SelectedItems.Count = 1 AndAlso ControlHelper.ConfirmYesNo(SepRateDesignAssistantStrings.GetPregPasarDatosSepRate()) = vbYes Then
-            ListViewMsgs_SetVariables()
+            ApplySelectedSize()
             ControlHelper.ShowInfoMessage(SepRateDesignAssistantStrings.GetStringNiveles())
         End If
 
@@ -149,7 +149,7 @@ Public Class SepRate_DesignAssistant
     ''' to 30% and INLL to 15% of H: 10 ft is 3.048 m, giving NLL 0.9144 m. Horizontal vessels set
     ''' NLL to 50% and INLL to 25% of D.
     ''' </summary>
-    Private Sub ListViewMsgs_SetVariables()
+    Private Sub ApplySelectedSize()
         'Actualizar Di
         ControlHelper.ShowScaledOrZero(SepRate.TextBoxDi, SepRate.ComboBoxDi, ControlHelper.DiameterUnits, ListViewMsgs.SelectedItems(0).SubItems(0).Text * 0.0254, SepRate.VesselDiameter)
         'Actualziar H

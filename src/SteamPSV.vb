@@ -202,7 +202,7 @@ NoErrorOrif:
     Private Sub Ksh_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxKsh.TextChanged
         UnitConversionHelpers.ReadNumericInput(Me.TextBoxKsh, Ksh)
     End Sub
-    Private Sub Areq2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxAreq.TextChanged, ComboBoxAreq.SelectedIndexChanged
+    Private Sub Areq_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxAreq.TextChanged, ComboBoxAreq.SelectedIndexChanged
         Call UnitConversionHelpers.SyncFactorField(Me.TextBoxAreq, Me.ComboBoxAreq, sender, UnitConversionHelpers.AreaUnits, Areq)
         ' The orifice area unit follows the required area unit.
         If Me.ComboBoxAorif.Items.Count > 0 Then Me.ComboBoxAorif.SelectedIndex = Me.ComboBoxAreq.SelectedIndex
