@@ -20,11 +20,11 @@ Public Class GasPSV
     ''' <summary>
     ''' Relieving pressure, worked out from P1 and OP in ButtonCalc_Click.
     ''' </summary>
-    Dim P2 As Double
+    Dim Prelieving As Double
     ''' <summary>
     ''' Back pressure typed in TextBoxP2.
     ''' </summary>
-    Dim Pzone As Double
+    Dim Pback As Double
     ''' <summary>
     ''' Overpressure as a fraction of gauge set pressure.
     ''' </summary>
@@ -102,7 +102,7 @@ Public Class GasPSV
         If Me.ComboBoxP2.Items.Count > 0 Then Me.ComboBoxP2.SelectedIndex = Me.ComboBoxP1.SelectedIndex
     End Sub
     Private Sub P2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxP2.SelectedIndexChanged, TextBoxP2.TextChanged
-        Call UnitConversionHelpers.SyncPressureField(TextBoxP2, Me.ComboBoxP2, sender, Pzone)
+        Call UnitConversionHelpers.SyncPressureField(TextBoxP2, Me.ComboBoxP2, sender, Pback)
     End Sub
     Private Sub OP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton10.CheckedChanged
         If RadioButton10.Checked Then OP = 0.1
@@ -144,7 +144,7 @@ Public Class GasPSV
             error1 = True
         End If
         ' The set pressure must be above atmospheric; the back pressure above vacuum.
-        If P1 <= 101325 Or Pzone <= 0 Then
+        If P1 <= 101325 Or Pback <= 0 Then
             ListViewMsgs.Items.Add(ErrorStrings.GetSymbolP, 1)
             error1 = True
         End If
@@ -156,8 +156,8 @@ Public Class GasPSV
             Exit Sub
         End If
         ' Overpressure applies to the gauge part only.
-        P2 = P1 + (P1 - 101325) * OP
-        If Pzone >= P2 Then
+        Prelieving = P1 + (P1 - 101325) * OP
+        If Pback >= Prelieving Then
             Call UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolP1LessP2)
             ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & ErrorStrings.GetSymbolP1LessP2, 2)
             VaciaTextBox()
@@ -170,14 +170,14 @@ Public Class GasPSV
         End If
         ListViewMsgs.Items.Add("Kd = " & Math.Round(Kd, 4), 0)
         ' Gauge back pressure over gauge set pressure.
-        Dim PbPset As Double = (Pzone - 101325) / (P1 - 101325)
+        Dim PbPset As Double = (Pback - 101325) / (P1 - 101325)
         If ComboBoxTipo.Text = CommonStrings.GetPsvConventional And PbPset > 0.1 Then
             UnitConversionHelpers.ShowWarningMessage(GasPsvStrings.ErrorConvencional10Pset)
             ListViewMsgs.Items.Add(GasPsvStrings.ErrorConvencional10Pset, 2)
         End If
         If ComboBoxTipo.Text = CommonStrings.GetPsvBalanced Then
             If PbPset <= 0.5 Then
-                Kb = FlowCalculations.GetPressureRatioFactor(P1, Pzone, OP)
+                Kb = FlowCalculations.GetPressureRatioFactor(P1, Pback, OP)
             Else
                 ' Past the correlation's range the user types Kb from the manufacturer's data.
                 UnitConversionHelpers.ShowWarningMessage(GasPsvStrings.ErrorBalanceada50Pset)
@@ -206,8 +206,8 @@ Public Class GasPSV
         End If
         ListViewMsgs.Items.Add("Kc = " & Math.Round(Kc, 4), 0)
         ' Flow is critical while the back pressure stays at or below the critical flow pressure
-        ' P2 * (2 / (k + 1)) ^ (k / (k - 1)); for k = 1.3 that is 0.546 of P2.
-        If Pzone <= P2 * (2 / (k + 1)) ^ (k / (k - 1)) Then
+        ' Prelieving * (2 / (k + 1)) ^ (k / (k - 1)); for k = 1.3 that is 0.546 of Prelieving.
+        If Pback <= Prelieving * (2 / (k + 1)) ^ (k / (k - 1)) Then
             TextBoxFlow.Text = CommonStrings.GetCriticalFlow
         Else
             TextBoxFlow.Text = CommonStrings.GetSubcriticalFlow
@@ -218,12 +218,12 @@ Public Class GasPSV
         If TextBoxFlow.Text = CommonStrings.GetCriticalFlow Or ComboBoxTipo.Text = CommonStrings.GetPsvBalanced Then
             Dim C As Double = 0.03948 * Math.Sqrt(k * (2 / (k + 1)) ^ ((k + 1) / (k - 1)))
             ListViewMsgs.Items.Add("C = " & Math.Round(C, 5), 0)
-            Areq = W * 3600 / (C * Kd * P2 / 1000 * Kb * Kc) * Math.Sqrt(T * Z / MW) * 0.000001
+            Areq = W * 3600 / (C * Kd * Prelieving / 1000 * Kb * Kc) * Math.Sqrt(T * Z / MW) * 0.000001
         Else
-            Dim r As Double = Pzone / P2
+            Dim r As Double = Pback / Prelieving
             Dim F2 As Double = Math.Sqrt(k / (k - 1) * r ^ (2 / k) * (1 - r ^ ((k - 1) / k)) / (1 - r))
             ListViewMsgs.Items.Add("F2 = " & Math.Round(F2, 4), 0)
-            Areq = 17.9 * W * 3600 / (F2 * Kd * Kc) * Math.Sqrt(T * Z / (MW * P2 / 1000 * (P2 - Pzone) / 1000)) * 0.000001
+            Areq = 17.9 * W * 3600 / (F2 * Kd * Kc) * Math.Sqrt(T * Z / (MW * Prelieving / 1000 * (Prelieving - Pback) / 1000)) * 0.000001
         End If
         UnitConversionHelpers.ShowScaledValue(TextBoxAreq, ComboBoxAreq, UnitConversionHelpers.AreaUnits, Areq)
         ' A rupture disk alone gets only a required area; no orifice is picked.
@@ -312,7 +312,7 @@ Public Class GasPSV
                 MyWriter.Write(CDbl(Me.RadioButton10.Checked))
                 MyWriter.Write(CDbl(Me.RadioButton16.Checked))
                 MyWriter.Write(CDbl(Me.RadioButton21.Checked))
-                MyWriter.Write(Pzone)
+                MyWriter.Write(Pback)
                 MyWriter.Write(CDbl(Me.ComboBoxTipo.SelectedIndex))
                 MyWriter.Write(CDbl(Me.CheckBoxRD.Checked))
                 MyWriter.Write(cli)
@@ -354,7 +354,7 @@ Public Class GasPSV
             Me.RadioButton10.Checked = (MyReader.ReadDouble <> 0)
             Me.RadioButton16.Checked = (MyReader.ReadDouble <> 0)
             Me.RadioButton21.Checked = (MyReader.ReadDouble <> 0)
-            UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pzone)
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pback)
             Me.ComboBoxTipo.SelectedIndex = MyReader.ReadDouble()
             Me.CheckBoxRD.Checked = (MyReader.ReadDouble <> 0)
             cli = MyReader.ReadString()

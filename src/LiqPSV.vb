@@ -15,11 +15,11 @@ Public Class LiqPSV
     ''' <summary>
     ''' Relieving pressure, worked out from P1 and OP in ButtonCalc_Click.
     ''' </summary>
-    Dim P2 As Double
+    Dim Prelieving As Double
     ''' <summary>
     ''' Back pressure typed in TextBoxP2.
     ''' </summary>
-    Dim Pzone As Double
+    Dim Pback As Double
     ''' <summary>
     ''' Overpressure as a fraction of gauge set pressure.
     ''' </summary>
@@ -81,7 +81,7 @@ Public Class LiqPSV
         If Me.ComboBoxP2.Items.Count > 0 Then Me.ComboBoxP2.SelectedIndex = Me.ComboBoxP1.SelectedIndex
     End Sub
     Private Sub P2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxP2.SelectedIndexChanged, TextBoxP2.TextChanged
-        Call UnitConversionHelpers.SyncPressureField(TextBoxP2, Me.ComboBoxP2, sender, Pzone)
+        Call UnitConversionHelpers.SyncPressureField(TextBoxP2, Me.ComboBoxP2, sender, Pback)
     End Sub
     Private Sub OP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton10.CheckedChanged
         If RadioButton10.Checked Then OP = 0.1
@@ -114,7 +114,7 @@ Public Class LiqPSV
             error1 = True
         End If
         ' The set pressure must be above atmospheric; the back pressure above vacuum.
-        If P1 <= 101325 Or Pzone <= 0 Then
+        If P1 <= 101325 Or Pback <= 0 Then
             ListViewMsgs.Items.Add(ErrorStrings.GetSymbolP, 1)
             error1 = True
         End If
@@ -126,8 +126,8 @@ Public Class LiqPSV
             Exit Sub
         End If
         ' Overpressure applies to the gauge part only.
-        P2 = P1 + (P1 - 101325) * OP
-        If Pzone >= P2 Then
+        Prelieving = P1 + (P1 - 101325) * OP
+        If Pback >= Prelieving Then
             Call UnitConversionHelpers.ShowErrorMessage(ErrorStrings.GetSymbolP1LessP2)
             ListViewMsgs.Items.Add(CommonStrings.GetMsgStopped & " " & ErrorStrings.GetSymbolP1LessP2, 2)
             VaciaTextBox()
@@ -141,7 +141,7 @@ Public Class LiqPSV
         ListViewMsgs.Items.Add("Kd = " & Math.Round(Kd, 4), 0)
         ' Balanced bellows valves lose capacity above 16 % back pressure (gauge over gauge set
         ' pressure): Kw falls on a straight line from 1 at 16 % to 0.70 at 50 %.
-        Dim PbPset As Double = (Pzone - 101325) / (P1 - 101325)
+        Dim PbPset As Double = (Pback - 101325) / (P1 - 101325)
         If ComboBoxTipo.Text = CommonStrings.GetPsvBalanced And PbPset > 0.16 Then
             Kw = 1 - (PbPset - 0.16) * 0.3 / 0.34
         Else
@@ -158,7 +158,7 @@ Public Class LiqPSV
         ' m²). A0 is the area without viscosity correction; Kv comes from the Reynolds number
         ' at the area found so far, and A0 / Kv gives the next area until it stops changing.
         ' Kv is at most 1, the flat end of its curve at high Reynolds numbers.
-        Dim A0 As Double = 11.78 * Q * 60000 / (Kd * Kw * Kc) * Math.Sqrt(SG / ((P2 - Pzone) / 1000))
+        Dim A0 As Double = 11.78 * Q * 60000 / (Kd * Kw * Kc) * Math.Sqrt(SG / ((Prelieving - Pback) / 1000))
         Dim Re As Double
         Areq = A0
         For i As Integer = 1 To 100
@@ -255,7 +255,7 @@ Public Class LiqPSV
                 MyWriter.Write(CDbl(Me.RadioButton10.Checked))
                 MyWriter.Write(CDbl(Me.RadioButton16.Checked))
                 MyWriter.Write(CDbl(Me.RadioButton21.Checked))
-                MyWriter.Write(Pzone)
+                MyWriter.Write(Pback)
                 MyWriter.Write(CDbl(Me.ComboBoxTipo.SelectedIndex))
                 MyWriter.Write(CDbl(Me.CheckBoxRD.Checked))
                 MyWriter.Write(cli)
@@ -295,7 +295,7 @@ Public Class LiqPSV
             Me.RadioButton10.Checked = (MyReader.ReadDouble <> 0)
             Me.RadioButton16.Checked = (MyReader.ReadDouble <> 0)
             Me.RadioButton21.Checked = (MyReader.ReadDouble <> 0)
-            UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pzone)
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pback)
             Me.ComboBoxTipo.SelectedIndex = MyReader.ReadDouble()
             Me.CheckBoxRD.Checked = (MyReader.ReadDouble <> 0)
             cli = MyReader.ReadString()

@@ -8,14 +8,13 @@ Public Class SteamPSV
     Dim Q As Double
     Dim P1 As Double
     ''' <summary>
-    ''' Relieving pressure, worked out from P1 and OP in ButtonCalc_Click; it is not the value typed
-    ''' in TextBoxP2.
+    ''' Relieving pressure, worked out from P1 and OP in ButtonCalc_Click.
     ''' </summary>
-    Dim P2 As Double
+    Dim Prelieving As Double
     ''' <summary>
     ''' Back pressure typed in TextBoxP2. Only the balanced-valve Kb uses it.
     ''' </summary>
-    Dim Pzone As Double
+    Dim Pback As Double
     ''' <summary>
     ''' Overpressure as a fraction of gauge set pressure, so 0.1 prints as 10%.
     ''' </summary>
@@ -112,8 +111,8 @@ Public Class SteamPSV
             Exit Sub
         End If
         ' Overpressure applies to the gauge part only. Example: P1 = 1,101,325 Pa (1,000,000 Pa
-        ' gauge) with OP = 0.1 gives P2 = 1,201,325 Pa.
-        P2 = P1 + (P1 - 101325) * OP
+        ' gauge) with OP = 0.1 gives Prelieving = 1,201,325 Pa.
+        Prelieving = P1 + (P1 - 101325) * OP
         ' The type checks compare display text, so these strings must match the items added in
         ' Load.
         If ComboBoxTipo.SelectedItem = CommonStrings.GetPsvRd Then
@@ -123,11 +122,11 @@ Public Class SteamPSV
         End If
         ListViewMsgs.Items.Add("Kd = " & Math.Round(Kd, 4), 0)
         If Me.ComboBoxTipo.Text = CommonStrings.GetPsvBalanced Then
-            ' Gauge back pressure over gauge set pressure. Example: Pzone 301,325 Pa and P1
+            ' Gauge back pressure over gauge set pressure. Example: Pback 301,325 Pa and P1
             ' 1,101,325 Pa give 0.2, so Kb comes from the correlation. Above 0.5 the user has to
             ' type Kb.
-            If (Pzone - 101325) / (P1 - 101325) <= 0.5 Then
-                Kb = FlowCalculations.GetPressureRatioFactor(P1, Pzone, OP)
+            If (Pback - 101325) / (P1 - 101325) <= 0.5 Then
+                Kb = FlowCalculations.GetPressureRatioFactor(P1, Pback, OP)
             Else
                 Dim KbText As String = InputBox(GasPsvStrings.StringPbPsetMayor05, "Kb?")
                 If IsNumeric(KbText) Then
@@ -153,21 +152,21 @@ Public Class SteamPSV
         End If
         ListViewMsgs.Items.Add("Kc = " & Math.Round(Kc, 4), 0)
         ' Kn is 1 up to 10,339,000 Pa. Above 22,057,000 Pa sizing stops.
-        If P2 <= 10339000.0 Then
+        If Prelieving <= 10339000.0 Then
             Kn = 1
             ListViewMsgs.Items.Add("Kn = " & Math.Round(Kn, 4), 0)
-        ElseIf P2 > 22057000.0 Then
+        ElseIf Prelieving > 22057000.0 Then
             Call UnitConversionHelpers.ShowErrorMessage(SteamPsvStrings.ErrorKn)
             VaciaTextBox()
             Exit Sub
-        ElseIf P2 > 10339000.0 Then
-            Kn = ((0.02764 * P2 / 1000 - 1000) / (0.03324 * P2 / 1000 - 1061))
+        ElseIf Prelieving > 10339000.0 Then
+            Kn = ((0.02764 * Prelieving / 1000 - 1000) / (0.03324 * Prelieving / 1000 - 1061))
             ListViewMsgs.Items.Add("Kn = " & Math.Round(Kn, 4), 0)
         End If
-        ' Q times 3600 gives a per-hour flow, P2/1000 gives kPa, and 0.000001 gives m². Example: Q
-        ' = 10, P2 = 1,201,325 Pa, Kd 0.975 and the other factors 1 give
+        ' Q times 3600 gives a per-hour flow, Prelieving/1000 gives kPa, and 0.000001 gives m². Example: Q
+        ' = 10, Prelieving = 1,201,325 Pa, Kd 0.975 and the other factors 1 give
         ' 190.4*36000/(1201.325*0.975)*0.000001, about 0.00585 m².
-        Areq = 190.4 * Q * 3600 / (P2 / 1000 * Kd * Kb * Kc * Kn * Ksh) * 0.000001
+        Areq = 190.4 * Q * 3600 / (Prelieving / 1000 * Kd * Kb * Kc * Kn * Ksh) * 0.000001
         UnitConversionHelpers.ShowScaledValue(TextBoxAreq, ComboBoxAreq, UnitConversionHelpers.AreaUnits, Areq)
         ' A rupture disk alone gets only a required area; no orifice is picked.
         If ComboBoxTipo.Text = CommonStrings.GetPsvRd Then
@@ -197,7 +196,7 @@ NoErrorOrif:
         ListViewMsgs.Items.Add(CommonStrings.GetMsgFinished, 0)
     End Sub
     Private Sub P2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxP2.TextChanged, ComboBoxP2.SelectedIndexChanged
-        Call UnitConversionHelpers.SyncPressureField(TextBoxP2, Me.ComboBoxP2, sender, Pzone)
+        Call UnitConversionHelpers.SyncPressureField(TextBoxP2, Me.ComboBoxP2, sender, Pback)
     End Sub
     Private Sub Ksh_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxKsh.TextChanged
         UnitConversionHelpers.ReadNumericInput(Me.TextBoxKsh, Ksh)
@@ -265,7 +264,7 @@ NoErrorOrif:
                 MyWriter.Write(CDbl(Me.RadioButton10.Checked))
                 MyWriter.Write(CDbl(Me.RadioButton16.Checked))
                 MyWriter.Write(CDbl(Me.RadioButton21.Checked))
-                MyWriter.Write(Pzone)
+                MyWriter.Write(Pback)
                 MyWriter.Write(Ksh)
                 MyWriter.Write(CDbl(Me.ComboBoxTipo.SelectedIndex))
                 MyWriter.Write(CDbl(Me.CheckBoxRD.Checked))
@@ -305,7 +304,7 @@ NoErrorOrif:
             Me.RadioButton10.Checked = (MyReader.ReadDouble <> 0)
             Me.RadioButton16.Checked = (MyReader.ReadDouble <> 0)
             Me.RadioButton21.Checked = (MyReader.ReadDouble <> 0)
-            UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pzone)
+            UnitConversionHelpers.ShowPressureOrZero(TextBoxP2, ComboBoxP2, MyReader.ReadDouble, Pback)
             ' Setting the text raises Ksh_TextChanged, which passes it to ReadNumericInput.
             Me.TextBoxKsh.Text = MyReader.ReadDouble()
             Me.ComboBoxTipo.SelectedIndex = MyReader.ReadDouble()
