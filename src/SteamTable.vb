@@ -8,7 +8,7 @@ Public Class SteamTable
     Private Coef1 As Double
     Private Coef2 As Double
     Private Coef3 As Double
-    Private theta As Double
+    Private D As Double
     Private Coef4 As Double
     Private Coef5 As Double
     Private Coef6 As Double
@@ -22,8 +22,8 @@ Public Class SteamTable
     Private Gamma2 As Double
     Private Gamma3 As Double
     Private Eta1 As Double
-    Private Var2 As Double
-    Private Var1 As Double
+    Private Beta As Double
+    Private Theta As Double
 
     Private Sub SteamTable_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If My.Forms.MainForm.IsMdiContainer = True Then
@@ -68,10 +68,10 @@ Public Class SteamTable
                 ControlHelper.ShowErrorMessage(SteamTableStrings.ErrorT())
                 Exit Sub
             End If
-            Var1 = T + Gamma3 / (T - Eta1)
-            Coef1 = (Var1 ^ 2) + (Alpha1 * (Var1) + Alpha2)
-            Coef2 = (Alpha3 * (Var1 ^ 2) + Beta1 * Var1 + Beta2)
-            Coef3 = (Beta3 * (Var1 ^ 2) + Gamma1 * Var1 + Gamma2)
+            Theta = T + Gamma3 / (T - Eta1)
+            Coef1 = (Theta ^ 2) + (Alpha1 * (Theta) + Alpha2)
+            Coef2 = (Alpha3 * (Theta ^ 2) + Beta1 * Theta + Beta2)
+            Coef3 = (Beta3 * (Theta ^ 2) + Gamma1 * Theta + Gamma2)
             ' The quadratic root gives the fourth root of pressure in MPa, so it is raised to the
             ' fourth power.
             P = ((2 * Coef3) / (-Coef2 + ((Coef2 ^ 2) - 4 * Coef1 * Coef3) ^ 0.5)) ^ 4
@@ -89,13 +89,13 @@ Public Class SteamTable
             End If
             ' Fourth root of pressure in MPa, undoing the fourth power of the other branch; 1 MPa
             ' gives 1.
-            Var2 = (P / (10 ^ 6)) ^ 0.25
-            Coef4 = (Var2 ^ 2) + (Alpha3 * Var2 + Beta3)
-            Coef5 = (Alpha1 * (Var2 ^ 2) + Beta1 * Var2 + Gamma1)
-            Coef6 = (Alpha2 * (Var2 ^ 2) + Beta2 * Var2 + Gamma2)
-            theta = (2 * Coef6) / (-Coef5 - ((Coef5 ^ 2) - (4 * Coef4 * Coef6)) ^ 0.5)
+            Beta = (P / (10 ^ 6)) ^ 0.25
+            Coef4 = (Beta ^ 2) + (Alpha3 * Beta + Beta3)
+            Coef5 = (Alpha1 * (Beta ^ 2) + Beta1 * Beta + Gamma1)
+            Coef6 = (Alpha2 * (Beta ^ 2) + Beta2 * Beta + Gamma2)
+            D = (2 * Coef6) / (-Coef5 - ((Coef5 ^ 2) - (4 * Coef4 * Coef6)) ^ 0.5)
             ' Solves a quadratic in T, taking the smaller root.
-            T = (Eta1 + theta - ((Eta1 + theta) ^ 2 - 4 * (Gamma3 + Eta1 * theta)) ^ 0.5) / 2
+            T = (Eta1 + D - ((Eta1 + D) ^ 2 - 4 * (Gamma3 + Eta1 * D)) ^ 0.5) / 2
             ControlHelper.ShowTemperatureValue(TextBoxT, ComboBoxT, T)
         End If
     End Sub
