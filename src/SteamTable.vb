@@ -49,11 +49,11 @@ Public Class SteamTable
     End Sub
 
     Private Sub TextBoxP_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxP.TextChanged, ComboBoxP.SelectedIndexChanged
-        ControlHelper.SyncPressureField(TextBoxP, ComboBoxP, CType(sender, Control), P)
+        ControlHelper.SyncPressureField(TextBoxP, ComboBoxP, sender, P)
     End Sub
 
     Private Sub TextBoxT_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxT.TextChanged, ComboBoxT.SelectedIndexChanged
-        ControlHelper.SyncTemperatureField(TextBoxT, ComboBoxT, CType(sender, Control), T)
+        ControlHelper.SyncTemperatureField(TextBoxT, ComboBoxT, sender, T)
     End Sub
 
     Private Sub ButtonCalc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonCalc.Click
