@@ -230,7 +230,7 @@ Public Class CompPower
         ' Mass flow from the standard volume flow at 15 °C and 101325 Pa, with the molar mass
         ' 28.97 SG g/mol. The isentropic head of a stage is R T1 / (MW x) × (r^x - 1) J/kg, and the
         ' brake power is the mass flow times the heads over Eff. For an ideal gas MW cancels out
-        ' of the power. Example: 1,000,000 Sm³/d is 489.49 mol/s.
+        ' of the power. Example: 1,000,000 Sm³/d is 489.50 mol/s.
         Dim MW As Double = UnitConversionHelpers.AirMolarMass * SG / 1000
         Dim massFlow As Double = Qg / 86400 * 101325 / (UnitConversionHelpers.GasConstant * 288.15) * MW
         ReDim StagePdbic(N - 1)

@@ -153,7 +153,7 @@ Public Class PumpNPSH
         Dim Hf As Double = FlowCalculations.CalculatePressureDrop(Qbomba, D, Rho, Mu, Le, Epsilon, 0) / (Rho * UnitConversionHelpers.Gravity)
         ListViewMsgs.Items.Add(PumpNpshStrings.GetStringHf3 & " " & Math.Round(Hf, 3) & " m", 0)
         ' Acceleration head of a reciprocating pump, L in m, v in m/s and n in rpm. Example: 10 m,
-        ' 1.273 m/s, 300 rpm, triplex (C 0.066) and K 2.0 give 12.84 m.
+        ' 1.273 m/s, 300 rpm, triplex (C 0.066) and K 2.0 give 12.85 m.
         Dim Ha As Double = 0
         If ComboBoxTipo.SelectedIndex > 0 Then
             Ha = L * v * n * ConstanteC(ComboBoxTipo.SelectedIndex) / (ConstanteK(ComboBoxLiq.SelectedIndex) * UnitConversionHelpers.Gravity)
