@@ -380,8 +380,8 @@ Public Class CompPower
         UnitConversionHelpers.PrintReportPage(e, PrintStrings.CP_Titulo, cli, loc1, proy, tag, date1, auth)
         e.Graphics.DrawString(PrintStrings._PCODPar, UnitConversionHelpers.BodyUnderlinedFont, Brushes.Black, 30, 88)
         Dim y As Integer = 96
-        For Each Label1 As Label In {LabelQg, LabelSG, LabelPs, LabelTs, LabelPd, LabelCpCv, LabelEff, LabelTis, LabelDPis}
-            e.Graphics.DrawString(Label1.Text, UnitConversionHelpers.BodyFont, Brushes.Black, 30, y)
+        For Each Caption As Label In {LabelQg, LabelSG, LabelPs, LabelTs, LabelPd, LabelCpCv, LabelEff, LabelTis, LabelDPis}
+            e.Graphics.DrawString(Caption.Text, UnitConversionHelpers.BodyFont, Brushes.Black, 30, y)
             y = y + 6
         Next
         e.Graphics.DrawString(Me.TextBoxQg.Text & " " & Me.ComboBoxQg.Text, UnitConversionHelpers.BodyItalicFont, Brushes.Black, 110, 96)
