@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Import from HYSYS into the separator calculator (issue 4), through the HYSYS stand-in serving
+''' Import from HYSYS into the separator calculator, through the HYSYS stand-in serving
 ''' the sample case file stubs/HYSYS/SampleCase.txt (copied next to the tests): case "Gas plant",
 ''' flowsheet "Main", a two-phase "Separator feed" and an all-vapour "Separator gas".
 ''' </summary>

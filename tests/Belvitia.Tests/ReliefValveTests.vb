@@ -5,8 +5,6 @@ Imports System.IO
 ''' </summary>
 Public Class ReliefValveTests
 
-    ' A button is clicked only on the shown tab page; the welcome page is selected again after.
-
     ' Gas case: W 15000 kg/h, MW 44, 100 °C, Z 0.95, k 1.3, set 1000 kPa(g), 10 % overpressure.
     Friend Shared Function OpenGas(tipo As String, backPressure As String) As GasPSV
         Ui.Press(Forms.MainForm.MetroButtonGasPSV)

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Separator sizing (issue 3). Common case: gas SG 0.65, Z 0.9, P 50 bar(a) = 5e6 Pa,
+''' Separator sizing. Common case: gas SG 0.65, Z 0.9, P 50 bar(a) = 5e6 Pa,
 ''' T 40 °C = 313.15 K, μg 0.012 cP, ρl 800 kg/m³, μl 1 cP, light liquid retention 5 min = 300 s.
 ''' ρg = P·0.02897·SG/(8.314472·T·Z) = 94152.5/2343.30 = 40.18 kg/m³;
 ''' AlfaG = P·288.15/(T·Z·101325) = 50.452.
