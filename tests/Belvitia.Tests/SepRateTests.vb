@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Separator sizing (issue 3). Common case: gas SG 0.65, Z 0.9, P 50 bar(a) = 5e6 Pa,
+''' Separator sizing. Common case: gas SG 0.65, Z 0.9, P 50 bar(a) = 5e6 Pa,
 ''' T 40 °C = 313.15 K, μg 0.012 cP, ρl 800 kg/m³, μl 1 cP, light liquid retention 5 min = 300 s.
 ''' ρg = P·0.02897·SG/(8.314472·T·Z) = 94152.5/2343.30 = 40.18 kg/m³;
 ''' AlfaG = P·288.15/(T·Z·101325) = 50.452.
@@ -142,7 +142,7 @@ Public Class SepRateTests
                                                 End Sub)
                    Ui.Click(f.LabelME)
                    Assert.Equal(10, rows)
-                   Assert.Equal(0.10668, Forms.SepRate_ME1.Length, 6)
+                   Assert.Equal(0.10668, Forms.SepRate_ME1.KFactor, 6)
 
                    ' Horizontal vessel, vertical vanes → ME3 → vane list; row 2 K 0.65 ft/s = 0.19812 m/s.
                    f.ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor2F()
@@ -158,7 +158,7 @@ Public Class SepRateTests
                                                 End Sub)
                    Ui.Click(f.LabelME)
                    Assert.Equal(4, rows)
-                   Assert.Equal(0.19812, Forms.SepRate_ME3.Length, 6)
+                   Assert.Equal(0.19812, Forms.SepRate_ME3.KFactor, 6)
 
                    ' Horizontal vessel, horizontal pad (ME4), D 60 in = 1.524 m: X = D/4 = 0.381 m,
                    ' chord = 1.524·sin(acos(0.381/0.762)) = 1.3198 m, W = L = chord/2 = 0.6599 m,
@@ -220,7 +220,7 @@ Public Class SepRateTests
                                                             End Sub)
                    f.ComboBoxMethod.SelectedItem = SepRateStrings.GetModoDiseno()
                    Assert.Equal({"36", "3.05", "2.74", "0.46"}, {f.TextBoxDi.Text, f.TextBoxH.Text, f.TextBoxHe.Text, f.TextBoxNLL.Text})
-                   Assert.Equal(2.7432, f.HeavyHeight, 6)
+                   Assert.Equal(2.7432, f.EffectiveLength, 6)
                    f.Close()
                End Sub)
     End Sub

@@ -122,22 +122,22 @@ Partial Public Class SepRate
         ' The internals data come from the dialog that OpenMethodDialog opens for this choice.
         Select Case ComboBoxME.SelectedItem
             Case SepRateStrings.GetIntHorizontal()
-                ListIfInvalid(If(horizontal, SepRate_ME4.Depth, SepRate_ME1.Length) <= 0, SepRateStrings.GetErrorK())
+                ListIfInvalid(If(horizontal, SepRate_ME4.KFactor, SepRate_ME1.KFactor) <= 0, SepRateStrings.GetErrorK())
             Case SepRateStrings.GetIntVertical()
-                ListIfInvalid(If(horizontal, SepRate_ME3.Length, SepRate_ME2.Depth) <= 0, SepRateStrings.GetErrorK())
+                ListIfInvalid(If(horizontal, SepRate_ME3.KFactor, SepRate_ME2.KFactor) <= 0, SepRateStrings.GetErrorK())
             Case SepRateStrings.GetIntNinguno()
                 ListIfInvalid(SepRate_ME5.Dd <= 0, SepRateStrings.GetErrorDb())
         End Select
         If flag = False Then Exit Sub
 
         ListIfInvalid(VesselDiameter <= 0, ErrorStrings.GetSymbolD())
-        ListIfInvalid(Height <= 0, ErrorStrings.GetSymbolH())
+        ListIfInvalid(VesselHeight <= 0, ErrorStrings.GetSymbolH())
         ListIfInvalid(NormalLiquidLevel <= 0, SepRateStrings.GetErrorNll())
         If horizontal Then
-            ListIfInvalid(HeavyHeight <= 0, SepRateStrings.GetErrorHe())
+            ListIfInvalid(EffectiveLength <= 0, SepRateStrings.GetErrorHe())
             ListIfInvalid(NormalLiquidLevel >= VesselDiameter, SepRateStrings.GetErrorNllMajD())
         Else
-            ListIfInvalid(NormalLiquidLevel >= Height, SepRateStrings.GetErrorNllMajH())
+            ListIfInvalid(NormalLiquidLevel >= VesselHeight, SepRateStrings.GetErrorNllMajH())
         End If
         If ComboTipoSep.SelectedItem = SepRateStrings.GetTipoVert3F() Or ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
             ListIfInvalid(HeavyLiquidDensity <= 0, SepRateStrings.GetErrorRhoH())

@@ -57,7 +57,7 @@ Partial Public Class SepRate
             ' AreaGas is set only in the two horizontal branches, and the horizontal GetIntNinguno
             ' gas case below depends on it.
             AreaGas = Math.PI / 4 * VesselDiameter ^ 2 - Area
-            LightLiquidVolume = Area * Height
+            LightLiquidVolume = Area * VesselHeight
             LightLiquidFlow = LightLiquidVolume / Taul
             TextBoxQl.Text = System.Math.Round(LightLiquidFlow / UnitConversionHelpers.LiquidFlowUnits(ComboBoxQl.SelectedIndex).Factor, 2)
         ElseIf ComboTipoSep.SelectedItem = SepRateStrings.GetTipoHor3F() Then
@@ -68,10 +68,10 @@ Partial Public Class SepRate
             ' This equals the full circle minus the segment up to NLL, which is the gas space
             ' above NLL.
             AreaGas = Math.PI / 4 * VesselDiameter ^ 2 - Area - AreaH
-            ' Both liquid volumes in this branch use HeavyHeight as the length, while the
-            ' two-phase horizontal branch uses Height.
-            LightLiquidVolume = Area * HeavyHeight
-            HeavyLiquidVolume = AreaH * HeavyHeight
+            ' Both liquid volumes in this branch use EffectiveLength as the length, while the
+            ' two-phase horizontal branch uses VesselHeight.
+            LightLiquidVolume = Area * EffectiveLength
+            HeavyLiquidVolume = AreaH * EffectiveLength
             LightLiquidFlow = LightLiquidVolume / Taul
             TextBoxQl.Text = System.Math.Round(LightLiquidFlow / UnitConversionHelpers.LiquidFlowUnits(ComboBoxQl.SelectedIndex).Factor, 2)
             HeavyLiquidFlow = HeavyLiquidVolume / HeavyResidenceTime
@@ -92,17 +92,17 @@ Partial Public Class SepRate
                     ' Rhog, because a negative base raised to ^ 0.5 gives NaN. Rhog = 0 gives
                     ' Infinity. Example: k = 0.1 m/s, Rhol = 800 and Rhog = 7.55 give about 1.02
                     ' m/s.
-                    SepRate_ME1.StoredValue = SepRate_ME1.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    SepRate_ME1.MaxGasVelocity = SepRate_ME1.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
                     ' 24 * 3600 turns a per-second flow into a per-day flow, and AlfaG turns
                     ' actual volume into standard volume. Example: 1.02 m/s over 0.5 m² with AlfaG
                     ' = 9.48 is about 420,000 standard m³/day.
-                    GasFlow = SepRate_ME1.StoredValue * SepRate_ME1.Area * 24 * 3600 * AlfaG
+                    GasFlow = SepRate_ME1.MaxGasVelocity * SepRate_ME1.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    SepRate_ME2.ScratchValue = SepRate_ME2.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = SepRate_ME2.ScratchValue * SepRate_ME2.Area * 24 * 3600 * AlfaG
+                    SepRate_ME2.MaxGasVelocity = SepRate_ME2.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME2.MaxGasVelocity * SepRate_ME2.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
@@ -126,14 +126,14 @@ Partial Public Class SepRate
 
                 Case Is = SepRateStrings.GetIntVertical()
 
-                    SepRate_ME3.Reserve = SepRate_ME3.Length * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = SepRate_ME3.Reserve * SepRate_ME3.Area * 24 * 3600 * AlfaG
+                    SepRate_ME3.MaxGasVelocity = SepRate_ME3.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME3.MaxGasVelocity * SepRate_ME3.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntHorizontal()
 
-                    SepRate_ME4.SpareValue = SepRate_ME4.Depth * ((Rhol - Rhog) / Rhog) ^ 0.5
-                    GasFlow = SepRate_ME4.SpareValue * SepRate_ME4.Area * 24 * 3600 * AlfaG
+                    SepRate_ME4.MaxGasVelocity = SepRate_ME4.KFactor * ((Rhol - Rhog) / Rhog) ^ 0.5
+                    GasFlow = SepRate_ME4.MaxGasVelocity * SepRate_ME4.Area * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
                 Case Is = SepRateStrings.GetIntNinguno()
@@ -144,11 +144,11 @@ Partial Public Class SepRate
                     ListViewMsgs.Items.Add(SepRateStrings.GetStringVt() & System.Math.Round(TerminalVelocity, 2) & " m/s.", 0)
                     ' Settling limit for a horizontal vessel. A droplet falling at
                     ' TerminalVelocity has to cross the gas height (VesselDiameter -
-                    ' NormalLiquidLevel) while the gas travels the length HeavyHeight. The allowed
+                    ' NormalLiquidLevel) while the gas travels the length EffectiveLength. The allowed
                     ' gas velocity is therefore Vt·L/h, and it is multiplied by AreaGas. Example:
                     ' Vt = 0.2 m/s, L = 3 m and h = 0.5 m give 1.2 m/s. A NormalLiquidLevel equal
                     ' to VesselDiameter divides by zero.
-                    GasFlow = TerminalVelocity * HeavyHeight * AreaGas / (VesselDiameter - NormalLiquidLevel) * 24 * 3600 * AlfaG
+                    GasFlow = TerminalVelocity * EffectiveLength * AreaGas / (VesselDiameter - NormalLiquidLevel) * 24 * 3600 * AlfaG
                     UnitConversionHelpers.ShowScaledValue(TextBoxQg, ComboBoxQg, UnitConversionHelpers.GasFlowUnits, GasFlow)
 
             End Select
@@ -188,7 +188,7 @@ Partial Public Class SepRate
     End Sub
 
     Private Sub HeightChanged(sender As Object, e As EventArgs) Handles ComboBoxH.SelectedIndexChanged
-        Call UnitConversionHelpers.WriteScaledOutput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, Height)
+        Call UnitConversionHelpers.WriteScaledOutput(TextBoxH, ComboBoxH, UnitConversionHelpers.LengthUnits, VesselHeight)
     End Sub
 
     Private Sub LightTauChanged(sender As Object, e As EventArgs) Handles TextBoxTauL.TextChanged
@@ -380,12 +380,12 @@ Partial Public Class SepRate
     End Sub
 
     Private Sub HeavyHeightChanged(sender As Object, e As EventArgs) Handles TextBoxHe.TextChanged
-        UnitConversionHelpers.ReadFactorInput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, HeavyHeight)
+        UnitConversionHelpers.ReadFactorInput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, EffectiveLength)
 
     End Sub
 
     Private Sub RefreshHeavyHeight(sender As Object, e As EventArgs) Handles ComboBoxHe.SelectedIndexChanged
-        UnitConversionHelpers.WriteScaledOutput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, HeavyHeight)
+        UnitConversionHelpers.WriteScaledOutput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, EffectiveLength)
     End Sub
 
     Private Sub SaveFile(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
@@ -414,8 +414,8 @@ Partial Public Class SepRate
                     ' Selection indices are stored as Double, and -1 is written when nothing is selected.
                     binWriter.Write(CDbl(ComboTipoSep.SelectedIndex))
                     binWriter.Write(VesselDiameter)
-                    binWriter.Write(Height)
-                    binWriter.Write(HeavyHeight)
+                    binWriter.Write(VesselHeight)
+                    binWriter.Write(EffectiveLength)
                     binWriter.Write(CDbl(ComboBoxME.SelectedIndex))
                     binWriter.Write(Pressure)
                     binWriter.Write(Temperature)
@@ -430,16 +430,16 @@ Partial Public Class SepRate
                     binWriter.Write(InterfaceHighLevel)
                     binWriter.Write(ILLL)
                     binWriter.Write(SepRate_ME1.Diameter)
-                    binWriter.Write(SepRate_ME1.Length)
+                    binWriter.Write(SepRate_ME1.KFactor)
                     binWriter.Write(SepRate_ME2.Height)
                     binWriter.Write(SepRate_ME2.Width)
-                    binWriter.Write(SepRate_ME2.Depth)
+                    binWriter.Write(SepRate_ME2.KFactor)
                     binWriter.Write(SepRate_ME3.Height)
-                    binWriter.Write(SepRate_ME3.Length)
+                    binWriter.Write(SepRate_ME3.KFactor)
                     binWriter.Write(SepRate_ME4.Length)
                     binWriter.Write(SepRate_ME4.Width)
                     binWriter.Write(SepRate_ME4.Sagitta)
-                    binWriter.Write(SepRate_ME4.Depth)
+                    binWriter.Write(SepRate_ME4.KFactor)
                     binWriter.Write(SepRate_ME5.Dd)
                     binWriter.Write(SepRate_ME5.Vtcoeff)
                     ' BinaryWriter.Write(String) throws ArgumentNullException on Nothing, so every Rotulo_
