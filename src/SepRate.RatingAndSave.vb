@@ -379,12 +379,12 @@ Partial Public Class SepRate
         End If
     End Sub
 
-    Private Sub HeavyHeightChanged(sender As Object, e As EventArgs) Handles TextBoxHe.TextChanged
+    Private Sub EffectiveLengthChanged(sender As Object, e As EventArgs) Handles TextBoxHe.TextChanged
         UnitConversionHelpers.ReadFactorInput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, EffectiveLength)
 
     End Sub
 
-    Private Sub RefreshHeavyHeight(sender As Object, e As EventArgs) Handles ComboBoxHe.SelectedIndexChanged
+    Private Sub RefreshEffectiveLength(sender As Object, e As EventArgs) Handles ComboBoxHe.SelectedIndexChanged
         UnitConversionHelpers.WriteScaledOutput(TextBoxHe, ComboBoxHe, UnitConversionHelpers.LengthUnits, EffectiveLength)
     End Sub
 
